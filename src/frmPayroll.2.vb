@@ -1,0 +1,32 @@
+#Region " Imports Statements "
+
+Imports System
+Imports System.Data.OleDb  ' Namespace for native OleDb .NET data provider.
+Imports ADODB
+Imports JRO
+Imports VBIDE
+Imports DorneVia.StringExtension
+Imports DorneVia.CGlobals
+Imports DorneVia.VCDataAccess
+Imports DorneVia.Database
+Imports DorneVia.PayrollSecurity
+Imports DorneVia.Utilities
+Imports DorneVia.Enumerations
+Imports DorneVia.Log
+Imports DorneVia.LogTypes
+Imports DorneVia.frmPayPeriodForm
+Imports DorneVia.frmTaxForm
+
+#End Region
+
+Partial Public Class frmPayroll
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' bmb is WithEvents, so any Handles bmb handlers follow whatever BindingManagerBase is
+    ''' assigned here. Assigning Nothing leaves those handlers with no source.
+    ''' </summary>
+    Private WithEvents bmb As BindingManagerBase
+
+
+End Class
