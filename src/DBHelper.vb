@@ -115,7 +115,7 @@ Friend Class DBHelper
     ''' Same settings as the payroll and tax-table strings, applied to whatever file path is passed
     ''' in.
     ''' </summary>
-    Public Property strCnnGeneric(ByVal strpath As String)
+    Default Public Property strCnnGeneric(ByVal strpath As String)
         Get
             Dim strCnn As String
             strCnn = "Provider=Microsoft.Jet.OLEDB.4.0;Password=''; User ID=Admin;Data Source=" & strpath & "; Mode=Share Deny None;Extended Properties='' ; Jet OLEDB:System database=''; Jet OLEDB:Registry Path=''; Jet OLEDB:Database Password='" & strAccessPW
