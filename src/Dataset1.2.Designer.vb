@@ -5,6 +5,651 @@ Partial Public Class Dataset1
         Inherits Global.System.Data.DataTable
         Implements Global.System.Collections.IEnumerable
         
+        Private columnDateEndPeriod As Global.System.Data.DataColumn
+        Private columnDateStartPeriod As Global.System.Data.DataColumn
+        Private columnDateSubmitted As Global.System.Data.DataColumn
+        Private columnLName As Global.System.Data.DataColumn
+        Private columnFName As Global.System.Data.DataColumn
+        Private columnMInit As Global.System.Data.DataColumn
+        Private columnSSN As Global.System.Data.DataColumn
+        Private columnOT As Global.System.Data.DataColumn
+        Private columnAddress As Global.System.Data.DataColumn
+        Private columnCity As Global.System.Data.DataColumn
+        Private columnZipCode As Global.System.Data.DataColumn
+        Private columnState As Global.System.Data.DataColumn
+        Private columnPhone As Global.System.Data.DataColumn
+        Private columnPayRate_HR As Global.System.Data.DataColumn
+        Private columnOTMultiplier As Global.System.Data.DataColumn
+        Private columnSalaryAnnual As Global.System.Data.DataColumn
+        Private columnDateOfBirth As Global.System.Data.DataColumn
+        Private columnHireDate As Global.System.Data.DataColumn
+        Private columnTerminationDate As Global.System.Data.DataColumn
+        Private columnHrsRegular As Global.System.Data.DataColumn
+        Private columnHrsOT As Global.System.Data.DataColumn
+        Private columnHrsVacation As Global.System.Data.DataColumn
+        Private columnHrsSick As Global.System.Data.DataColumn
+        Private columnPaySalary As Global.System.Data.DataColumn
+        Private columnPayRegular As Global.System.Data.DataColumn
+        Private columnPayOT As Global.System.Data.DataColumn
+        Private columnPayVacation As Global.System.Data.DataColumn
+        Private columnPaySick As Global.System.Data.DataColumn
+        Private columnSSTax As Global.System.Data.DataColumn
+        Private columnMedicareTax As Global.System.Data.DataColumn
+        Private columnIncomeTax As Global.System.Data.DataColumn
+        Private columnStateIncomeTax As Global.System.Data.DataColumn
+        Private columnFederalUnEmpTax As Global.System.Data.DataColumn
+        Private columnStateUnEmpTax As Global.System.Data.DataColumn
+        Private columnStateUnEmpTaxRate As Global.System.Data.DataColumn
+        Private columnStateUnEmpWageLimit As Global.System.Data.DataColumn
+        Private columnGrossIncome As Global.System.Data.DataColumn
+        Private columnGrossTaxableIncome As Global.System.Data.DataColumn
+        Private columnGrossFICATaxableIncome As Global.System.Data.DataColumn
+        Private columnGrossSSTaxableIncome As Global.System.Data.DataColumn
+        Private columnNetIncome As Global.System.Data.DataColumn
+        Private columnMaritalStatus As Global.System.Data.DataColumn
+        Private columnNumOfAllowances As Global.System.Data.DataColumn
+        Private columnEmploymentState As Global.System.Data.DataColumn
+        Private columnEmploymentCounty As Global.System.Data.DataColumn
+        Private columnMaritalStatusState As Global.System.Data.DataColumn
+        Private columnResidentStatusState As Global.System.Data.DataColumn
+        Private columnNumOfAllowancesState As Global.System.Data.DataColumn
+        Private columnNumOfAllowancesState1 As Global.System.Data.DataColumn
+        Private columnCollectFedIncomeTax As Global.System.Data.DataColumn
+        Private columnCollectFedUnempTax As Global.System.Data.DataColumn
+        Private columnCollectStateIncomeTax As Global.System.Data.DataColumn
+        Private columnCollectStateUnempTax As Global.System.Data.DataColumn
+        Private columnCollectSocialSecurityTax As Global.System.Data.DataColumn
+        Private columnCollectMedicareTax As Global.System.Data.DataColumn
+        Private columnStateTaxPctFedTax As Global.System.Data.DataColumn
+        Private columnFedIncomeTaxAdditional As Global.System.Data.DataColumn
+        Private columnStateIncomeTaxAdditional As Global.System.Data.DataColumn
+        Private columnUD1Desc As Global.System.Data.DataColumn
+        Private columnUD1Val As Global.System.Data.DataColumn
+        Private columnUD2Desc As Global.System.Data.DataColumn
+        Private columnUD2Val As Global.System.Data.DataColumn
+        Private columnUD3Desc As Global.System.Data.DataColumn
+        Private columnUD3Val As Global.System.Data.DataColumn
+        Private columnUD4Desc As Global.System.Data.DataColumn
+        Private columnUD4Val As Global.System.Data.DataColumn
+        Private columnUD5Desc As Global.System.Data.DataColumn
+        Private columnUD5Val As Global.System.Data.DataColumn
+        Private columnUDPay1Desc As Global.System.Data.DataColumn
+        Private columnUDPay1Val As Global.System.Data.DataColumn
+        Private columnUDPay2Desc As Global.System.Data.DataColumn
+        Private columnUDPay2Val As Global.System.Data.DataColumn
+        Private columnUDPay3Desc As Global.System.Data.DataColumn
+        Private columnUDPay3Val As Global.System.Data.DataColumn
+        Private columnUDPay4Desc As Global.System.Data.DataColumn
+        Private columnUDPay4Val As Global.System.Data.DataColumn
+        Private columnUDPay5Desc As Global.System.Data.DataColumn
+        Private columnUDPay5Val As Global.System.Data.DataColumn
+        Private columnUDTaxableBits As Global.System.Data.DataColumn
+        Private columnUDFICATaxableBits As Global.System.Data.DataColumn
+        Private columnUDPctOfIncomeBits As Global.System.Data.DataColumn
+        Private columnPayPeriodDesc As Global.System.Data.DataColumn
+        Private columnUD1Input As Global.System.Data.DataColumn
+        Private columnUD2Input As Global.System.Data.DataColumn
+        Private columnUD3Input As Global.System.Data.DataColumn
+        Private columnUD4Input As Global.System.Data.DataColumn
+        Private columnUD5Input As Global.System.Data.DataColumn
+        Private columnTerminated As Global.System.Data.DataColumn
+        Private columnSalary As Global.System.Data.DataColumn
+        Private columnDateLastEdit As Global.System.Data.DataColumn
+        
+        Public Event PayrollArchiveRowChanging As PayrollArchiveRowChangeEventHandler
+        
+        Public Event PayrollArchiveRowChanged As PayrollArchiveRowChangeEventHandler
+        
+        Public Event PayrollArchiveRowDeleting As PayrollArchiveRowChangeEventHandler
+        
+        Public Event PayrollArchiveRowDeleted As PayrollArchiveRowChangeEventHandler
+        
+        Friend Sub New()
+            MyBase.New
+            Me.TableName = "PayrollArchive"
+            Me.InitClass
+        End Sub
+        
+        Friend ReadOnly Property DateEndPeriodColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDateEndPeriod
+            End Get
+        End Property
+        
+        Friend ReadOnly Property DateStartPeriodColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDateStartPeriod
+            End Get
+        End Property
+        
+        Friend ReadOnly Property DateSubmittedColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDateSubmitted
+            End Get
+        End Property
+        
+        Friend ReadOnly Property LNameColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLName
+            End Get
+        End Property
+        
+        Friend ReadOnly Property FNameColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnFName
+            End Get
+        End Property
+        
+        Friend ReadOnly Property MInitColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnMInit
+            End Get
+        End Property
+        
+        Friend ReadOnly Property SSNColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSSN
+            End Get
+        End Property
+        
+        Friend ReadOnly Property OTColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnOT
+            End Get
+        End Property
+        
+        Friend ReadOnly Property AddressColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAddress
+            End Get
+        End Property
+        
+        Friend ReadOnly Property CityColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCity
+            End Get
+        End Property
+        
+        Friend ReadOnly Property ZipCodeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnZipCode
+            End Get
+        End Property
+        
+        Friend ReadOnly Property StateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnState
+            End Get
+        End Property
+        
+        Friend ReadOnly Property PhoneColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPhone
+            End Get
+        End Property
+        
+        Friend ReadOnly Property PayRate_HRColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPayRate_HR
+            End Get
+        End Property
+        
+        Friend ReadOnly Property OTMultiplierColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnOTMultiplier
+            End Get
+        End Property
+        
+        Friend ReadOnly Property SalaryAnnualColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSalaryAnnual
+            End Get
+        End Property
+        
+        Friend ReadOnly Property DateOfBirthColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDateOfBirth
+            End Get
+        End Property
+        
+        Friend ReadOnly Property HireDateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnHireDate
+            End Get
+        End Property
+        
+        Friend ReadOnly Property TerminationDateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTerminationDate
+            End Get
+        End Property
+        
+        Friend ReadOnly Property HrsRegularColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnHrsRegular
+            End Get
+        End Property
+        
+        Friend ReadOnly Property HrsOTColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnHrsOT
+            End Get
+        End Property
+        
+        Friend ReadOnly Property HrsVacationColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnHrsVacation
+            End Get
+        End Property
+        
+        Friend ReadOnly Property HrsSickColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnHrsSick
+            End Get
+        End Property
+        
+        Friend ReadOnly Property PaySalaryColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPaySalary
+            End Get
+        End Property
+        
+        Friend ReadOnly Property PayRegularColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPayRegular
+            End Get
+        End Property
+        
+        Friend ReadOnly Property PayOTColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPayOT
+            End Get
+        End Property
+        
+        Friend ReadOnly Property PayVacationColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPayVacation
+            End Get
+        End Property
+        
+        Friend ReadOnly Property PaySickColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPaySick
+            End Get
+        End Property
+        
+        Friend ReadOnly Property SSTaxColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSSTax
+            End Get
+        End Property
+        
+        Friend ReadOnly Property MedicareTaxColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnMedicareTax
+            End Get
+        End Property
+        
+        Friend ReadOnly Property IncomeTaxColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnIncomeTax
+            End Get
+        End Property
+        
+        Friend ReadOnly Property StateIncomeTaxColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnStateIncomeTax
+            End Get
+        End Property
+        
+        Friend ReadOnly Property FederalUnEmpTaxColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnFederalUnEmpTax
+            End Get
+        End Property
+        
+        Friend ReadOnly Property StateUnEmpTaxColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnStateUnEmpTax
+            End Get
+        End Property
+        
+        Friend ReadOnly Property StateUnEmpTaxRateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnStateUnEmpTaxRate
+            End Get
+        End Property
+        
+        Friend ReadOnly Property StateUnEmpWageLimitColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnStateUnEmpWageLimit
+            End Get
+        End Property
+        
+        Friend ReadOnly Property GrossIncomeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnGrossIncome
+            End Get
+        End Property
+        
+        Friend ReadOnly Property GrossTaxableIncomeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnGrossTaxableIncome
+            End Get
+        End Property
+        
+        Friend ReadOnly Property GrossFICATaxableIncomeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnGrossFICATaxableIncome
+            End Get
+        End Property
+        
+        Friend ReadOnly Property GrossSSTaxableIncomeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnGrossSSTaxableIncome
+            End Get
+        End Property
+        
+        Friend ReadOnly Property NetIncomeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnNetIncome
+            End Get
+        End Property
+        
+        Friend ReadOnly Property MaritalStatusColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnMaritalStatus
+            End Get
+        End Property
+        
+        Friend ReadOnly Property NumOfAllowancesColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnNumOfAllowances
+            End Get
+        End Property
+        
+        Friend ReadOnly Property EmploymentStateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnEmploymentState
+            End Get
+        End Property
+        
+        Friend ReadOnly Property EmploymentCountyColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnEmploymentCounty
+            End Get
+        End Property
+        
+        Friend ReadOnly Property MaritalStatusStateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnMaritalStatusState
+            End Get
+        End Property
+        
+        Friend ReadOnly Property ResidentStatusStateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnResidentStatusState
+            End Get
+        End Property
+        
+        Friend ReadOnly Property NumOfAllowancesStateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnNumOfAllowancesState
+            End Get
+        End Property
+        
+        Friend ReadOnly Property NumOfAllowancesState1Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnNumOfAllowancesState1
+            End Get
+        End Property
+        
+        Friend ReadOnly Property CollectFedIncomeTaxColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCollectFedIncomeTax
+            End Get
+        End Property
+        
+        Friend ReadOnly Property CollectFedUnempTaxColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCollectFedUnempTax
+            End Get
+        End Property
+        
+        Friend ReadOnly Property CollectStateIncomeTaxColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCollectStateIncomeTax
+            End Get
+        End Property
+        
+        Friend ReadOnly Property CollectStateUnempTaxColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCollectStateUnempTax
+            End Get
+        End Property
+        
+        Friend ReadOnly Property CollectSocialSecurityTaxColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCollectSocialSecurityTax
+            End Get
+        End Property
+        
+        Friend ReadOnly Property CollectMedicareTaxColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCollectMedicareTax
+            End Get
+        End Property
+        
+        Friend ReadOnly Property StateTaxPctFedTaxColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnStateTaxPctFedTax
+            End Get
+        End Property
+        
+        Friend ReadOnly Property FedIncomeTaxAdditionalColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnFedIncomeTaxAdditional
+            End Get
+        End Property
+        
+        Friend ReadOnly Property StateIncomeTaxAdditionalColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnStateIncomeTaxAdditional
+            End Get
+        End Property
+        
+        Friend ReadOnly Property UD1DescColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUD1Desc
+            End Get
+        End Property
+        
+        Friend ReadOnly Property UD1ValColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUD1Val
+            End Get
+        End Property
+        
+        Friend ReadOnly Property UD2DescColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUD2Desc
+            End Get
+        End Property
+        
+        Friend ReadOnly Property UD2ValColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUD2Val
+            End Get
+        End Property
+        
+        Friend ReadOnly Property UD3DescColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUD3Desc
+            End Get
+        End Property
+        
+        Friend ReadOnly Property UD3ValColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUD3Val
+            End Get
+        End Property
+        
+        Friend ReadOnly Property UD4DescColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUD4Desc
+            End Get
+        End Property
+        
+        Friend ReadOnly Property UD4ValColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUD4Val
+            End Get
+        End Property
+        
+        Friend ReadOnly Property UD5DescColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUD5Desc
+            End Get
+        End Property
+        
+        Friend ReadOnly Property UD5ValColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUD5Val
+            End Get
+        End Property
+        
+        Friend ReadOnly Property UDPay1DescColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUDPay1Desc
+            End Get
+        End Property
+        
+        Friend ReadOnly Property UDPay1ValColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUDPay1Val
+            End Get
+        End Property
+        
+        Friend ReadOnly Property UDPay2DescColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUDPay2Desc
+            End Get
+        End Property
+        
+        Friend ReadOnly Property UDPay2ValColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUDPay2Val
+            End Get
+        End Property
+        
+        Friend ReadOnly Property UDPay3DescColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUDPay3Desc
+            End Get
+        End Property
+        
+        Friend ReadOnly Property UDPay3ValColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUDPay3Val
+            End Get
+        End Property
+        
+        Friend ReadOnly Property UDPay4DescColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUDPay4Desc
+            End Get
+        End Property
+        
+        Friend ReadOnly Property UDPay4ValColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUDPay4Val
+            End Get
+        End Property
+        
+        Friend ReadOnly Property UDPay5DescColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUDPay5Desc
+            End Get
+        End Property
+        
+        Friend ReadOnly Property UDPay5ValColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUDPay5Val
+            End Get
+        End Property
+        
+        Friend ReadOnly Property UDTaxableBitsColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUDTaxableBits
+            End Get
+        End Property
+        
+        Friend ReadOnly Property UDFICATaxableBitsColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUDFICATaxableBits
+            End Get
+        End Property
+        
+        Friend ReadOnly Property UDPctOfIncomeBitsColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUDPctOfIncomeBits
+            End Get
+        End Property
+        
+        Friend ReadOnly Property PayPeriodDescColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPayPeriodDesc
+            End Get
+        End Property
+        
+        Friend ReadOnly Property UD1InputColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUD1Input
+            End Get
+        End Property
+        
+        Friend ReadOnly Property UD2InputColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUD2Input
+            End Get
+        End Property
+        
+        Friend ReadOnly Property UD3InputColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUD3Input
+            End Get
+        End Property
+        
+        Friend ReadOnly Property UD4InputColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUD4Input
+            End Get
+        End Property
+        
+        Friend ReadOnly Property UD5InputColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUD5Input
+            End Get
+        End Property
+        
+        Friend ReadOnly Property TerminatedColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTerminated
+            End Get
+        End Property
+        
+        Friend ReadOnly Property SalaryColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSalary
+            End Get
+        End Property
+        
+        Friend ReadOnly Property DateLastEditColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDateLastEdit
+            End Get
+        End Property
+        
         Public Overloads Function AddPayrollArchiveRow(ByVal DateEndPeriod As Date, ByVal DateStartPeriod As Date, ByVal DateSubmitted As Date, ByVal LName As String, ByVal FName As String, ByVal MInit As String, ByVal SSN As String, ByVal OT As Boolean, ByVal Address As String, ByVal City As String, ByVal ZipCode As String, ByVal State As String, ByVal Phone As String, ByVal PayRate_HR As Decimal, ByVal OTMultiplier As Single, ByVal SalaryAnnual As Decimal, ByVal DateOfBirth As Date, ByVal HireDate As Date, ByVal TerminationDate As Date, ByVal HrsRegular As Single, ByVal HrsOT As Single, ByVal HrsVacation As Single, ByVal HrsSick As Single, ByVal PaySalary As Decimal, ByVal PayRegular As Decimal, ByVal PayOT As Decimal, ByVal PayVacation As Decimal, ByVal PaySick As Decimal, ByVal SSTax As Decimal, ByVal MedicareTax As Decimal, ByVal IncomeTax As Decimal, ByVal StateIncomeTax As Decimal, ByVal FederalUnEmpTax As Decimal, ByVal StateUnEmpTax As Decimal, ByVal StateUnEmpTaxRate As Single, ByVal StateUnEmpWageLimit As Single, ByVal GrossIncome As Decimal, ByVal GrossTaxableIncome As Decimal, ByVal GrossFICATaxableIncome As Decimal, ByVal GrossSSTaxableIncome As Decimal, ByVal NetIncome As Decimal, ByVal MaritalStatus As String, ByVal NumOfAllowances As Integer, ByVal EmploymentState As String, ByVal EmploymentCounty As String, ByVal MaritalStatusState As String, ByVal ResidentStatusState As String, ByVal NumOfAllowancesState As Integer, ByVal NumOfAllowancesState1 As Integer, ByVal CollectFedIncomeTax As Boolean, ByVal CollectFedUnempTax As Boolean, ByVal CollectStateIncomeTax As Boolean, ByVal CollectStateUnempTax As Boolean, ByVal CollectSocialSecurityTax As Boolean, ByVal CollectMedicareTax As Boolean, ByVal StateTaxPctFedTax As Single, ByVal FedIncomeTaxAdditional As Decimal, ByVal StateIncomeTaxAdditional As Decimal, ByVal UD1Desc As String, ByVal UD1Val As Single, ByVal UD2Desc As String, ByVal UD2Val As Single, ByVal UD3Desc As String, ByVal UD3Val As Single, ByVal UD4Desc As String, ByVal UD4Val As Single, ByVal UD5Desc As String, ByVal UD5Val As Single, ByVal UDPay1Desc As String, ByVal UDPay1Val As Decimal, ByVal UDPay2Desc As String, ByVal UDPay2Val As Decimal, ByVal UDPay3Desc As String, ByVal UDPay3Val As Decimal, ByVal UDPay4Desc As String, ByVal UDPay4Val As Decimal, ByVal UDPay5Desc As String, ByVal UDPay5Val As Decimal, ByVal UDTaxableBits As String, ByVal UDFICATaxableBits As String, ByVal UDPctOfIncomeBits As String, ByVal PayPeriodDesc As String, ByVal UD1Input As Single, ByVal UD2Input As Single, ByVal UD3Input As Single, ByVal UD4Input As Single, ByVal UD5Input As Single, ByVal Terminated As Boolean, ByVal Salary As Boolean, ByVal DateLastEdit As Date) As PayrollArchiveRow
             Dim rowPayrollArchiveRow As PayrollArchiveRow = CType(Me.NewRow,PayrollArchiveRow)
             rowPayrollArchiveRow.ItemArray = New Object() {DateEndPeriod, DateStartPeriod, DateSubmitted, LName, FName, MInit, SSN, OT, Address, City, ZipCode, State, Phone, PayRate_HR, OTMultiplier, SalaryAnnual, DateOfBirth, HireDate, TerminationDate, HrsRegular, HrsOT, HrsVacation, HrsSick, PaySalary, PayRegular, PayOT, PayVacation, PaySick, SSTax, MedicareTax, IncomeTax, StateIncomeTax, FederalUnEmpTax, StateUnEmpTax, StateUnEmpTaxRate, StateUnEmpWageLimit, GrossIncome, GrossTaxableIncome, GrossFICATaxableIncome, GrossSSTaxableIncome, NetIncome, MaritalStatus, NumOfAllowances, EmploymentState, EmploymentCounty, MaritalStatusState, ResidentStatusState, NumOfAllowancesState, NumOfAllowancesState1, CollectFedIncomeTax, CollectFedUnempTax, CollectStateIncomeTax, CollectStateUnempTax, CollectSocialSecurityTax, CollectMedicareTax, StateTaxPctFedTax, FedIncomeTaxAdditional, StateIncomeTaxAdditional, UD1Desc, UD1Val, UD2Desc, UD2Val, UD3Desc, UD3Val, UD4Desc, UD4Val, UD5Desc, UD5Val, UDPay1Desc, UDPay1Val, UDPay2Desc, UDPay2Val, UDPay3Desc, UDPay3Val, UDPay4Desc, UDPay4Val, UDPay5Desc, UDPay5Val, UDTaxableBits, UDFICATaxableBits, UDPctOfIncomeBits, PayPeriodDesc, UD1Input, UD2Input, UD3Input, UD4Input, UD5Input, Terminated, Salary, DateLastEdit}

@@ -579,6 +579,38 @@ Partial Public Class Dataset1
         End Property
     End Class
     
+    Public Class EmployeeRowChangeEvent
+        Inherits Global.System.Data.DataRowChangeEventArgs
+        
+        Public Sub New(ByVal row As EmployeeRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New(row, action)
+        End Sub
+    End Class
+    
+    Public Class CompanyRowChangeEvent
+        Inherits Global.System.Data.DataRowChangeEventArgs
+        
+        Public Sub New(ByVal row As Global.System.Data.DataRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New(row, action)
+        End Sub
+    End Class
+    
+    Public Class qryUDDeductTransformRowChangeEvent
+        Inherits Global.System.Data.DataRowChangeEventArgs
+        
+        Public Sub New(ByVal row As Global.System.Data.DataRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New(row, action)
+        End Sub
+    End Class
+    
+    Public Class qryUDPayTransformRowChangeEvent
+        Inherits Global.System.Data.DataRowChangeEventArgs
+        
+        Public Sub New(ByVal row As Global.System.Data.DataRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New(row, action)
+        End Sub
+    End Class
+    
     Public Delegate Sub PayrollArchiveRowChangeEventHandler(ByVal sender As Object, ByVal e As PayrollArchiveRowChangeEvent)
     
     Public Delegate Sub qryUDPayTransformRowChangeEventHandler(ByVal sender As Object, ByVal e As qryUDPayTransformRowChangeEvent)

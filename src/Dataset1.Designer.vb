@@ -1,9 +1,360 @@
 Partial Public Class Dataset1
     Inherits Global.System.Data.DataSet
     
+    Public Sub New()
+        MyBase.New
+        MyBase.Tables.Add(New PayrollArchiveDataTable)
+        MyBase.Tables.Add(New EmployeeDataTable)
+    End Sub
+    
     Partial Public Class EmployeeDataTable
         Inherits Global.System.Data.DataTable
         Implements Global.System.Collections.IEnumerable
+        
+        Private columnLName As Global.System.Data.DataColumn
+        Private columnFName As Global.System.Data.DataColumn
+        Private columnMInit As Global.System.Data.DataColumn
+        Private columnSSN As Global.System.Data.DataColumn
+        Private columnOT As Global.System.Data.DataColumn
+        Private columnAddress As Global.System.Data.DataColumn
+        Private columnCity As Global.System.Data.DataColumn
+        Private columnZipCode As Global.System.Data.DataColumn
+        Private columnState As Global.System.Data.DataColumn
+        Private columnPhone As Global.System.Data.DataColumn
+        Private columnPayRate_Hr As Global.System.Data.DataColumn
+        Private columnOTMultiplier As Global.System.Data.DataColumn
+        Private columnSalaryAnnual As Global.System.Data.DataColumn
+        Private columnDateOfBirth As Global.System.Data.DataColumn
+        Private columnHireDate As Global.System.Data.DataColumn
+        Private columnTerminationDate As Global.System.Data.DataColumn
+        Private columnMaritalStatus As Global.System.Data.DataColumn
+        Private columnNumOfAllowances As Global.System.Data.DataColumn
+        Private columnEmploymentState As Global.System.Data.DataColumn
+        Private columnEmploymentCounty As Global.System.Data.DataColumn
+        Private columnMaritalStatusState As Global.System.Data.DataColumn
+        Private columnResidentStatusState As Global.System.Data.DataColumn
+        Private columnNumOfAllowancesState As Global.System.Data.DataColumn
+        Private columnNumOfAllowancesState1 As Global.System.Data.DataColumn
+        Private columnCollectFedIncomeTax As Global.System.Data.DataColumn
+        Private columnCollectFedUnempTax As Global.System.Data.DataColumn
+        Private columnCollectStateIncomeTax As Global.System.Data.DataColumn
+        Private columnCollectStateUnempTax As Global.System.Data.DataColumn
+        Private columnCollectSocialSecurityTax As Global.System.Data.DataColumn
+        Private columnCollectMedicareTax As Global.System.Data.DataColumn
+        Private columnStateTaxPctFedTax As Global.System.Data.DataColumn
+        Private columnFedIncomeTaxAdditional As Global.System.Data.DataColumn
+        Private columnStateIncomeTaxAdditional As Global.System.Data.DataColumn
+        Private columnUD1Input As Global.System.Data.DataColumn
+        Private columnUD2Input As Global.System.Data.DataColumn
+        Private columnUD3Input As Global.System.Data.DataColumn
+        Private columnUD4Input As Global.System.Data.DataColumn
+        Private columnUD5Input As Global.System.Data.DataColumn
+        Private columnTerminated As Global.System.Data.DataColumn
+        Private columnSalary As Global.System.Data.DataColumn
+        
+        Public Event EmployeeRowDeleting As EmployeeRowChangeEventHandler
+        
+        Friend Sub New()
+            MyBase.New
+            Me.TableName = "Employee"
+            Me.InitClass
+        End Sub
+        
+        Friend ReadOnly Property LNameColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLName
+            End Get
+        End Property
+        
+        Friend ReadOnly Property FNameColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnFName
+            End Get
+        End Property
+        
+        Friend ReadOnly Property MInitColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnMInit
+            End Get
+        End Property
+        
+        Friend ReadOnly Property SSNColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSSN
+            End Get
+        End Property
+        
+        Friend ReadOnly Property OTColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnOT
+            End Get
+        End Property
+        
+        Friend ReadOnly Property AddressColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAddress
+            End Get
+        End Property
+        
+        Friend ReadOnly Property CityColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCity
+            End Get
+        End Property
+        
+        Friend ReadOnly Property ZipCodeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnZipCode
+            End Get
+        End Property
+        
+        Friend ReadOnly Property StateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnState
+            End Get
+        End Property
+        
+        Friend ReadOnly Property PhoneColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPhone
+            End Get
+        End Property
+        
+        Friend ReadOnly Property PayRate_HrColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPayRate_Hr
+            End Get
+        End Property
+        
+        Friend ReadOnly Property OTMultiplierColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnOTMultiplier
+            End Get
+        End Property
+        
+        Friend ReadOnly Property SalaryAnnualColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSalaryAnnual
+            End Get
+        End Property
+        
+        Friend ReadOnly Property DateOfBirthColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDateOfBirth
+            End Get
+        End Property
+        
+        Friend ReadOnly Property HireDateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnHireDate
+            End Get
+        End Property
+        
+        Friend ReadOnly Property TerminationDateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTerminationDate
+            End Get
+        End Property
+        
+        Friend ReadOnly Property MaritalStatusColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnMaritalStatus
+            End Get
+        End Property
+        
+        Friend ReadOnly Property NumOfAllowancesColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnNumOfAllowances
+            End Get
+        End Property
+        
+        Friend ReadOnly Property EmploymentStateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnEmploymentState
+            End Get
+        End Property
+        
+        Friend ReadOnly Property EmploymentCountyColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnEmploymentCounty
+            End Get
+        End Property
+        
+        Friend ReadOnly Property MaritalStatusStateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnMaritalStatusState
+            End Get
+        End Property
+        
+        Friend ReadOnly Property ResidentStatusStateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnResidentStatusState
+            End Get
+        End Property
+        
+        Friend ReadOnly Property NumOfAllowancesStateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnNumOfAllowancesState
+            End Get
+        End Property
+        
+        Friend ReadOnly Property NumOfAllowancesState1Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnNumOfAllowancesState1
+            End Get
+        End Property
+        
+        Friend ReadOnly Property CollectFedIncomeTaxColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCollectFedIncomeTax
+            End Get
+        End Property
+        
+        Friend ReadOnly Property CollectFedUnempTaxColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCollectFedUnempTax
+            End Get
+        End Property
+        
+        Friend ReadOnly Property CollectStateIncomeTaxColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCollectStateIncomeTax
+            End Get
+        End Property
+        
+        Friend ReadOnly Property CollectStateUnempTaxColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCollectStateUnempTax
+            End Get
+        End Property
+        
+        Friend ReadOnly Property CollectSocialSecurityTaxColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCollectSocialSecurityTax
+            End Get
+        End Property
+        
+        Friend ReadOnly Property CollectMedicareTaxColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCollectMedicareTax
+            End Get
+        End Property
+        
+        Friend ReadOnly Property StateTaxPctFedTaxColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnStateTaxPctFedTax
+            End Get
+        End Property
+        
+        Friend ReadOnly Property FedIncomeTaxAdditionalColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnFedIncomeTaxAdditional
+            End Get
+        End Property
+        
+        Friend ReadOnly Property StateIncomeTaxAdditionalColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnStateIncomeTaxAdditional
+            End Get
+        End Property
+        
+        Friend ReadOnly Property UD1InputColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUD1Input
+            End Get
+        End Property
+        
+        Friend ReadOnly Property UD2InputColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUD2Input
+            End Get
+        End Property
+        
+        Friend ReadOnly Property UD3InputColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUD3Input
+            End Get
+        End Property
+        
+        Friend ReadOnly Property UD4InputColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUD4Input
+            End Get
+        End Property
+        
+        Friend ReadOnly Property UD5InputColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUD5Input
+            End Get
+        End Property
+        
+        Friend ReadOnly Property TerminatedColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTerminated
+            End Get
+        End Property
+        
+        Friend ReadOnly Property SalaryColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSalary
+            End Get
+        End Property
+        
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
+        
+        Private Sub InitClass()
+            Me.columnLName = MyBase.Columns.Add("LName", GetType(String))
+            Me.columnFName = MyBase.Columns.Add("FName", GetType(String))
+            Me.columnMInit = MyBase.Columns.Add("MInit", GetType(String))
+            Me.columnSSN = MyBase.Columns.Add("SSN", GetType(String))
+            Me.columnOT = MyBase.Columns.Add("OT", GetType(Boolean))
+            Me.columnAddress = MyBase.Columns.Add("Address", GetType(String))
+            Me.columnCity = MyBase.Columns.Add("City", GetType(String))
+            Me.columnZipCode = MyBase.Columns.Add("ZipCode", GetType(String))
+            Me.columnState = MyBase.Columns.Add("State", GetType(String))
+            Me.columnPhone = MyBase.Columns.Add("Phone", GetType(String))
+            Me.columnPayRate_Hr = MyBase.Columns.Add("PayRate_Hr", GetType(Single))
+            Me.columnOTMultiplier = MyBase.Columns.Add("OTMultiplier", GetType(Single))
+            Me.columnSalaryAnnual = MyBase.Columns.Add("SalaryAnnual", GetType(Decimal))
+            Me.columnDateOfBirth = MyBase.Columns.Add("DateOfBirth", GetType(Date))
+            Me.columnHireDate = MyBase.Columns.Add("HireDate", GetType(Date))
+            Me.columnTerminationDate = MyBase.Columns.Add("TerminationDate", GetType(Date))
+            Me.columnMaritalStatus = MyBase.Columns.Add("MaritalStatus", GetType(String))
+            Me.columnNumOfAllowances = MyBase.Columns.Add("NumOfAllowances", GetType(Integer))
+            Me.columnEmploymentState = MyBase.Columns.Add("EmploymentState", GetType(String))
+            Me.columnEmploymentCounty = MyBase.Columns.Add("EmploymentCounty", GetType(String))
+            Me.columnMaritalStatusState = MyBase.Columns.Add("MaritalStatusState", GetType(String))
+            Me.columnResidentStatusState = MyBase.Columns.Add("ResidentStatusState", GetType(String))
+            Me.columnNumOfAllowancesState = MyBase.Columns.Add("NumOfAllowancesState", GetType(Integer))
+            Me.columnNumOfAllowancesState1 = MyBase.Columns.Add("NumOfAllowancesState1", GetType(Integer))
+            Me.columnCollectFedIncomeTax = MyBase.Columns.Add("CollectFedIncomeTax", GetType(Boolean))
+            Me.columnCollectFedUnempTax = MyBase.Columns.Add("CollectFedUnempTax", GetType(Boolean))
+            Me.columnCollectStateIncomeTax = MyBase.Columns.Add("CollectStateIncomeTax", GetType(Boolean))
+            Me.columnCollectStateUnempTax = MyBase.Columns.Add("CollectStateUnempTax", GetType(Boolean))
+            Me.columnCollectSocialSecurityTax = MyBase.Columns.Add("CollectSocialSecurityTax", GetType(Boolean))
+            Me.columnCollectMedicareTax = MyBase.Columns.Add("CollectMedicareTax", GetType(Boolean))
+            Me.columnStateTaxPctFedTax = MyBase.Columns.Add("StateTaxPctFedTax", GetType(Single))
+            Me.columnFedIncomeTaxAdditional = MyBase.Columns.Add("FedIncomeTaxAdditional", GetType(Decimal))
+            Me.columnStateIncomeTaxAdditional = MyBase.Columns.Add("StateIncomeTaxAdditional", GetType(Decimal))
+            Me.columnUD1Input = MyBase.Columns.Add("UD1Input", GetType(Single))
+            Me.columnUD2Input = MyBase.Columns.Add("UD2Input", GetType(Single))
+            Me.columnUD3Input = MyBase.Columns.Add("UD3Input", GetType(Single))
+            Me.columnUD4Input = MyBase.Columns.Add("UD4Input", GetType(Single))
+            Me.columnUD5Input = MyBase.Columns.Add("UD5Input", GetType(Single))
+            Me.columnTerminated = MyBase.Columns.Add("Terminated", GetType(Boolean))
+            Me.columnSalary = MyBase.Columns.Add("Salary", GetType(Boolean))
+        End Sub
+        
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New EmployeeRow(builder)
+        End Function
+        
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(EmployeeRow)
+        End Function
+        
         
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
