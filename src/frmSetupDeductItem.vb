@@ -78,10 +78,10 @@ Public Class frmSetupDeductItem
             dbh.GetTable(dt, strsql, mstrCnnTaxtable)
 
             With lstDesc
-                .SelectedIndex = 0
                 .DisplayMember = "Description"
                 .ValueMember = "Description"
                 .DataSource = dt
+                .SelectedIndex = 0
             End With
 
             ' The table is emptied before refilling, so the freshly read rows are the only ones at
