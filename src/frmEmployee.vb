@@ -151,12 +151,10 @@ Partial Public Class frmEmployee
             End If
             bmb = Me.BindingContext.Item(mdtReadDB)
             ClearBinding()
-            ' Bindings are added while suspended so no control pushes values into the row
-            ' mid-setup. Position stays where the BindingManagerBase starts it, the first row.
-            bmb.SuspendBinding()
+            ' Each binding shows the row as it is added (under Mono a suspended manager does not
+            ' show it on resume). Position stays where the BindingManagerBase starts it, the first row.
             BindControlsToDB()
             Me.TabControl1.SelectedTab = Me.TabControl1.TabPages.Item(0)
-            bmb.ResumeBinding()
             ' Position is zero-based, so with 12 employees the first record reads "1 of 12".
             Me.lblRecord.Text = String.Format("{0} of {1}", bmb.Position + 1, bmb.Count)
 
@@ -415,10 +413,11 @@ Partial Public Class frmEmployee
 
         ' These SelectedValue bindings need each combo's DataSource to carry a matching
         ' ValueMember. cboEmploymentState and cboMaritalStatus are filled just above; the others
-        ' are filled by DisplayStateOptions when the employment state changes.
+        ' are filled by DisplayStateOptions when the employment state changes. A picked state
+        ' reaches the row at once, so the state-field resets in its handler do not undo the pick.
         cboMaritalStatus.DataBindings.Add("SelectedValue", mdtReadDB, "MaritalStatus")
         cboMaritalStatusState.DataBindings.Add("SelectedValue", mdtReadDB, "MaritalStatusState")
-        cboEmploymentState.DataBindings.Add("SelectedValue", mdtReadDB, "EmploymentState")
+        cboEmploymentState.DataBindings.Add("SelectedValue", mdtReadDB, "EmploymentState", False, DataSourceUpdateMode.OnPropertyChanged)
         cboResidentStatusState.DataBindings.Add("SelectedValue", mdtReadDB, "ResidentStatusState")
         cboEmploymentCounty.DataBindings.Add("SelectedValue", mdtReadDB, "EmploymentCounty")
         chkEmpTerminated.DataBindings.Add("Checked", mdtReadDB, "Terminated")
@@ -433,7 +432,7 @@ Partial Public Class frmEmployee
         ' is never filled.
         For i As Integer = 0 To 3
             AddHandler formatBindings(i).Format, AddressOf DataFormat
-            AddHandler formatBindings(i).Format, AddressOf DataParse
+            AddHandler formatBindings(i).Parse, AddressOf DataParse
         Next
     End Sub
     ''' <summary>
@@ -456,6 +455,7 @@ Partial Public Class frmEmployee
         End If
     End Sub
     Private Sub DataParse(ByVal sender As Object, ByVal e As ConvertEventArgs)
+        If e.Value = "" Then e.Value = DBNull.Value
     End Sub
     ''' <summary>
     ''' With unsaved changes, closing is cancelled and routed through btnHome_Click. In edit mode
@@ -586,10 +586,11 @@ Partial Public Class frmEmployee
         Me.btnCancel.Enabled = False
     End Sub
     ''' <summary>
-    ''' Ignored while loading or rebinding, so filling the picker does not trigger a save or a move.
+    ''' Ignored while loading or rebinding, or when it only follows the bound row, so filling or
+    ''' syncing the picker does not trigger a save or a move.
     ''' </summary>
     Private Sub cboEmployeeSelect_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboEmployeeSelect.SelectedIndexChanged
-        If mblnLoading Or mblnBinding Then Exit Sub
+        If mblnLoading Or mblnBinding Or cboEmployeeSelect.SelectedIndex = bmb.Position Then Exit Sub
         If ValidateAndSaveData() Then
             bmb.Position = cboEmployeeSelect.SelectedIndex
         End If
