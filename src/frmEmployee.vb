@@ -413,11 +413,12 @@ Partial Public Class frmEmployee
 
         ' These SelectedValue bindings need each combo's DataSource to carry a matching
         ' ValueMember. cboEmploymentState and cboMaritalStatus are filled just above; the others
-        ' are filled by DisplayStateOptions when the employment state changes. A picked state
-        ' reaches the row at once, so the state-field resets in its handler do not undo the pick.
+        ' are filled by DisplayStateOptions when the employment state changes, so the state is
+        ' bound first. A picked state reaches the row at once, so the state-field resets in its
+        ' handler do not undo the pick.
+        cboEmploymentState.DataBindings.Add("SelectedValue", mdtReadDB, "EmploymentState", False, DataSourceUpdateMode.OnPropertyChanged)
         cboMaritalStatus.DataBindings.Add("SelectedValue", mdtReadDB, "MaritalStatus")
         cboMaritalStatusState.DataBindings.Add("SelectedValue", mdtReadDB, "MaritalStatusState")
-        cboEmploymentState.DataBindings.Add("SelectedValue", mdtReadDB, "EmploymentState", False, DataSourceUpdateMode.OnPropertyChanged)
         cboResidentStatusState.DataBindings.Add("SelectedValue", mdtReadDB, "ResidentStatusState")
         cboEmploymentCounty.DataBindings.Add("SelectedValue", mdtReadDB, "EmploymentCounty")
         chkEmpTerminated.DataBindings.Add("Checked", mdtReadDB, "Terminated")
