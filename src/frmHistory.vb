@@ -60,10 +60,12 @@ Partial Public Class frmHistory
                 ' a control throws.
                 ClearBinding()
                 ' Binding is suspended while the bindings are built, so controls are not pushed
-                ' half-bound values. ResumeBinding then shows the current row.
+                ' half-bound values. Refresh then shows the current row, which Mono's ResumeBinding
+                ' alone does not.
                 bmb.SuspendBinding()
                 BindControlsToDB()
                 bmb.ResumeBinding()
+                CType(bmb, CurrencyManager).Refresh()
                 ' With no rows, Position is -1, so this reads "0 of 0".
                 lblRecord.Text = (String.Format("{0} of {1}", bmb.Position + 1, bmb.Count))
                 ' The record counter and button states below also depend on bmb.Count from this
@@ -437,6 +439,9 @@ Partial Public Class frmHistory
     End Sub
 
     Private Sub frmHistory_closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        ' Nothing here is saved, so a box whose shown text can't be written back (Mono tries on
+        ' closing) must not keep the form open.
+        e.Cancel = False
     End Sub
 
     Private Sub BntHome_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BntHome.Click

@@ -204,7 +204,7 @@ Partial Public Class frmManualData
     ''' While there are unsaved changes, this close is cancelled and routed through
     ''' BtnEmployee_Click, which calls Close again once the user has chosen.
     ''' </summary>
-    Private Sub frmManualData_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub frmManualData_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
 
         If mblnSaveData = True Then
             e.Cancel = True
@@ -213,7 +213,7 @@ Partial Public Class frmManualData
 
     End Sub
 
-    Private Sub frmManualData_Close(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmManualData_Close(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
         ' Add mode stages rows in TempArchiveEditAdd. They are emptied here whether or not they
         ' were copied to the payroll archive.
         If mblnAdd = True Then
@@ -227,7 +227,7 @@ Partial Public Class frmManualData
     ''' Exit path for both the button and the window close. It does nothing while mblnInputError is
     ''' set, which leaves the form open on the bad field.
     ''' </summary>
-    Private Sub BtnEmployee_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnEmployee_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnEmployee.Click
         Dim stryn As Integer
 
 
@@ -273,7 +273,7 @@ Partial Public Class frmManualData
             End If
         End If
     End Sub
-    Private Sub btnFirst_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnFirst_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFirst.Click
         ' Each move saves first. If validation fails, the position does not change.
         If ValidateAndSaveData() = True Then
             bmb.Position = 0
@@ -282,27 +282,29 @@ Partial Public Class frmManualData
             LoadUDData()
         End If
     End Sub
-    Private Sub btnPrevious_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPrevious_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrevious.Click
         If ValidateAndSaveData() = True Then
             bmb.Position = bmb.Position - 1
             LoadUDData()
         End If
     End Sub
-    Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
         If ValidateAndSaveData() = True Then
             bmb.Position = bmb.Position + 1
             LoadUDData()
         End If
     End Sub
-    Private Sub btnLast_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnLast_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLast.Click
         If ValidateAndSaveData() = True Then
             bmb.Position = bmb.Count - 1
             LoadUDData()
         End If
     End Sub
-    Private Sub bmb_PositionChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub bmb_PositionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles bmb.PositionChanged
         ' Position is zero-based, so Position 2 of 10 rows shows as "3 of 10".
         lblRecord.Text = String.Format("{0} of {1}", bmb.Position + 1, bmb.Count)
+        ' A reload empties the table first, which leaves no current record to show.
+        If bmb.Position < 0 Then Exit Sub
         ' A value that is not a date, such as DBNull, leaves the picker showing the previous
         ' record's date.
         If IsDate(mdtReadDB.Rows(bmb.Position).Item("DateStartPeriod")) Then
@@ -322,7 +324,7 @@ Partial Public Class frmManualData
     ''' mblnInputError. Numeric text is normalised, written to the current row, and gross pay is
     ''' recalculated. The other pay and user-defined wage handlers below follow the same steps.
     ''' </summary>
-    Private Sub txtPayRegular_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPayRegular_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPayRegular.Leave
         ' The flag is reset on every Leave, so it reflects only the field most recently left.
         ' BtnEmployee_Click reads it.
         mblnInputError = False
@@ -347,7 +349,7 @@ Partial Public Class frmManualData
         End If
         Me.txtPayRegular.Modified = False
     End Sub
-    Private Sub txtPaySalary_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPaySalary_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPaySalary.Leave
         mblnInputError = False
         If Me.txtPaySalary.Modified Then
             ErrorProvider1.SetError(Me.txtPaySalary, "") 'clear error
@@ -364,7 +366,7 @@ Partial Public Class frmManualData
         End If
         Me.txtPaySalary.Modified = False
     End Sub
-    Private Sub txtPayOT_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPayOT_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPayOT.Leave
         mblnInputError = False
         If Me.txtPayOT.Modified Then
             ErrorProvider1.SetError(Me.txtPayOT, "") 'clear error
@@ -381,7 +383,7 @@ Partial Public Class frmManualData
         End If
         Me.txtPayOT.Modified = False
     End Sub
-    Private Sub txtPaySick_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPaySick_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPaySick.Leave
         mblnInputError = False
         If Me.txtPaySick.Modified Then
             ErrorProvider1.SetError(Me.txtPaySick, "") 'clear error
@@ -398,7 +400,7 @@ Partial Public Class frmManualData
         End If
         Me.txtPaySick.Modified = False
     End Sub
-    Private Sub txtPayVacation_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPayVacation_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPayVacation.Leave
         mblnInputError = False
         If Me.txtPayVacation.Modified Then
             ErrorProvider1.SetError(Me.txtPayVacation, "") 'clear error
@@ -415,7 +417,7 @@ Partial Public Class frmManualData
         End If
         Me.txtPayVacation.Modified = False
     End Sub
-    Private Sub txtUDPay1Val_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtUDPay1Val_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtUDPay1Val.Leave
         mblnInputError = False
         If Me.txtUDPay1Val.Modified Then
             ErrorProvider1.SetError(Me.txtUDPay1Val, "") 'clear error
@@ -432,7 +434,7 @@ Partial Public Class frmManualData
         End If
         Me.txtUDPay1Val.Modified = False
     End Sub
-    Private Sub txtUDPay2Val_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtUDPay2Val_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtUDPay2Val.Leave
         mblnInputError = False
         If Me.txtUDPay2Val.Modified Then
             ErrorProvider1.SetError(Me.txtUDPay2Val, "") 'clear error
@@ -449,7 +451,7 @@ Partial Public Class frmManualData
         End If
         Me.txtUDPay2Val.Modified = False
     End Sub
-    Private Sub txtUDPay3Val_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtUDPay3Val_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtUDPay3Val.Leave
         mblnInputError = False
         If Me.txtUDPay3Val.Modified Then
             ErrorProvider1.SetError(Me.txtUDPay3Val, "") 'clear error
@@ -466,7 +468,7 @@ Partial Public Class frmManualData
         End If
         Me.txtUDPay3Val.Modified = False
     End Sub
-    Private Sub txtUDPay4Val_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtUDPay4Val_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtUDPay4Val.Leave
         mblnInputError = False
         If Me.txtUDPay4Val.Modified Then
             ErrorProvider1.SetError(Me.txtUDPay4Val, "") 'clear error
@@ -483,7 +485,7 @@ Partial Public Class frmManualData
         End If
         Me.txtUDPay4Val.Modified = False
     End Sub
-    Private Sub txtUDPay5Val_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtUDPay5Val_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtUDPay5Val.Leave
         mblnInputError = False
         If Me.txtUDPay5Val.Modified Then
             ErrorProvider1.SetError(Me.txtUDPay5Val, "") 'clear error
@@ -500,7 +502,7 @@ Partial Public Class frmManualData
         End If
         Me.txtUDPay5Val.Modified = False
     End Sub
-    Private Sub txtIncomeTax_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtIncomeTax_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtIncomeTax.Leave
         mblnInputError = False
         If Me.txtIncomeTax.Modified Then
             ErrorProvider1.SetError(Me.txtIncomeTax, "") 'clear error
@@ -519,7 +521,7 @@ Partial Public Class frmManualData
         End If
         Me.txtIncomeTax.Modified = False
     End Sub
-    Private Sub txtSStax_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtSStax_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSStax.Leave
         mblnInputError = False
         ' Unlike the other handlers, this one validates even when the box is unmodified, so an
         ' empty or non-numeric SS tax box cannot be left.

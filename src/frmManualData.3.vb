@@ -12,7 +12,7 @@ Partial Public Class frmManualData
 	''' trip normalizes the text (for example "12.50" becomes "12.5"). The value is then written to
 	''' the current row, and net pay is recalculated.
 	''' </summary>
-	Private Sub txtMedicareTax_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub txtMedicareTax_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMedicareTax.Leave
 		mblnInputError = False
 		If txtMedicareTax.Modified = True Then
 			ErrorProvider1.SetError(txtMedicareTax, "")
@@ -32,7 +32,7 @@ Partial Public Class frmManualData
 
 
     End Sub
-    Private Sub txtStateIncomeTax_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtStateIncomeTax_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtStateIncomeTax.Leave
         mblnInputError = False
         If txtStateIncomeTax.Modified = True Then
             ErrorProvider1.SetError(txtStateIncomeTax, "")
@@ -52,7 +52,7 @@ Partial Public Class frmManualData
 
     End Sub
 
-    Private Sub txtUD1val_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtUD1val_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtUD1val.Leave
         mblnInputError = False
         If txtUD1Val.Modified = True Then
             ErrorProvider1.SetError(txtUD1Val, "")
@@ -71,7 +71,7 @@ Partial Public Class frmManualData
         txtUD1Val.Modified = False
 
     End Sub
-    Private Sub txtUD2Val_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtUD2Val_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtUD2Val.Leave
         mblnInputError = False
         If txtUD2Val.Modified = True Then
             ErrorProvider1.SetError(txtUD2Val, "")
@@ -90,7 +90,7 @@ Partial Public Class frmManualData
         txtUD2Val.Modified = False
 
     End Sub
-    Private Sub txtUD3Val_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtUD3Val_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtUD3Val.Leave
         mblnInputError = False
         If txtUD3Val.Modified = True Then
             ErrorProvider1.SetError(txtUD3Val, "")
@@ -109,7 +109,7 @@ Partial Public Class frmManualData
         txtUD3Val.Modified = False
 
     End Sub
-    Private Sub txtUD4Val_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtUD4Val_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtUD4Val.Leave
 
         mblnInputError = False
         If txtUD4Val.Modified = True Then
@@ -129,7 +129,7 @@ Partial Public Class frmManualData
         txtUD4Val.Modified = False
 
     End Sub
-    Private Sub txtUD5Val_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtUD5Val_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtUD5Val.Leave
 
         mblnInputError = False
         If txtUD5Val.Modified = True Then
@@ -153,7 +153,7 @@ Partial Public Class frmManualData
     ''' Unlike the deduction fields, this handler runs without checking Modified. It only normalizes
     ''' the text and writes nothing to the row or the totals.
     ''' </summary>
-    Private Sub txtSalaryAnnual_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtSalaryAnnual_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSalaryAnnual.Leave
         mblnInputError = False
         ErrorProvider1.SetError(txtSalaryAnnual, "")
         If Not IsNumeric(txtSalaryAnnual.Text) Then
@@ -166,7 +166,7 @@ Partial Public Class frmManualData
         End If
     End Sub
 
-    Private Sub txtPayHourly_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPayHourly_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPayHourly.Leave
         mblnInputError = False
         ErrorProvider1.SetError(txtPayHourly, "")
         If Not IsNumeric(txtPayHourly.Text) Then
@@ -179,7 +179,7 @@ Partial Public Class frmManualData
         End If
     End Sub
 
-    Private Sub txtOTMultiplier_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtOTMultiplier_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtOTMultiplier.Leave
         mblnInputError = False
         ErrorProvider1.SetError(txtOTMultiplier, "")
         If Not IsNumeric(txtOTMultiplier.Text) Then
@@ -193,7 +193,7 @@ Partial Public Class frmManualData
 
     End Sub
 
-    Private Sub txtFedUnEmpTax_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtFedUnEmpTax_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFedUnEmpTax.Leave
 
         mblnInputError = False
         ErrorProvider1.SetError(txtFedUnEmpTax, "")
@@ -207,7 +207,7 @@ Partial Public Class frmManualData
         End If
 
     End Sub
-    Private Sub txtStateUnEmpTax_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtStateUnEmpTax_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtStateUnEmpTax.Leave
 
         mblnInputError = False
         ErrorProvider1.SetError(txtStateUnEmpTax, "")
@@ -221,7 +221,7 @@ Partial Public Class frmManualData
         End If
 
     End Sub
-    Private Sub txtGrossTaxableIncome_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtGrossTaxableIncome_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtGrossTaxableIncome.Leave
 
         mblnInputError = False
         ErrorProvider1.SetError(txtGrossTaxableIncome, "")
@@ -235,7 +235,7 @@ Partial Public Class frmManualData
         End If
 
     End Sub
-    Private Sub txtGrossFICATaxableIncome_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtGrossFICATaxableIncome_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtGrossFICATaxableIncome.Leave
 
         mblnInputError = False
         ErrorProvider1.SetError(txtGrossFICATaxableIncome, "")
@@ -249,7 +249,7 @@ Partial Public Class frmManualData
         End If
 
     End Sub
-    Private Sub txtGrossSSTaxableIncome_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtGrossSSTaxableIncome_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtGrossSSTaxableIncome.Leave
 
         mblnInputError = False
         ErrorProvider1.SetError(txtGrossSSTaxableIncome, "")
@@ -268,18 +268,18 @@ Partial Public Class frmManualData
     ''' Editing the value also ticks the picker. The row gets a short date string in the current
     ''' culture's format.
     ''' </summary>
-    Private Sub dtpStartPeriod_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dtpStartPeriod_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpStartPeriod.ValueChanged
         dtpStartPeriod.Checked = True
         Me.mdtReadDB.Rows(Me.bmb.Position).Item("DateStartPeriod") = Me.dtpStartPeriod.Value.ToShortDateString
     End Sub
-    Private Sub dtpEndPeriod_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dtpEndPeriod_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpEndPeriod.ValueChanged
         dtpEndPeriod.Checked = True
         Me.mdtReadDB.Rows(Me.bmb.Position).Item("DateEndPeriod") = Me.dtpEndPeriod.Value.ToShortDateString
     End Sub
     ''' <summary>
     ''' Opens a second, modal copy of this form in add mode for the same SSN.
     ''' </summary>
-    Private Sub btnAdd_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnAdd_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         blnActivated = True
         Dim frmEmployeeDataAdd As New frmManualData
         frmEmployeeDataAdd.blnAdd = True
@@ -289,7 +289,7 @@ Partial Public Class frmManualData
     ''' <summary>
     ''' Does nothing when the binding has no rows. No and Cancel both leave the record alone.
     ''' </summary>
-    Private Sub btnDelete_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnDelete_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDelete.Click
         Dim intanswer As Integer
         If Me.bmb.Count > 0 Then
             intanswer = MsgBox("Are you sure you want to delete this record?", MsgBoxStyle.YesNoCancel)
@@ -310,7 +310,7 @@ Partial Public Class frmManualData
             End If
         End If
     End Sub
-    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         CancelRowUpdate()
     End Sub
     ''' <summary>
@@ -363,12 +363,12 @@ Partial Public Class frmManualData
     End Sub
 
     ''' <summary>
-    ''' A change is ignored when its text equals the row's original value, so 12.5 over "12.5"
-    ''' counts as no change. EndEdit commits the edit at once. While blnLoading is set, Cancel stays
-    ''' disabled and no save is flagged.
+    ''' A change is ignored when its text or its value equals the row's original value, so 12.5 over
+    ''' "12.5" or 0.00 over 0 counts as no change. EndEdit commits the edit at once. While blnLoading
+    ''' is set, Cancel stays disabled and no save is flagged.
     ''' </summary>
     Protected Sub Columnchanged(ByVal sender As Object, ByVal e As System.Data.DataColumnChangeEventArgs)
-        If (e.ProposedValue.ToString() = e.Row(e.Column, DataRowVersion.Original).ToString()) Then Exit Sub
+        If (e.ProposedValue.ToString() = e.Row(e.Column, DataRowVersion.Original).ToString()) OrElse Object.Equals(e.ProposedValue, e.Row(e.Column, DataRowVersion.Original)) Then Exit Sub
         e.Row.EndEdit()
         If Not blnLoading Then
             btnCancel.Enabled = True

@@ -54,7 +54,7 @@ Partial Public Class frmManualData
 	''' Setting Handled stops further processing of the key, so the control never receives the
 	''' carriage return. Every KeyPress handler below works the same way.
 	''' </summary>
-	Private Sub dtpStartPeriod_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub dtpStartPeriod_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles dtpStartPeriod.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
 		If KeyAscii = 13 Then
 			ProcessTabKey(True)
@@ -62,7 +62,7 @@ Partial Public Class frmManualData
 		End If
 	End Sub
 
-	Private Sub dtpEndPeriod_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub dtpEndPeriod_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles dtpEndPeriod.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
 		If KeyAscii = 13 Then
 			ProcessTabKey(True)
@@ -70,7 +70,7 @@ Partial Public Class frmManualData
 		End If
 	End Sub
 
-	Private Sub txtHrsOT_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub txtHrsOT_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtHrsOT.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
 		If KeyAscii = 13 Then
 			ProcessTabKey(True)
@@ -78,7 +78,7 @@ Partial Public Class frmManualData
 		End If
 	End Sub
 
-	Private Sub txtHrsRegular_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub txtHrsRegular_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtHrsRegular.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
 		If KeyAscii = 13 Then
 			ProcessTabKey(True)
@@ -86,7 +86,7 @@ Partial Public Class frmManualData
 		End If
 	End Sub
 
-	Private Sub txtHrsVacation_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub txtHrsVacation_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtHrsVacation.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
 		If KeyAscii = 13 Then
 			ProcessTabKey(True)
@@ -94,7 +94,7 @@ Partial Public Class frmManualData
 		End If
 	End Sub
 
-	Private Sub txtHrsSick_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub txtHrsSick_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtHrsSick.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
 		If KeyAscii = 13 Then
 			ProcessTabKey(True)
@@ -102,7 +102,7 @@ Partial Public Class frmManualData
 		End If
 	End Sub
 
-	Private Sub txtSalaryAnnual_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub txtSalaryAnnual_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSalaryAnnual.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
 		If KeyAscii = 13 Then
 			ProcessTabKey(True)
@@ -110,7 +110,7 @@ Partial Public Class frmManualData
 		End If
 	End Sub
 
-	Private Sub txtOTMultiplier_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub txtOTMultiplier_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtOTMultiplier.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
 		If KeyAscii = 13 Then
 			ProcessTabKey(True)
@@ -118,7 +118,7 @@ Partial Public Class frmManualData
 		End If
 	End Sub
 
-	Private Sub txtPayHourly_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub txtPayHourly_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPayHourly.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
 		If KeyAscii = 13 Then
 			ProcessTabKey(True)
@@ -126,7 +126,7 @@ Partial Public Class frmManualData
 		End If
 	End Sub
 
-	Private Sub txtPaySalary_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub txtPaySalary_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPaySalary.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
 		If KeyAscii = 13 Then
 			ProcessTabKey(True)
@@ -134,7 +134,7 @@ Partial Public Class frmManualData
 		End If
 	End Sub
 
-	Private Sub txtPayRegular_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub txtPayRegular_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPayRegular.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
 		If KeyAscii = 13 Then
 			ProcessTabKey(True)
@@ -142,7 +142,7 @@ Partial Public Class frmManualData
 		End If
 	End Sub
 
-	Private Sub txtPayOT_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub txtPayOT_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPayOT.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
 		If KeyAscii = 13 Then
 			ProcessTabKey(True)
@@ -150,7 +150,7 @@ Partial Public Class frmManualData
 		End If
 	End Sub
 
-	Private Sub txtPaySick_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub txtPaySick_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPaySick.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
 		If KeyAscii = 13 Then
 			ProcessTabKey(True)
@@ -158,7 +158,7 @@ Partial Public Class frmManualData
 		End If
 	End Sub
 
-	Private Sub txtPayVacation_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub txtPayVacation_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPayVacation.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
 		If KeyAscii = 13 Then
 			ProcessTabKey(True)
@@ -166,7 +166,7 @@ Partial Public Class frmManualData
 		End If
 	End Sub
 
-	Private Sub txtUDPay1Val_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub txtUDPay1Val_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtUDPay1Val.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
 		If KeyAscii = 13 Then
 			ProcessTabKey(True)
@@ -174,7 +174,7 @@ Partial Public Class frmManualData
 		End If
 	End Sub
 
-	Private Sub txtUDPay2Val_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub txtUDPay2Val_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtUDPay2Val.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
 		If KeyAscii = 13 Then
 			ProcessTabKey(True)
@@ -182,7 +182,7 @@ Partial Public Class frmManualData
 		End If
 	End Sub
 
-	Private Sub txtUDPay3Val_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub txtUDPay3Val_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtUDPay3Val.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
 		If KeyAscii = 13 Then
 			ProcessTabKey(True)
@@ -190,7 +190,7 @@ Partial Public Class frmManualData
 		End If
 	End Sub
 
-	Private Sub txtUDPay4Val_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub txtUDPay4Val_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtUDPay4Val.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
 		If KeyAscii = 13 Then
 			ProcessTabKey(True)
@@ -198,7 +198,7 @@ Partial Public Class frmManualData
 		End If
 	End Sub
 
-	Private Sub txtUDPay5Val_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub txtUDPay5Val_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtUDPay5Val.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
 		If KeyAscii = 13 Then
 			ProcessTabKey(True)
@@ -206,7 +206,7 @@ Partial Public Class frmManualData
 		End If
 	End Sub
 
-	Private Sub txtGrossTaxableIncome_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub txtGrossTaxableIncome_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtGrossTaxableIncome.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
 		If KeyAscii = 13 Then
 			ProcessTabKey(True)
@@ -214,7 +214,7 @@ Partial Public Class frmManualData
 		End If
 	End Sub
 
-	Private Sub txtGrossFICATaxableIncome_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub txtGrossFICATaxableIncome_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtGrossFICATaxableIncome.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
 		If KeyAscii = 13 Then
 			ProcessTabKey(True)
@@ -222,7 +222,7 @@ Partial Public Class frmManualData
 		End If
 	End Sub
 
-	Private Sub txtGrossSSTaxableIncome_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub txtGrossSSTaxableIncome_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtGrossSSTaxableIncome.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
 		If KeyAscii = 13 Then
 			ProcessTabKey(True)
@@ -230,7 +230,7 @@ Partial Public Class frmManualData
 		End If
 	End Sub
 
-	Private Sub txtIncomeTax_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub txtIncomeTax_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtIncomeTax.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
 		If KeyAscii = 13 Then
 			ProcessTabKey(True)
@@ -238,7 +238,7 @@ Partial Public Class frmManualData
 		End If
 	End Sub
 
-	Private Sub txtSStax_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub txtSStax_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSStax.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
 		If KeyAscii = 13 Then
 			ProcessTabKey(True)
@@ -246,7 +246,7 @@ Partial Public Class frmManualData
 		End If
 	End Sub
 
-	Private Sub txtMedicareTax_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub txtMedicareTax_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtMedicareTax.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
 		If KeyAscii = 13 Then
 			ProcessTabKey(True)
@@ -254,7 +254,7 @@ Partial Public Class frmManualData
 		End If
 	End Sub
 
-	Private Sub txtStateIncomeTax_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub txtStateIncomeTax_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtStateIncomeTax.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
 		If KeyAscii = 13 Then
 			ProcessTabKey(True)
@@ -262,7 +262,7 @@ Partial Public Class frmManualData
 		End If
 	End Sub
 
-	Private Sub txtUD1Val_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub txtUD1Val_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtUD1Val.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
 		If KeyAscii = 13 Then
 			ProcessTabKey(True)
@@ -270,7 +270,7 @@ Partial Public Class frmManualData
 		End If
 	End Sub
 
-	Private Sub txtUD2Val_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub txtUD2Val_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtUD2Val.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
 		If KeyAscii = 13 Then
 			ProcessTabKey(True)
@@ -278,7 +278,7 @@ Partial Public Class frmManualData
 		End If
 	End Sub
 
-	Private Sub txtUD3Val_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub txtUD3Val_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtUD3Val.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
 		If KeyAscii = 13 Then
 			ProcessTabKey(True)
@@ -286,7 +286,7 @@ Partial Public Class frmManualData
 		End If
 	End Sub
 
-	Private Sub txtUD4Val_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub txtUD4Val_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtUD4Val.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
 		If KeyAscii = 13 Then
 			ProcessTabKey(True)
@@ -294,7 +294,7 @@ Partial Public Class frmManualData
 		End If
 	End Sub
 
-	Private Sub txtUD5Val_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub txtUD5Val_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtUD5Val.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
 		If KeyAscii = 13 Then
 			ProcessTabKey(True)
@@ -302,7 +302,7 @@ Partial Public Class frmManualData
 		End If
 	End Sub
 
-	Private Sub txtFedUnEmpTax_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub txtFedUnEmpTax_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtFedUnEmpTax.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
 		If KeyAscii = 13 Then
 			ProcessTabKey(True)
@@ -310,7 +310,7 @@ Partial Public Class frmManualData
 		End If
 	End Sub
 
-	Private Sub txtStateUnEmpTax_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub txtStateUnEmpTax_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtStateUnEmpTax.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
 		If KeyAscii = 13 Then
 			ProcessTabKey(True)

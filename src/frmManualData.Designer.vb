@@ -1319,4 +1319,15 @@ Partial Public Class frmManualData
 
     End Sub
 
+    Friend WithEvents BtnEmployee As System.Windows.Forms.Button
+    Friend WithEvents ErrorProvider1 As System.Windows.Forms.ErrorProvider
+    Friend WithEvents grpRates, GroupBox1, GroupBox2, GroupBox3, GroupBox4, grpControls As System.Windows.Forms.GroupBox
+    Friend WithEvents Label1, Label2, Label3, Label4, Label5, Label6, Label7, Label8, Label9, Label10, Label11, Label12, Label13, Label14, Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16, Label17, Label18, Label19, Label20, Label21, Label22, Label23, Label24, Label25, Label26, Label27, Label28, Label29, Label30 As System.Windows.Forms.Label
+    Friend WithEvents lblSSN, lblMInit, lblFname, lblLname, lblLine1, lblLine2, lblDateSubmitted, lblImportant As System.Windows.Forms.Label
+    Friend WithEvents lblIncomeTax, lblStateIncomeTax, lblMedicareTax, lblSStax, lblHrsRegular, lblHrsOT, lblHrsVacation, lblHrsSick As System.Windows.Forms.Label
+    Friend WithEvents lblPaySalary, lblPayRegular, lblPayOvertime, lblPayVacation, lblPaySick As System.Windows.Forms.Label
+    Friend WithEvents lblUD1, lblUD2, lblUD3, lblUD4, lblUD5, lblUD1Symbol, lblUD2Symbol, lblUD3Symbol, lblUD4Symbol, lblUD5Symbol As System.Windows.Forms.Label
+    Friend WithEvents lblUDWage1, lblUDWage2, lblUDWage3, lblUDWage4, lblUDWage5, lblUDPay1Symbol, lblUDPay2Symbol, lblUDPay3Symbol, lblUDPay4Symbol, lblUDPay5Symbol As System.Windows.Forms.Label
+
 End Class

@@ -4,8 +4,8 @@ Partial Public Class frmManualData
     Dim mblnAdd As Boolean
     Dim mstrQuery As String
     Dim mstrCnnPayroll As String
-    Dim mdtReadDB As DataTable
-    Dim dbh As DBHelper
+    Dim mdtReadDB As New DataTable
+    Dim dbh As New DBHelper
     Dim mstrSSN As String
     Dim mstrDate As String
 
@@ -13,6 +13,32 @@ Partial Public Class frmManualData
     Dim blnLoading As Boolean
     Dim blnActivated As Boolean
     Dim mblnSaveData As Boolean
+    Dim mblnInputError As Boolean
+
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+        mstrCnnPayroll = dbh.strCnnPayroll
+        AddHandler mdtReadDB.ColumnChanged, AddressOf Columnchanged
+    End Sub
+
+    Public WriteOnly Property strSSN() As String
+        Set(ByVal Value As String)
+            mstrSSN = Value
+        End Set
+    End Property
+
+    Public WriteOnly Property blnAdd() As Boolean
+        Set(ByVal Value As Boolean)
+            mblnAdd = Value
+        End Set
+    End Property
+
+    Public WriteOnly Property strDate() As String
+        Set(ByVal Value As String)
+            mstrDate = Value
+        End Set
+    End Property
 
     Friend WithEvents dtpEndPeriod As System.Windows.Forms.DateTimePicker
     Friend WithEvents lblTitle As System.Windows.Forms.Label
@@ -70,7 +96,7 @@ Partial Public Class frmManualData
     Friend WithEvents txtEndPeriod As System.Windows.Forms.TextBox
 
 #Region "Form Error and Handling"
-    Private Sub frmManualData_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmManualData_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' blnLoading is True for the whole first bind and is reset once focus is on the start date
         ' picker.
@@ -86,7 +112,7 @@ Partial Public Class frmManualData
     ''' Reloads only when blnActivated was set to True. It is reset right after, so one request
     ''' causes one reload and later activations do not rebind.
     ''' </summary>
-    Private Sub frmManualData_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmManualData_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         If blnActivated Then
             initilizeBinding()
         End If
@@ -136,8 +162,7 @@ Partial Public Class frmManualData
 
             End If
 
-            ' Clearing first stops a reload from appending rows to those already loaded. mdtReadDB
-            ' must already exist; if it doesn't, the Catch below closes the form.
+            ' Clearing first stops a reload from appending rows to those already loaded.
             mdtReadDB.Clear()
             dbh.GetTable(mdtReadDB, mstrQuery, mstrCnnPayroll)
 
@@ -159,6 +184,9 @@ Partial Public Class frmManualData
                 bmb.SuspendBinding()
                 BindControlsToDB()
                 bmb.ResumeBinding()
+                ' Set again so that bmb_PositionChanged runs after the bindings have shown the new
+                ' record: Mono updates the bound boxes in PositionChanged handlers, in order.
+                bmb = Me.BindingContext.Item(mdtReadDB)
 
                 ' Position is zero-based. The first of three rows shows "1 of 3".
                 Me.lblRecord.Text = String.Format("{0} of {1}", bmb.Position + 1, bmb.Count)
@@ -305,7 +333,8 @@ Partial Public Class frmManualData
         bndFormat(0) = Me.txtStartPeriod.DataBindings.Add("text", mdtReadDB, "DateStartPeriod")
         bndFormat(1) = Me.txtEndPeriod.DataBindings.Add("text", mdtReadDB, "DateEndPeriod")
 
-        Me.txtDateSubmitted.DataBindings.Add("text", mdtReadDB, "DateSubmitted")
+        ' Shown only: Mono writes every box back when the form validates, an empty date as 1/1/0001.
+        Me.txtDateSubmitted.DataBindings.Add("text", mdtReadDB, "DateSubmitted", False, DataSourceUpdateMode.Never)
         Me.txtPayperiodDesc.DataBindings.Add("text", mdtReadDB, "PayperiodDesc")
         Me.txtLname.DataBindings.Add("text", mdtReadDB, "Lname")
         Me.txtFName.DataBindings.Add("text", mdtReadDB, "Fname")
@@ -360,6 +389,7 @@ Partial Public Class frmManualData
         ' Format handler and show raw values.
         For i = 0 To 28
             AddHandler bndFormat(i).Format, AddressOf DataFormat
+            AddHandler bndFormat(i).Parse, AddressOf DataParse
         Next
 
     End Sub
