@@ -71,6 +71,14 @@ Partial Public Class frmPayroll
         MyBase.Dispose(disposing)
     End Sub
 
+    ''' <summary>
+    ''' Closing validates the active control only, as it does on Windows. Mono's Form validates
+    ''' every control, and the bindings of the boxes left untouched then mark the record as changed.
+    ''' </summary>
+    Public Overrides Function ValidateChildren() As Boolean
+        Return Validate()
+    End Function
+
     Private Sub frmPayroll_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Cursor = Cursors.WaitCursor
 

@@ -25,11 +25,11 @@ Partial Public Class frmPayroll
         'Recalculate and/or save payroll calculations
         If bmb.Count <= 0 Then Exit Sub
 
-        Dim mcnPayroll As New OleDb.OleDbConnection(strCnnPayroll)
-        Dim mcnTaxTable As New OleDb.OleDbConnection(strCnnTaxtable)
+        Dim mcnPayroll As New OleDb.OleDbConnection(dbh.strCnnPayroll)
+        Dim mcnTaxTable As New OleDb.OleDbConnection(dbh.strCnnTaxtable)
         Dim dt As New DataTable
         Dim strSQL As String = "SELECT TOP 1 *  FROM Company "
-        GetTable(dt, strSQL, strCnnPayroll)
+        dbh.GetTable(dt, strSQL, dbh.strCnnPayroll)
 
         mcnPayroll.Open()
         mcnTaxTable.Open()
@@ -90,11 +90,11 @@ Partial Public Class frmPayroll
                     '-----------------------------------------------------------------------------------
                     'User defined pays 1-5 ($ amounts)
                     '-----------------------------------------------------------------------------------
-                    dblPayUserDef1 = NumberCheck(.Item("UDPay1Val"))
-                    dblPayUserDef2 = NumberCheck(.Item("UDPay2Val"))
-                    dblPayUserDef3 = NumberCheck(.Item("UDPay3Val"))
-                    dblPayUserDef4 = NumberCheck(.Item("UDPay4Val"))
-                    dblPayUserDef5 = NumberCheck(.Item("UDPay5Val"))
+                    dblPayUserDef1 = dbh.NumberCheck(.Item("UDPay1Val"))
+                    dblPayUserDef2 = dbh.NumberCheck(.Item("UDPay2Val"))
+                    dblPayUserDef3 = dbh.NumberCheck(.Item("UDPay3Val"))
+                    dblPayUserDef4 = dbh.NumberCheck(.Item("UDPay4Val"))
+                    dblPayUserDef5 = dbh.NumberCheck(.Item("UDPay5Val"))
 
                     '--------------------------------------------------------------
                     'Calc Gross Income
@@ -127,11 +127,11 @@ Partial Public Class frmPayroll
                         .Item("UDTaxableBits") = GetTaxableBlnByteString()
                         .Item("UDFICATaxableBits") = GetFICATaxableBlnByteString()
                     Else
-                        dblDeductUserDef1 = NumberCheck(.Item("UD1Input"))
-                        dblDeductUserDef2 = NumberCheck(.Item("UD2Input"))
-                        dblDeductUserDef3 = NumberCheck(.Item("UD3Input"))
-                        dblDeductUserDef4 = NumberCheck(.Item("UD4Input"))
-                        dblDeductUserDef5 = NumberCheck(.Item("UD5Input"))
+                        dblDeductUserDef1 = dbh.NumberCheck(.Item("UD1Input"))
+                        dblDeductUserDef2 = dbh.NumberCheck(.Item("UD2Input"))
+                        dblDeductUserDef3 = dbh.NumberCheck(.Item("UD3Input"))
+                        dblDeductUserDef4 = dbh.NumberCheck(.Item("UD4Input"))
+                        dblDeductUserDef5 = dbh.NumberCheck(.Item("UD5Input"))
 
                         'Determine if the deduction is a percent--------
                         '
@@ -340,7 +340,7 @@ Partial Public Class frmPayroll
 
         strSQL = "SELECT * FROM  Company "
         dt = New DataTable
-        GetTable(dt, strSQL, mstrCnnPayroll)
+        dbh.GetTable(dt, strSQL, mstrCnnPayroll)
 
         With dt
             Dim dPeriod As Object
@@ -360,10 +360,10 @@ Partial Public Class frmPayroll
                         Case "Semimonthly"
                             ' Semimonthly periods run from the 1st to the 15th and from the 16th
                             ' to month end. The start is built as month/day/year text.
-                            If Day(CType(dtMMDDYY, Date)) > 15 Then
+                            If DateAndTime.Day(CType(dtMMDDYY, Date)) > 15 Then
                                 dtStart = Month(CType(dtMMDDYY, Date)).ToString & "/16/" & Year(CType(dtMMDDYY, Date)).ToString
                             End If
-                            If Day(CType(dtMMDDYY, Date)) <= 15 Then
+                            If DateAndTime.Day(CType(dtMMDDYY, Date)) <= 15 Then
                                 dtStart = Month(CType(dtMMDDYY, Date)).ToString & "/1/" & Year(CType(dtMMDDYY, Date)).ToString
                             End If
                         Case "Monthly"
@@ -402,7 +402,7 @@ Partial Public Class frmPayroll
         dt = New DataTable
 
         strSQL = "Select *  from Employee"
-        GetTable(dt, strSQL, mstrCnnPayroll)
+        dbh.GetTable(dt, strSQL, mstrCnnPayroll)
 
         With dt
             If .Rows.Count > 0 Then
@@ -422,7 +422,7 @@ Partial Public Class frmPayroll
 
         ' Single quotes are doubled so the SSN stays inside the SQL string literal.
         strSQL = "Select *  from TempWageData Where SSN='" & Replace(strSSN, "'", "''") & "'"
-        GetTable(dt, strSQL, mstrCnnPayroll)
+        dbh.GetTable(dt, strSQL, mstrCnnPayroll)
 
 
         ' Terminated employees are never copied. INSERT ... SELECT * requires TempWageData to have
@@ -582,7 +582,7 @@ Partial Public Class frmPayroll
         Dim dt As DataTable
         strSQL = "SELECT * FROM  Company "
         dt = New DataTable
-        GetTable(dt, strSQL, mstrCnnPayroll)
+        dbh.GetTable(dt, strSQL, mstrCnnPayroll)
         Dim dPeriodDesc As Object
         Dim i As Integer
         Dim intWeekDay As Integer

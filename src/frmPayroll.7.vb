@@ -9,7 +9,6 @@ Partial Public Class frmPayroll
     Inherits System.Windows.Forms.Form
 
 #Region "Members"
-    Public Property strDate As Object
 #End Region
 
 #Region "Helper Methods - Setup"

@@ -245,13 +245,13 @@ Partial Public Class frmPayroll
                         lblUD2Symbol.Text = "%"
                     End If
 
-                    If byteArray(3) Then
+                    If byteArray(2) Then
                         lblUD3Symbol.Text = "%"
                     End If
-                    If byteArray(4) Then
+                    If byteArray(3) Then
                         lblUD4Symbol.Text = "%"
                     End If
-                    If byteArray(5) Then
+                    If byteArray(4) Then
                         lblUD5Symbol.Text = "%"
                     End If
                 End If

@@ -2,13 +2,6 @@
 Public Class CompanyTests
     Inherits PayrollFileTest
 
-    ' Types into a box, then leaves it for the next one as Tab does.
-    Private Shared Sub Enter(ByVal box As Control, ByVal text As String, ByVal nextBox As Control)
-        box.Focus()
-        box.Text = text
-        nextBox.Focus()
-    End Sub
-
     Private Function Company() As DataRow
         Return Table("SELECT * FROM Company").Rows(0)
     End Function

@@ -36,6 +36,14 @@ Public MustInherit Class PayrollFileTest
         Next
     End Sub
 
+    ' Types into a box, then leaves it for the next one as Tab does.
+    Protected Shared Sub Enter(ByVal box As Control, ByVal text As String, ByVal nextBox As Control)
+        box.Focus()
+        box.Text = text
+        If TypeOf box Is TextBoxBase Then CType(box, TextBoxBase).Modified = True
+        nextBox.Focus()
+    End Sub
+
     Protected Sub Exec(ByVal sql As String)
         DBHelper.DBExecuteNonQuery(sql, dbh.strCnnPayroll)
     End Sub
