@@ -9,19 +9,27 @@ Public Class HistoryTests
 
     ' An archived record of Adams (or of Baker, 987-65-4321) for the period ending on the date.
     Private Sub Archive(ByVal period As String, ByVal ending As String, ByVal lname As String, ByVal gross As Integer, ByVal tax As Integer)
-        Exec("INSERT INTO PayrollArchive (SSN, LName, FName, PayPeriodDesc, DateStartPeriod, DateEndPeriod, DateSubmitted, PayRegular, GrossIncome, IncomeTax, NetIncome) VALUES ('" & _
+        Exec("INSERT INTO PayrollArchive (SSN, LName, FName, PayPeriodDesc, DateStartPeriod, DateEndPeriod, DateSubmitted, PayRegular, GrossIncome, IncomeTax, NetIncome, UDPctOfIncomeBits, UDTaxableBits, UDFICATaxableBits) VALUES ('" & _
              If(lname = "Adams", "123-45-6789", "987-65-4321") & "', '" & lname & "', 'Ann', '" & period & "', '2026-01-01 00:00:00', '" & ending & " 00:00:00', '" & ending & " 10:00:00', " & _
-             gross & ", " & gross & ", " & tax & ", " & (gross - tax) & ")")
+             gross & ", " & gross & ", " & tax & ", " & (gross - tax) & ", '00000', '00000', '00000')")
     End Sub
 
-    ' Types into a box and leaves it, as the user does.
-    Private Shared Sub Enter(ByVal box As TextBox, ByVal text As String)
-        box.Focus()
-        box.Text = text
-        box.Modified = True
-        box.FindForm().SelectNextControl(box, True, True, True, True)
-        Application.DoEvents()
-    End Sub
+    ' The record that the dialog of type T shows when the button opens it (as look reads it); the
+    ' dialog is then closed with its close button.
+    Private Shared Function Dialog(Of T As Form)(ByVal open As Button, ByVal look As Func(Of T, String), ByVal close As Func(Of T, Button)) As String
+        Dim seen As String = Nothing
+        Dim tmr As New Timer With {.Interval = 50, .Enabled = True}
+        AddHandler tmr.Tick, Sub(s, e)
+                                 For Each f As T In Application.OpenForms.OfType(Of T).ToList
+                                     tmr.Stop()
+                                     seen = look(f)
+                                     close(f).PerformClick()
+                                 Next
+                             End Sub
+        open.PerformClick()
+        tmr.Dispose()
+        Return seen
+    End Function
 
     Private Shared Function Manual(ByVal ssn As String, Optional ByVal add As Boolean = False) As frmManualData
         Manual = New frmManualData
@@ -43,11 +51,11 @@ Public Class HistoryTests
         Assert.False(frm.txtUD2Val.Visible)
         frm.dtpStartPeriod.Value = #1/1/2026#
         frm.dtpEndPeriod.Value = #3/31/2026#
-        Enter(frm.txtHrsRegular, "40")
-        Enter(frm.txtPayRegular, "1000")
-        Enter(frm.txtUDPay1Val, "50")
-        Enter(frm.txtIncomeTax, "100")
-        Enter(frm.txtUD1Val, "20")
+        Enter(frm.txtHrsRegular, "40", frm.txtPayRegular)
+        Enter(frm.txtPayRegular, "1000", frm.txtUDPay1Val)
+        Enter(frm.txtUDPay1Val, "50", frm.txtIncomeTax)
+        Enter(frm.txtIncomeTax, "100", frm.txtUD1Val)
+        Enter(frm.txtUD1Val, "20", frm.BtnEmployee)
         Assert.Equal("1050.00", frm.txtGrossIncome.Text)
         Assert.Equal("930.00", frm.txtNetIncome.Text)
         Answers.Enqueue(DialogResult.Yes)
@@ -72,7 +80,7 @@ Public Class HistoryTests
         Archive("Manual", "2026-03-31", "Adams", 1000, 100)
         Dim frm As frmManualData = Manual("123-45-6789")
         Assert.Equal("1 of 1", frm.lblRecord.Text)
-        Enter(frm.txtIncomeTax, "150")
+        Enter(frm.txtIncomeTax, "150", frm.BtnEmployee)
         Assert.Equal("850.00", frm.txtNetIncome.Text)
         frm.BtnEmployee.PerformClick()
         Application.DoEvents()
@@ -88,7 +96,7 @@ Public Class HistoryTests
     Public Sub NonNumericEntryIsRefused()
         Archive("Manual", "2026-03-31", "Adams", 1000, 100)
         Dim frm As frmManualData = Manual("123-45-6789")
-        Enter(frm.txtIncomeTax, "ten")
+        Enter(frm.txtIncomeTax, "ten", frm.BtnEmployee)
         Assert.Equal("Must be greater than or equal to zero", frm.ErrorProvider1.GetError(frm.txtIncomeTax))
         Assert.Same(frm.txtIncomeTax, frm.ActiveControl)
         frm.BtnEmployee.PerformClick()
@@ -119,7 +127,7 @@ Public Class HistoryTests
     Public Sub CancelledEditIsNotSaved()
         Archive("Manual", "2026-03-31", "Adams", 1000, 100)
         Dim frm As frmManualData = Manual("123-45-6789")
-        Enter(frm.txtIncomeTax, "150")
+        Enter(frm.txtIncomeTax, "150", frm.txtMedicareTax)
         Assert.True(frm.btnCancel.Enabled)
         frm.btnCancel.PerformClick()
         Application.DoEvents()
@@ -127,5 +135,51 @@ Public Class HistoryTests
         frm.BtnEmployee.PerformClick()
 
         Assert.Equal(100D, Table("SELECT * FROM PayrollArchive").Rows(0)("IncomeTax"))
+    End Sub
+
+    <Fact>
+    Public Sub HistoryShowsTheArchivedRecordsOfTheChosenDate()
+        Archive("Weekly", "2026-03-06", "Adams", 1000, 100)
+        Archive("Weekly", "2026-03-06", "Baker", 800, 80)
+        Archive("Weekly", "2026-03-13", "Adams", 1100, 110)
+        Archive("Manual", "2026-03-31", "Adams", 5000, 500)
+        Dim frm As New frmHistory
+        frm.Show()
+        Application.DoEvents()
+        Dim dates = Function() frm.cboPayrollDates.Items.Cast(Of DataRowView).Select(Function(r) r("DateEnd").ToString)
+        Assert.Equal({"3/13/2026", "3/6/2026"}, dates())
+        Assert.Equal("1 of 1", frm.lblRecord.Text)
+        Assert.Equal("03/13/2026", frm.txtDateEndPeriod.Text)
+        Assert.Equal(1100D.ToString("C"), frm.txtGrossIncome.Text)
+        frm.cboPayrollDates.SelectedIndex = 1
+        Assert.Equal("1 of 2", frm.lblRecord.Text)
+        Assert.Equal("Adams", frm.txtLname.Text)
+        frm.btnNext.PerformClick()
+        Assert.Equal("2 of 2", frm.lblRecord.Text)
+        Assert.Equal("Baker", frm.txtLname.Text)
+        Assert.Equal(720D.ToString("C"), frm.txtNetIncome.Text)
+
+        frm.optManual.Checked = True
+        Assert.Equal({"3/31/2026"}, dates())
+        Assert.Equal("Manual", frm.txtPayperiodDesc.Text)
+        Assert.Equal(5000D.ToString("C"), frm.txtGrossIncome.Text)
+        frm.BntHome.PerformClick()
+        Application.DoEvents()
+        Assert.True(frm.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub EditOpensTheChosenDate()
+        Exec("INSERT INTO Company (ID, State, PayPeriodDesc, PayPeriodInfo) VALUES (1, 'FL', 'Weekly', '6 - Friday')")
+        Archive("Manual", "2026-03-31", "Adams", 5000, 500)
+        Archive("Weekly", "2026-03-06", "Adams", 1000, 100)
+        Dim frm As New frmHistory
+        frm.Show()
+        Application.DoEvents()
+        frm.optManual.Checked = True
+        Assert.Equal("Adams 1 of 1 03/31/2026 False", Dialog(Of frmManualData)(frm.btnEdit, Function(f) f.txtLname.Text & " " & f.lblRecord.Text & " " & f.txtEndPeriod.Text & " " & f.btnAdd.Enabled, Function(f) f.BtnEmployee))
+        frm.optPayroll.Checked = True
+        Assert.Equal("Payroll History (Edit) Adams 03/06/2026", Dialog(Of frmPayroll)(frm.btnEdit, Function(f) f.lblTitle.Text & " " & f.txtLname.Text & " " & f.txtDateEndPeriod.Text, Function(f) f.btnHome))
+        Assert.Empty(Messages)
     End Sub
 End Class
