@@ -72,8 +72,9 @@ Partial Public Class frmPayroll
     End Sub
 
     ''' <summary>
-    ''' Closing validates the active control only, as it does on Windows. Mono's Form validates
-    ''' every control, and the bindings of the boxes left untouched then mark the record as changed.
+    ''' Closing leaves validation to the active control, as on Windows (Mono's Validate does nothing
+    ''' yet). Mono's Form would validate every control: the bound boxes never touched would write
+    ''' their shown text back, mark the record changed, and the currency boxes would stop the close.
     ''' </summary>
     Public Overrides Function ValidateChildren() As Boolean
         Return Validate()
