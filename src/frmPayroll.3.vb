@@ -71,6 +71,15 @@ Partial Public Class frmPayroll
         MyBase.Dispose(disposing)
     End Sub
 
+    ''' <summary>
+    ''' Closing leaves validation to the active control, as on Windows (Mono's Validate does nothing
+    ''' yet). Mono's Form would validate every control: the bound boxes never touched would write
+    ''' their shown text back, mark the record changed, and the currency boxes would stop the close.
+    ''' </summary>
+    Public Overrides Function ValidateChildren() As Boolean
+        Return Validate()
+    End Function
+
     Private Sub frmPayroll_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Cursor = Cursors.WaitCursor
 
