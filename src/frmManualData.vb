@@ -95,6 +95,15 @@ Partial Public Class frmManualData
     Friend WithEvents txtStartPeriod As System.Windows.Forms.TextBox
     Friend WithEvents txtEndPeriod As System.Windows.Forms.TextBox
 
+    ''' <summary>
+    ''' Closing leaves validation to the active control, as on Windows (Mono's Validate does nothing
+    ''' yet). Mono's Form would validate every control: the bound boxes never touched would write
+    ''' their shown text back and mark the record changed, and the close would be cancelled.
+    ''' </summary>
+    Public Overrides Function ValidateChildren() As Boolean
+        Return Validate()
+    End Function
+
 #Region "Form Error and Handling"
     Private Sub frmManualData_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
