@@ -20,7 +20,7 @@ Public Class frmDelFile
         ' Set drivelist to current app directory.
         Me.drvList.ValueMember = VB.Mid(dbh.AppPath, 1, 3)
         ' Set the directory list to db sub-directory.
-        Me.dirList.Path = dbh.AppPath() & "\UserDatabase"
+        Me.dirList.Path = dbh.AppPath() & "\UserDataBase"
 
         ' Set the file list to db sub-directory.
         ' Note: some applications compact to mde file type.
@@ -96,7 +96,7 @@ Public Class frmDelFile
             strFN = Me.filList.Path & "\" & Me.txtfile.Text
             ' The in-use check runs only when the splash form is hidden; the full path is compared
             ' with strPath, the file currently open.
-            If frmSplash.Visible = False Then
+            If Module1.frmSplash.Visible = False Then
                 If strFN = strPath Then
                     MsgBox("This file is currently in use. It cannot be deleted.")
                     Exit Sub

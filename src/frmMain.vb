@@ -27,7 +27,7 @@ Public Class frmMain
             mnuDelete.Enabled = False
         End If
         ' The splash screen stays up until the main form has loaded.
-        frmSplash.Hide()
+        Module1.frmSplash.Hide()
 
         'check for updated tax table values
         Dim dbyear As Integer = dbh.ReadTaxTabledbYear()

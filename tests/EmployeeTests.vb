@@ -1,38 +1,7 @@
 ' Employees added, edited, browsed and deleted, their state tax options, their manual payroll and an
 ' SSN replaced, through frmEmployee, frmSSNReplace and frmManualData as the user drives them.
-Imports System.Reflection
-
 Public Class EmployeeTests
     Inherits PayrollFileTest
-
-    ' What the user's click on a label, or coming back to a window, raises.
-    Private Shared Sub Raise(ByVal c As Control, ByVal onEvent As String)
-        c.GetType.GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
-
-    ' Runs the action on the next modal form of type T once it shows; the action must close it.
-    ' Check then stops waiting, and throws again an error met (the form is closed on it).
-    Private drive As Timer
-    Private failure As Exception
-    Private Sub OnDialog(Of T As Form)(ByVal action As Action(Of T))
-        drive = New Timer With {.Interval = 20, .Enabled = True}
-        AddHandler drive.Tick, Sub()
-                                   Dim dlg As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Modal AndAlso f.Visible)
-                                   If dlg Is Nothing Then Exit Sub
-                                   drive.Stop()
-                                   Try
-                                       action(dlg)
-                                       If dlg.Visible Then Throw New Exception(dlg.Name & " stayed open")
-                                   Catch ex As Exception
-                                       failure = ex
-                                       dlg.Dispose()
-                                   End Try
-                               End Sub
-    End Sub
-    Private Sub Check()
-        drive.Dispose()
-        If failure IsNot Nothing Then Throw New Exception("in the dialog", failure)
-    End Sub
 
     Private Sub Employee(ByVal lname As String, ByVal ssn As String, ByVal state As String)
         Exec("INSERT INTO Employee (LName, FName, SSN, PayRate_Hr, OTMultiplier, MaritalStatus, NumOfAllowances, EmploymentState) VALUES ('" & lname & "', 'Ann', '" & ssn & "', 15, 1.5, 'S', 1, '" & state & "')")

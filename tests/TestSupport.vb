@@ -1,5 +1,6 @@
 ' What the tests share: a fresh copy of the trial payroll file opened as the program opens one,
-' and answers to the message boxes that the program shows.
+' answers to the message boxes and file dialogs that the program shows, and a driver for its other
+' modal forms.
 Imports System.Reflection
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
@@ -12,6 +13,9 @@ Public MustInherit Class PayrollFileTest
     ' The texts of the message boxes shown so far, and the answers they get in turn (then Cancel).
     Protected ReadOnly Messages As New List(Of String)
     Protected ReadOnly Answers As New Queue(Of DialogResult)
+    ' The file names typed into the file dialogs shown, in turn (then the dialog is cancelled).
+    Protected ReadOnly FileNames As New Queue(Of String)
+    Private ReadOnly mAnswered As New List(Of Form)
     Private WithEvents tmr As New Timer With {.Interval = 20, .Enabled = True}
 
     Protected Sub New()
@@ -28,13 +32,56 @@ Public MustInherit Class PayrollFileTest
     End Sub
 
     Private Sub tmr_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmr.Tick
+        mAnswered.RemoveAll(Function(f) Not f.Visible)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
             If f.GetType.Name = "MessageBoxForm" AndAlso f.DialogResult = DialogResult.None Then
                 Messages.Add(CStr(f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
                 f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.Cancel)
+            ElseIf f.GetType.Name = "DialogForm" AndAlso f.Visible AndAlso Not mAnswered.Contains(f) Then
+                mAnswered.Add(f)
+                Dim dlg As Object = f.GetType.GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+                If FileNames.Count > 0 Then
+                    FileDialogPart(dlg, "fileNameComboBox").Text = FileNames.Dequeue()
+                    CType(FileDialogPart(dlg, "openSaveButton"), Button).PerformClick()
+                Else
+                    CType(FileDialogPart(dlg, "cancelButton"), Button).PerformClick()
+                End If
             End If
         Next
     End Sub
+
+    ' What the user's click on a label, or coming back to a window, raises.
+    Protected Shared Sub Raise(ByVal c As Control, ByVal onEvent As String)
+        c.GetType.GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ' Runs the action on the next modal form of type T once it shows; the action must close it.
+    ' Check then stops waiting, and throws again an error met (the form is closed on it).
+    Private drive As Timer
+    Private failure As Exception
+    Protected Sub OnDialog(Of T As Form)(ByVal action As Action(Of T))
+        drive = New Timer With {.Interval = 20, .Enabled = True}
+        AddHandler drive.Tick, Sub()
+                                   Dim dlg As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Modal AndAlso f.Visible)
+                                   If dlg Is Nothing Then Exit Sub
+                                   drive.Stop()
+                                   Try
+                                       action(dlg)
+                                       If dlg.Visible Then Throw New Exception(dlg.Name & " stayed open")
+                                   Catch ex As Exception
+                                       failure = ex
+                                       dlg.Dispose()
+                                   End Try
+                               End Sub
+    End Sub
+    Protected Sub Check()
+        drive.Dispose()
+        If failure IsNot Nothing Then Throw New Exception("in the dialog", failure)
+    End Sub
+
+    Private Shared Function FileDialogPart(ByVal dlg As Object, ByVal name As String) As Control
+        Return CType(GetType(FileDialog).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dlg), Control)
+    End Function
 
     ' Types into a box, then leaves it for the next one as Tab does.
     Protected Shared Sub Enter(ByVal box As Control, ByVal text As String, ByVal nextBox As Control)
