@@ -16,6 +16,7 @@ Public MustInherit Class PayrollFileTest
     ' The file names typed into the file dialogs shown, in turn (then the dialog is cancelled).
     Protected ReadOnly FileNames As New Queue(Of String)
     Private ReadOnly mAnswered As New List(Of Form)
+    Private ReadOnly mSeen As New HashSet(Of Form)
     Private WithEvents tmr As New Timer With {.Interval = 20, .Enabled = True}
 
     Protected Sub New()
@@ -23,9 +24,11 @@ Public MustInherit Class PayrollFileTest
         Module1.strPath = PayrollFile
     End Sub
 
+    ' Closes every form of the test, the dialogs too: Mono would otherwise dispose them on its
+    ' finalizer thread, where they fail.
     Public Overridable Sub Dispose() Implements IDisposable.Dispose
         tmr.Dispose()
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+        For Each f As Form In mSeen.Union(Application.OpenForms.Cast(Of Form)).ToList
             f.Dispose()
         Next
         If Dir(PayrollFile) <> "" Then Kill(PayrollFile)
@@ -34,6 +37,7 @@ Public MustInherit Class PayrollFileTest
     Private Sub tmr_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmr.Tick
         mAnswered.RemoveAll(Function(f) Not f.Visible)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+            mSeen.Add(f)
             If f.GetType.Name = "MessageBoxForm" AndAlso f.DialogResult = DialogResult.None Then
                 Messages.Add(CStr(f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
                 f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.Cancel)
