@@ -27,6 +27,8 @@ CREATE TABLE States (
     MarriedFileSeparate BOOLEAN NOT NULL DEFAULT 0,
     MarriedFileJoint BOOLEAN NOT NULL DEFAULT 0
 );
+-- AA stands for no state: an employee added while the company has none gets it.
+INSERT INTO States VALUES ('AA', 'None', NULL, NULL, 0, 0, 0, NULL, 0, NULL, 0, 0, 0, 0, 0, 0, 0, 0, 0);
 INSERT INTO States VALUES ('AL', 'Alabama', 'New employers: 2.7%', '8000', 1, 0, 1, 'Dependents', 0, NULL, 0, 0, 1, 1, 1, 0, 0, 1, 1);
 INSERT INTO States VALUES ('CA', 'California', 'New employers: 3.4%', '7000', 1, 0, 1, 'Regular allowances', 1, 'Estimated deduction allowances', 0, 0, 1, 0, 1, 1, 1, 0, 0);
 INSERT INTO States VALUES ('CT', 'Connecticut', 'New employers: 2.8%', '26100', 1, 0, 0, NULL, 0, NULL, 0, 0, 0, 0, 0, 0, 0, 0, 0);

@@ -26,16 +26,16 @@ Public Class EmployeeTests
     End Sub
 
     ' With no employees the add dialog opens at once; the new employee goes from the pending row
-    ' into Employee and shows in the list. A second one with the same SSN is refused and not saved.
+    ' into Employee and shows in the list, with no work state (AA) while the company has none. A
+    ' second one with the same SSN is refused and not saved.
     <Fact>
     Public Sub AddedEmployeeIsSavedAndDuplicateSSNRefused()
-        Exec("INSERT INTO Company (ID, State) VALUES (1, 'FL')")
         Dim frm As New frmEmployee
         OnDialog(Of frmEmployee)(Sub(dlg) FillInAndSave(dlg, "123-45-6789"))
         frm.Show()
         Check()
         Dim row As DataRow = Employees().Rows.Cast(Of DataRow).Single
-        Assert.Equal({"Smith", "123-45-6789", "M", "FL"}, {row("LName"), row("SSN"), row("MaritalStatus"), row("EmploymentState")})
+        Assert.Equal({"Smith", "123-45-6789", "M", "AA"}, {row("LName"), row("SSN"), row("MaritalStatus"), row("EmploymentState")})
         Assert.Equal({15.0F, 1.5F}, {row("PayRate_Hr"), row("OTMultiplier")})
         Assert.Equal(2, row("NumOfAllowances"))
         Assert.IsType(Of DBNull)(row("DateOfBirth"))
