@@ -439,10 +439,16 @@ Partial Public Class frmHistory
     End Sub
 
     Private Sub frmHistory_closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        ' Nothing here is saved, so a box whose shown text can't be written back (Mono tries on
-        ' closing) must not keep the form open.
-        e.Cancel = False
     End Sub
+
+    ''' <summary>
+    ''' Closing leaves validation to the active control, as on Windows (Mono's Validate does nothing
+    ''' yet). Mono's Form would validate every control, and the currency boxes, whose shown text
+    ''' can't be written back, would stop the close.
+    ''' </summary>
+    Public Overrides Function ValidateChildren() As Boolean
+        Return Validate()
+    End Function
 
     Private Sub BntHome_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BntHome.Click
         Call Me.Close()

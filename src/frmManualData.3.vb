@@ -363,12 +363,12 @@ Partial Public Class frmManualData
     End Sub
 
     ''' <summary>
-    ''' A change is ignored when its text or its value equals the row's original value, so 12.5 over
-    ''' "12.5" or 0.00 over 0 counts as no change. EndEdit commits the edit at once. While blnLoading
-    ''' is set, Cancel stays disabled and no save is flagged.
+    ''' A change is ignored when its text equals the row's original value, so 12.5 over "12.5"
+    ''' counts as no change. EndEdit commits the edit at once. While blnLoading is set, Cancel stays
+    ''' disabled and no save is flagged.
     ''' </summary>
     Protected Sub Columnchanged(ByVal sender As Object, ByVal e As System.Data.DataColumnChangeEventArgs)
-        If (e.ProposedValue.ToString() = e.Row(e.Column, DataRowVersion.Original).ToString()) OrElse Object.Equals(e.ProposedValue, e.Row(e.Column, DataRowVersion.Original)) Then Exit Sub
+        If (e.ProposedValue.ToString() = e.Row(e.Column, DataRowVersion.Original).ToString()) Then Exit Sub
         e.Row.EndEdit()
         If Not blnLoading Then
             btnCancel.Enabled = True

@@ -342,8 +342,7 @@ Partial Public Class frmManualData
         bndFormat(0) = Me.txtStartPeriod.DataBindings.Add("text", mdtReadDB, "DateStartPeriod")
         bndFormat(1) = Me.txtEndPeriod.DataBindings.Add("text", mdtReadDB, "DateEndPeriod")
 
-        ' Shown only: Mono writes every box back when the form validates, an empty date as 1/1/0001.
-        Me.txtDateSubmitted.DataBindings.Add("text", mdtReadDB, "DateSubmitted", False, DataSourceUpdateMode.Never)
+        Me.txtDateSubmitted.DataBindings.Add("text", mdtReadDB, "DateSubmitted")
         Me.txtPayperiodDesc.DataBindings.Add("text", mdtReadDB, "PayperiodDesc")
         Me.txtLname.DataBindings.Add("text", mdtReadDB, "Lname")
         Me.txtFName.DataBindings.Add("text", mdtReadDB, "Fname")
