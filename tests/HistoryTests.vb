@@ -14,23 +14,6 @@ Public Class HistoryTests
              gross & ", " & gross & ", " & tax & ", " & (gross - tax) & ", '00000', '00000', '00000')")
     End Sub
 
-    ' The record that the dialog of type T shows when the button opens it (as look reads it); the
-    ' dialog is then closed with its close button.
-    Private Shared Function Dialog(Of T As Form)(ByVal open As Button, ByVal look As Func(Of T, String), ByVal close As Func(Of T, Button)) As String
-        Dim seen As String = Nothing
-        Dim tmr As New Timer With {.Interval = 50, .Enabled = True}
-        AddHandler tmr.Tick, Sub(s, e)
-                                 For Each f As T In Application.OpenForms.OfType(Of T).ToList
-                                     tmr.Stop()
-                                     seen = look(f)
-                                     close(f).PerformClick()
-                                 Next
-                             End Sub
-        open.PerformClick()
-        tmr.Dispose()
-        Return seen
-    End Function
-
     Private Shared Function Manual(ByVal ssn As String, Optional ByVal add As Boolean = False) As frmManualData
         Manual = New frmManualData
         Manual.strSSN = ssn
@@ -177,9 +160,19 @@ Public Class HistoryTests
         frm.Show()
         Application.DoEvents()
         frm.optManual.Checked = True
-        Assert.Equal("Adams 1 of 1 03/31/2026 False", Dialog(Of frmManualData)(frm.btnEdit, Function(f) f.txtLname.Text & " " & f.lblRecord.Text & " " & f.txtEndPeriod.Text & " " & f.btnAdd.Enabled, Function(f) f.BtnEmployee))
+        OnDialog(Of frmManualData)(Sub(dlg)
+                                       Assert.Equal("Adams 1 of 1 03/31/2026 False", dlg.txtLname.Text & " " & dlg.lblRecord.Text & " " & dlg.txtEndPeriod.Text & " " & dlg.btnAdd.Enabled)
+                                       dlg.BtnEmployee.PerformClick()
+                                   End Sub)
+        frm.btnEdit.PerformClick()
+        Check()
         frm.optPayroll.Checked = True
-        Assert.Equal("Payroll History (Edit) Adams 03/06/2026", Dialog(Of frmPayroll)(frm.btnEdit, Function(f) f.lblTitle.Text & " " & f.txtLname.Text & " " & f.txtDateEndPeriod.Text, Function(f) f.btnHome))
+        OnDialog(Of frmPayroll)(Sub(dlg)
+                                    Assert.Equal("Payroll History (Edit) Adams 03/06/2026", dlg.lblTitle.Text & " " & dlg.txtLname.Text & " " & dlg.txtDateEndPeriod.Text)
+                                    dlg.btnHome.PerformClick()
+                                End Sub)
+        frm.btnEdit.PerformClick()
+        Check()
         Assert.Empty(Messages)
     End Sub
 End Class

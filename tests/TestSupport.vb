@@ -60,15 +60,18 @@ Public MustInherit Class PayrollFileTest
     End Sub
 
     ' Runs the action on the next modal form of type T once it shows; the action must close it.
-    ' Check then stops waiting, and throws again an error met (the form is closed on it).
+    ' Check then stops waiting, and fails if the form did not show or throws again an error met
+    ' (the form is closed on it).
     Private drive As Timer
     Private failure As Exception
     Protected Sub OnDialog(Of T As Form)(ByVal action As Action(Of T))
+        failure = New Exception(GetType(T).Name & " did not show")
         drive = New Timer With {.Interval = 20, .Enabled = True}
         AddHandler drive.Tick, Sub()
                                    Dim dlg As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Modal AndAlso f.Visible)
                                    If dlg Is Nothing Then Exit Sub
                                    drive.Stop()
+                                   failure = Nothing
                                    Try
                                        action(dlg)
                                        If dlg.Visible Then Throw New Exception(dlg.Name & " stayed open")
