@@ -348,6 +348,9 @@ Partial Public Class frmEmployee
         txtUD5Input.DataBindings.Clear()
         cboMaritalStatus.DataBindings.Clear()
         cboMaritalStatusState.DataBindings.Clear()
+        ' Under Mono a removed binding still follows its control, and this one writes each change
+        ' into the row: it is stopped first, so refilling the state list writes nothing.
+        If cboEmploymentState.DataBindings.Count > 0 Then cboEmploymentState.DataBindings(0).DataSourceUpdateMode = DataSourceUpdateMode.Never
         cboEmploymentState.DataBindings.Clear()
         cboResidentStatusState.DataBindings.Clear()
         cboEmploymentCounty.DataBindings.Clear()

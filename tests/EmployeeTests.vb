@@ -126,6 +126,28 @@ Public Class EmployeeTests
         Assert.Equal({"1 of 1", "Baker"}, {frm.lblRecord.Text, frm.txtLname.Text})
     End Sub
 
+    ' Adding and deleting rebind the screen: the employee shown keeps the stored work state and
+    ' its options, and moving on or leaving without an edit changes no row.
+    <Fact>
+    Public Sub RebindingKeepsTheStoredWorkState()
+        Exec("INSERT INTO Employee (LName, FName, SSN, OTMultiplier, MaritalStatus, NumOfAllowances, EmploymentState, EmploymentCounty, MaritalStatusState, ResidentStatusState) VALUES ('Adams', 'Ann', '111-11-1111', 1.5, 'S', 1, 'MD', 'MO', 'M', 'N')")
+        Dim stored As Object() = Employees().Rows(0).ItemArray
+        Dim frm As New frmEmployee
+        frm.Show()
+        OnDialog(Of frmEmployee)(Sub(dlg) FillInAndSave(dlg, "123-45-6789"))
+        frm.btnAdd.PerformClick()
+        Check()
+        For Each rebind As Action In {Sub() Raise(frm, "OnActivated"), Sub() frm.btnDelete.PerformClick()}
+            rebind()
+            Assert.Equal({"Adams", "Maryland", "Montgomery", "Married", "Non Resident"}, {frm.txtLname.Text, frm.cboEmploymentState.Text, frm.cboEmploymentCounty.Text, frm.cboMaritalStatusState.Text, frm.cboResidentStatusState.Text})
+            frm.btnNext.PerformClick()
+            Answers.Enqueue(DialogResult.Yes)
+        Next
+        frm.btnHome.PerformClick()
+        Assert.Equal(stored, Employees().Rows(0).ItemArray)
+        Assert.Equal(1, Employees().Rows.Count)
+    End Sub
+
     ' The employee's state options show as stored; a state with county tax lists its counties, CT
     ' and NJ offer letter statuses (A-F, A-E), and the choice is saved.
     <Fact>
