@@ -462,15 +462,17 @@ Partial Public Class frmEmployee
         If e.Value = "" Then e.Value = DBNull.Value
     End Sub
     ''' <summary>
-    ''' With unsaved changes, closing is cancelled and routed through btnHome_Click. In edit mode
-    ''' that saves without asking. After a successful save mblnSaveData is False, so the second
-    ''' Close inside btnHome_Click goes through. If validation fails, the form stays open.
+    ''' With unsaved changes, closing is routed through btnHome_Click. In edit mode that saves
+    ''' without asking. After a successful save mblnSaveData is False, so this close goes on
+    ''' (Mono does not enable the owner again when only the Close inside btnHome_Click ends a
+    ''' modal form). If validation fails, the form stays open.
     ''' </summary>
     Private Sub frmEmployee_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
 
         If mblnSaveData Then
             e.Cancel = True
             btnHome_Click(sender, e)
+            e.Cancel = mblnSaveData
         End If
     End Sub
     ''' <summary>

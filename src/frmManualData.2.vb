@@ -201,14 +201,15 @@ Partial Public Class frmManualData
     End Sub
 
     ''' <summary>
-    ''' While there are unsaved changes, this close is cancelled and routed through
-    ''' BtnEmployee_Click, which calls Close again once the user has chosen.
+    ''' While there are unsaved changes, this close is routed through BtnEmployee_Click, and goes
+    ''' on once the changes are saved or dropped there (as in frmEmployee).
     ''' </summary>
     Private Sub frmManualData_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
 
         If mblnSaveData = True Then
             e.Cancel = True
             BtnEmployee_Click(sender, e)
+            e.Cancel = mblnSaveData
         End If
 
     End Sub

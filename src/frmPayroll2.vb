@@ -395,13 +395,14 @@ Partial Public Class frmPayroll
 #Region "Current Database Record Events"
 
     ''' <summary>
-    ''' Closing with unsaved data is cancelled and routed through btnHome_Click, which validates and
-    ''' saves before calling Me.Close itself. If the save fails, the form stays open.
+    ''' Closing with unsaved data is routed through btnHome_Click, which validates and saves; the
+    ''' close then goes on (as in frmEmployee). If the save fails, the form stays open.
     ''' </summary>
     Private Sub frmPayroll_Closing(ByVal sender As Object, ByVal e As CancelEventArgs) Handles Me.Closing
         If mblnSaveData Then
             e.Cancel = True
             btnHome_Click(sender, e)
+            e.Cancel = mblnSaveData
         End If
     End Sub
 

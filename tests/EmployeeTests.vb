@@ -106,6 +106,27 @@ Public Class EmployeeTests
         Assert.Equal({DBNull.Value, 15.0F}, {Employees().Rows(0)("City"), Employees().Rows(0)("PayRate_Hr")})
     End Sub
 
+    ' The close box with an edit pending saves it as Home does, but not while an entry is wrong,
+    ' and the main window behind works again.
+    <Fact>
+    Public Sub CloseBoxSavesTheEditAndFreesTheMainWindow()
+        Employee("Smith", "123-45-6789", "FL")
+        Dim main As New frmMain
+        main.Show()
+        OnDialog(Of frmEmployee)(Sub(dlg)
+                                     Enter(dlg.txtCity, "Tampa", dlg.txtPayHourly)
+                                     Enter(dlg.txtPayHourly, "abc", dlg.txtOTMultiplier)
+                                     dlg.Close()
+                                     Assert.True(dlg.Visible)
+                                     Enter(dlg.txtPayHourly, "16", dlg.txtOTMultiplier)
+                                     dlg.Close()
+                                 End Sub)
+        main.btnEmployee.PerformClick()
+        Check()
+        Assert.True(main.Enabled)
+        Assert.Equal({"Tampa", 16.0F}, {Employees().Rows(0)("City"), Employees().Rows(0)("PayRate_Hr")})
+    End Sub
+
     ' Next and the list move through the employees; Delete asks, removes the one shown, and the
     ' form moves to the one left.
     <Fact>

@@ -75,6 +75,24 @@ Public Class HistoryTests
         Assert.Equal(850D, row("NetIncome"))
     End Sub
 
+    ' The close box with a changed amount saves it as the Employee button does, and the employee
+    ' screen behind works again.
+    <Fact>
+    Public Sub CloseBoxSavesTheAmountAndFreesTheEmployeeScreen()
+        Exec("UPDATE Employee SET PayRate_Hr = 15, OTMultiplier = 1.5, MaritalStatus = 'S', NumOfAllowances = 1, EmploymentState = 'FL'")
+        Archive("Manual", "2026-03-31", "Adams", 1000, 100)
+        Dim frm As New frmEmployee
+        frm.Show()
+        OnDialog(Of frmManualData)(Sub(dlg)
+                                       Enter(dlg.txtIncomeTax, "150", dlg.BtnEmployee)
+                                       dlg.Close()
+                                   End Sub)
+        frm.btnManualPayroll.PerformClick()
+        Check()
+        Assert.True(frm.Enabled)
+        Assert.Equal(150D, Table("SELECT IncomeTax FROM PayrollArchive").Rows(0)(0))
+    End Sub
+
     <Fact>
     Public Sub NonNumericEntryIsRefused()
         Archive("Manual", "2026-03-31", "Adams", 1000, 100)

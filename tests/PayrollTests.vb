@@ -79,6 +79,24 @@ Public Class PayrollTests
         Assert.Equal(857.56D, Archived("222-22-2222")("NetIncome"))
     End Sub
 
+    ' The close box with hours typed saves them as Home does, and the main window works again.
+    <Fact>
+    Public Sub CloseBoxSavesTheHoursAndFreesTheMainWindow()
+        Dim main As New frmMain
+        main.Show()
+        OnDialog(Of frmPayroll)(Sub(dlg)
+                                    Enter(dlg.cboDateSelected, "03/06/2026", dlg.cboEmployees)
+                                    dlg.cboEmployees.SelectedIndex = 0
+                                    dlg.btnLoadEmployee.PerformClick()
+                                    Enter(dlg.txtHrsRegular, "40", dlg.txtHrsOT)
+                                    dlg.Close()
+                                End Sub)
+        main.btnPayroll.PerformClick()
+        Check()
+        Assert.True(main.Enabled)
+        Assert.Equal(40.0F, Table("SELECT HrsRegular FROM TempWageData WHERE SSN = '111-11-1111'").Rows(0)(0))
+    End Sub
+
     <Fact>
     Public Sub SecondPayrollForTheSameDateMeetsTheDuplicateCheck()
         Answers.Enqueue(DialogResult.No)
