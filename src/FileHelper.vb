@@ -12,6 +12,13 @@ Public Class FileHelper
     End Sub
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
 
+    ' Mono's file dialogs give paths with "/". The program builds its own paths from AppPath and
+    ' "\", and splits and compares them in that form, so a chosen path is put into it.
+    Private Function ProgramPath(ByVal strFile As String) As String
+        ProgramPath = Replace(strFile, "/", "\")
+        If ProgramPath.StartsWith(Replace(dbh.AppPath, "/", "\") & "\") Then ProgramPath = dbh.AppPath & Mid(ProgramPath, Len(dbh.AppPath) + 1)
+    End Function
+
     Protected Friend Function ImportTaxtableFile() As Boolean
         ' This allows the user to import the latest Version of Taxtables into the users program database
         '
@@ -32,7 +39,7 @@ Public Class FileHelper
         End With
 
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            strFileToOpen2 = OpenFileDialog1.FileName
+            strFileToOpen2 = ProgramPath(OpenFileDialog1.FileName)
 
             ' Make sure that the version file is at least in the right format to allow
             ' any of the tables to be read. 
@@ -124,7 +131,7 @@ Public Class FileHelper
                         "This file can not be overwritten. Please enter another name for your file.")
                     Exit Function
                 Else
-                    strFileToOpen = .FileName
+                    strFileToOpen = ProgramPath(.FileName)
                 End If
             End With
 
@@ -170,7 +177,7 @@ Public Class FileHelper
         Dim cn As String
 
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            strFileToOpen = OpenFileDialog1.FileName
+            strFileToOpen = ProgramPath(OpenFileDialog1.FileName)
             ' Make sure that the version file is at least in the right format to allow
             ' any of the tables to be read. 
             Try

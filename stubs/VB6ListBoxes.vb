@@ -46,6 +46,11 @@ Namespace Global.Microsoft.VisualBasic.Compatibility.VB6
             End Get
             Set(ByVal value As String)
                 Dim strFolders() As String = IO.Directory.GetDirectories(value)
+                ' A folder is named from the path given, joined with "\" as the program joins its
+                ' own paths and as Windows names it (Mono would join it with "/").
+                For i As Integer = 0 To strFolders.Length - 1
+                    strFolders(i) = value.TrimEnd("\"c, "/"c) & "\" & IO.Path.GetFileName(strFolders(i))
+                Next
                 mstrPath = value
                 Items.Clear()
                 Dim dirParent As IO.DirectoryInfo = IO.Directory.GetParent(value)

@@ -101,38 +101,29 @@ Public Class MainTests
         Check()
     End Sub
 
+    ' The names are typed as the user types them, into the folder the dialog opens at.
     <Fact>
     Public Sub PayrollFilesAreMadeOpenedBackedUpRenamedAndDeleted()
         Dim frm As frmMain = OpenMain()
-        FileNames.Enqueue(Folder & "Acme.mde")
+        FileNames.Enqueue("Acme")
         frm.mnuNew.PerformClick()
         Assert.Equal("Current Payroll File: Acme.mde", frm.Text)
         Assert.Equal("1.0", dbh.ReadUserdbVersion())
-
-        FileNames.Enqueue(PayrollFile)
-        frm.mnuOpen.PerformClick()
-        Assert.Equal("Current Payroll File: Test.mde", frm.Text)
         Exec("INSERT INTO Employee (SSN, LName) VALUES ('111-11-1111', 'Adams')")
-        FileNames.Enqueue(Folder & "Acme_Backup.mde")
+        FileNames.Enqueue("Acme_Backup")
         frm.mnuBackup.PerformClick()
         Assert.Equal("Adams", Employees(Folder & "Acme_Backup.mde").Rows(0)("LName"))
-        Assert.Equal(0, Employees(Folder & "Acme.mde").Rows.Count)
 
+        FileNames.Enqueue("Test.mde")
+        frm.mnuOpen.PerformClick()
+        Assert.Equal("Current Payroll File: Test.mde", frm.Text)
         OnDialog(Of frmDelFile)(Sub(dlg)
-                                    Assert.Equal({"Acme.mde", "Acme_Backup.mde", "PayrollTrial.mde", "Test.mde"}, dlg.filList.Items.Cast(Of String))
-                                    dlg.filList.SelectedItem = "Acme.mde"
-                                    Assert.Equal("Acme", dlg.txtfile.Text)
-                                    dlg.txtRename.Text = "Payroll"
-                                    dlg.btnRename.PerformClick()
-                                End Sub)
-        frm.mnuRename.PerformClick()
-        Check()
-        Assert.Equal("File rename was successful.", Messages.Last)
-        Assert.Equal("", Dir(Folder & "Acme.mde"))
-        Assert.Equal(Folder & "Payroll.mde", strPath)
-
-        OnDialog(Of frmDelFile)(Sub(dlg)
-                                    dlg.filList.SelectedItem = "Payroll.mde"
+                                    ' up to the program's folder and back into its payroll files
+                                    For Each strFolder As String In {dbh.AppPath, "UserDataBase"}
+                                        dlg.dirList.SelectedItem = dlg.dirList.Items.Cast(Of String).First(Function(f) f.EndsWith(strFolder))
+                                        Raise(dlg.dirList, "OnDoubleClick")
+                                    Next
+                                    dlg.filList.SelectedItem = "Test.mde"
                                     dlg.btnDelFile.PerformClick()
                                     Assert.Equal("This file is currently in use. It cannot be deleted.", Messages.Last)
                                     dlg.filList.SelectedItem = "Acme_Backup.mde"
@@ -143,7 +134,21 @@ Public Class MainTests
         Check()
         Assert.Equal("File Acme_Backup.mde was deleted.", Messages.Last)
         Assert.Equal("", Dir(Folder & "Acme_Backup.mde"))
-        Assert.Equal("Payroll.mde", Dir(Folder & "Payroll.mde"))
+        Assert.Equal("Test.mde", Dir(PayrollFile))
+
+        OnDialog(Of frmDelFile)(Sub(dlg)
+                                    Assert.Equal({"Acme.mde", "PayrollTrial.mde", "Test.mde"}, dlg.filList.Items.Cast(Of String))
+                                    dlg.filList.SelectedItem = "Acme.mde"
+                                    Assert.Equal("Acme", dlg.txtfile.Text)
+                                    dlg.txtRename.Text = "Payroll"
+                                    dlg.btnRename.PerformClick()
+                                End Sub)
+        frm.mnuRename.PerformClick()
+        Check()
+        Assert.Equal("File rename was successful.", Messages.Last)
+        Assert.Equal("", Dir(Folder & "Acme.mde"))
+        Assert.Equal(Folder & "Payroll.mde", strPath)
+        Assert.Equal("Adams", Employees(Folder & "Payroll.mde").Rows(0)("LName"))
     End Sub
 
     <Fact>
@@ -152,9 +157,15 @@ Public Class MainTests
         FileCopy(dbh.AppPath & "\ProgramDataBase\TaxTables.mde", strNew)
         DBHelper.DBExecuteNonQuery("UPDATE Version SET TaxTableDBVersion = '2027.1'", dbh(strNew))
         Try
+            ' The current file, as the dialog gives it, is refused and kept.
+            FileNames.Enqueue(Replace(dbh.AppPath & "\ProgramDataBase\TaxTables.mde", "\", "/"))
             FileNames.Enqueue(strNew)
-            OpenMain().mnuImportTaxTables.PerformClick()
-            Assert.Equal("Tax tables imported successfully", Messages.Single())
+            Dim frm As frmMain = OpenMain()
+            frm.mnuImportTaxTables.PerformClick()
+            Assert.Equal("The file you selected is the current Taxtable database file.", Messages.Single())
+            Assert.Equal("2026.1", dbh.ReadTaxTabledbVersion())
+            frm.mnuImportTaxTables.PerformClick()
+            Assert.Equal("Tax tables imported successfully", Messages.Last())
             Assert.Equal("2027.1", dbh.ReadTaxTabledbVersion())
         Finally
             If Dir(TaxTablesBackup) <> "" Then

@@ -35,7 +35,6 @@ Public MustInherit Class PayrollFileTest
     End Sub
 
     Private Sub tmr_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmr.Tick
-        mAnswered.RemoveAll(Function(f) Not f.Visible)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
             mSeen.Add(f)
             If f.GetType.Name = "MessageBoxForm" AndAlso f.DialogResult = DialogResult.None Then
@@ -43,6 +42,7 @@ Public MustInherit Class PayrollFileTest
                 f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.Cancel)
             ElseIf f.GetType.Name = "DialogForm" AndAlso f.Visible AndAlso Not mAnswered.Contains(f) Then
                 mAnswered.Add(f)
+                AddHandler f.VisibleChanged, Sub() If Not f.Visible Then mAnswered.Remove(f)
                 Dim dlg As Object = f.GetType.GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
                 If FileNames.Count > 0 Then
                     FileDialogPart(dlg, "fileNameComboBox").Text = FileNames.Dequeue()
