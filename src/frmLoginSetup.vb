@@ -61,8 +61,9 @@ Public Class frmLoginSetup
     End Sub
 
     Protected Function ValidData() As Boolean
-        ' Starts as OK; each failed check resets it to None, which also keeps a modal dialog open.
-        Me.DialogResult = System.Windows.Forms.DialogResult.OK
+        ' Starts as OK; each failed check resets it to None. The dialog's own result is set only
+        ' once every check has passed: under Mono, setting it on a modal form closes the form at once.
+        Dim dlgResult As System.Windows.Forms.DialogResult = System.Windows.Forms.DialogResult.OK
 
         ErrorProvider1.SetError(txtPassword, "")
         ErrorProvider1.SetError(txtPassword1, "")
@@ -71,7 +72,7 @@ Public Class frmLoginSetup
         ' An empty entry also fails the comparison below, whose error text replaces this one.
         If txtPassword.Text = "" And txtPassword.Visible = True Then
             ErrorProvider1.SetError((txtPassword), "Password must be entered")
-            Me.DialogResult = System.Windows.Forms.DialogResult.None
+            dlgResult = System.Windows.Forms.DialogResult.None
         End If
 
         If txtPassword.Visible = True Then
@@ -80,7 +81,7 @@ Public Class frmLoginSetup
             If strDBPassword <> txtPassword.Text Then
                 MsgBox("The value entered for the Current Password field is incorrect")
                 ErrorProvider1.SetError(txtPassword, "Password Incorrect")
-                Me.DialogResult = System.Windows.Forms.DialogResult.None
+                dlgResult = System.Windows.Forms.DialogResult.None
             End If
         End If
 
@@ -88,12 +89,13 @@ Public Class frmLoginSetup
             ErrorProvider1.SetError(txtPassword1, "Password don't match")
             ErrorProvider1.SetError(txtPassword2, "Password don't match")
             MsgBox("Your New / Verify Passwords do not match")
-            Me.DialogResult = System.Windows.Forms.DialogResult.None
+            dlgResult = System.Windows.Forms.DialogResult.None
         End If
 
-        If Me.DialogResult <> System.Windows.Forms.DialogResult.OK Then
+        If dlgResult <> System.Windows.Forms.DialogResult.OK Then
             Return False
         Else
+            Me.DialogResult = dlgResult
             Return True
         End If
 

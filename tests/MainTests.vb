@@ -99,6 +99,29 @@ Public Class MainTests
         FileNames.Enqueue(PayrollFile)
         frm.mnuOpen.PerformClick()
         Check()
+
+        ' A wrong current password, then a new one that does not verify, are marked and refused,
+        ' and the dialog stays open (it is not closed) until a right entry changes the password.
+        OnDialog(Of frmLoginSetup)(Sub(dlg)
+                                       Dim blnClosed As Boolean
+                                       AddHandler dlg.FormClosed, Sub() blnClosed = True
+                                       dlg.txtPassword.Text = "Wrong"
+                                       dlg.txtPassword1.Text = "New"
+                                       dlg.txtPassword2.Text = "New"
+                                       dlg.btnOK.PerformClick()
+                                       Assert.Equal("Password Incorrect", dlg.ErrorProvider1.GetError(dlg.txtPassword))
+                                       dlg.txtPassword.Text = "Secret"
+                                       dlg.txtPassword2.Text = "Old"
+                                       dlg.btnOK.PerformClick()
+                                       Assert.Equal("Password don't match", dlg.ErrorProvider1.GetError(dlg.txtPassword2))
+                                       Assert.False(blnClosed)
+                                       dlg.txtPassword2.Text = "New"
+                                       dlg.btnOK.PerformClick()
+                                       Assert.Equal(DialogResult.OK, dlg.DialogResult)
+                                   End Sub)
+        frm.mnuPassword.PerformClick()
+        Check()
+        Assert.Equal("New", dbh.ReadDBPW())
     End Sub
 
     ' The names are typed as the user types them, into the folder the dialog opens at.
