@@ -16,7 +16,7 @@ Friend Class PayrollCalcs
 
     Protected Friend Function CalcPaySalary() As Single
         If Not mdrPayroll.Item("Salary") Then Return 0
-        Return Math.Round(Value("SalaryAnnual") / PeriodsPerYear(), 2)
+        Return Cents(Value("SalaryAnnual") / PeriodsPerYear())
     End Function
 
     Protected Friend Function CalcPayRegular() As Single
@@ -25,7 +25,7 @@ Friend Class PayrollCalcs
 
     ' Overtime is paid to salaried employees too, at the hourly rate they have.
     Protected Friend Function CalcPayOT() As Single
-        Return Math.Round(Value("HrsOT") * Value("PayRate_HR") * Value("OTMultiplier"), 2)
+        Return Cents(Value("HrsOT") * Value("PayRate_HR") * Value("OTMultiplier"))
     End Function
 
     Protected Friend Function CalcPaySick() As Single
@@ -50,20 +50,20 @@ Friend Class PayrollCalcs
                 End If
             End If
         End With
-        Return Math.Round(sngDeduct, 2)
+        Return Cents(sngDeduct)
     End Function
 
     Protected Friend Function CalcFedUnempTax(ByVal sngGross As Single, ByVal dtPayroll As Date) As Single
         If Not mdrPayroll.Item("CollectFedUnempTax") Then Return 0
         Dim sngWage As Single = WithinLimit(sngGross, FederalRate("FUTAWageLimit", dtPayroll.Year), ArchiveYTD("GrossIncome", dtPayroll.Year, True))
-        Return Math.Round(sngWage * FederalRate("FUTARate", dtPayroll.Year) / 100, 2)
+        Return Cents(sngWage * FederalRate("FUTARate", dtPayroll.Year) / 100)
     End Function
 
     ' The rate (in percent) and wage limit are the company's, copied into the row.
     Protected Friend Function CalcStateUnempTax(ByVal sngGross As Single, ByVal dtPayroll As Date) As Single
         If Not mdrPayroll.Item("CollectStateUnempTax") Then Return 0
         Dim sngWage As Single = WithinLimit(sngGross, Value("StateUnEmpWageLimit"), ArchiveYTD("GrossIncome", dtPayroll.Year, True))
-        Return Math.Round(sngWage * Value("StateUnEmpTaxRate") / 100, 2)
+        Return Cents(sngWage * Value("StateUnEmpTaxRate") / 100)
     End Function
 
     Protected Friend Function CalcGrossTaxable(ByVal sngGross As Single, ByVal sngDeduct1 As Single, ByVal sngDeduct2 As Single, ByVal sngDeduct3 As Single, ByVal sngDeduct4 As Single, ByVal sngDeduct5 As Single) As Single
@@ -94,12 +94,12 @@ Friend Class PayrollCalcs
     Protected Friend Function CalcSSTax(ByVal sngFICATaxable As Single, ByVal dtPayroll As Date) As Single
         If Not mdrPayroll.Item("CollectSocialSecurityTax") Then Return 0
         Dim sngWage As Single = WithinLimit(sngFICATaxable, SSIncomeLimit(dtPayroll.Year), ArchiveYTD("GrossSSTaxableIncome", dtPayroll.Year, True))
-        Return Math.Round(sngWage * FederalRate("SSRate", dtPayroll.Year) / 100, 2)
+        Return Cents(sngWage * FederalRate("SSRate", dtPayroll.Year) / 100)
     End Function
 
     Protected Friend Function CalcMedicareTax(ByVal sngFICATaxable As Single, ByVal dtPayroll As Date) As Single
         If Not mdrPayroll.Item("CollectMedicareTax") Then Return 0
-        Return Math.Round(sngFICATaxable * FederalRate("MedicareRate", dtPayroll.Year) / 100, 2)
+        Return Cents(sngFICATaxable * FederalRate("MedicareRate", dtPayroll.Year) / 100)
     End Function
 
     ''' <summary>
@@ -113,7 +113,7 @@ Friend Class PayrollCalcs
         Dim sngWage As Single = TaxablePay(sngGross) - Value("NumOfAllowances") * FederalRate("Allowance" & strPeriod, dtPayroll.Year)
         Dim sngTax As Single = BracketTax("IncomeTaxRates" & strPeriod & " WHERE WageOver <= ? AND Year = ? AND MaritalStatus = ?", _
                                           sngWage, TaxYear(dtPayroll.Year), mdrPayroll.Item("MaritalStatus").ToString)
-        Return Math.Round(sngTax + Value("FedIncomeTaxAdditional"), 2)
+        Return Cents(sngTax + Value("FedIncomeTaxAdditional"))
     End Function
 
     ''' <summary>
@@ -131,7 +131,7 @@ Friend Class PayrollCalcs
         With GetRows("SELECT IncomeTax, FixedPctOfFedTax FROM States WHERE StateAbbr = ?", mcnTaxTable, strState)
             If .Rows.Count = 0 OrElse Not .Rows(0).Item("IncomeTax") Then Return 0
             If .Rows(0).Item("FixedPctOfFedTax") Then
-                Return Math.Round(sngFedTax * Value("StateTaxPctFedTax") / 100 + Value("StateIncomeTaxAdditional"), 2)
+                Return Cents(sngFedTax * Value("StateTaxPctFedTax") / 100 + Value("StateIncomeTaxAdditional"))
             End If
         End With
 
@@ -161,7 +161,13 @@ Friend Class PayrollCalcs
                 End If
             End If
         End With
-        Return Math.Round(sngTax / intPeriods + Value("StateIncomeTaxAdditional"), 2)
+        Return Cents(sngTax / intPeriods + Value("StateIncomeTaxAdditional"))
+    End Function
+
+    ' An amount to the nearest cent, a half cent up. It comes as a Decimal, so that a product
+    ' worked out in Single (13.775 is 13.7749996 there) counts at the seven digits Single holds.
+    Private Function Cents(ByVal decAmount As Decimal) As Single
+        Return Math.Round(decAmount, 2, MidpointRounding.AwayFromZero)
     End Function
 
     ' A number of the row; empty (rows copied from Employee lack the pay columns) gives 0.
@@ -172,7 +178,7 @@ Friend Class PayrollCalcs
     ' Hours at the hourly rate; a salaried employee's salary covers them.
     Private Function HourlyPay(ByVal strHours As String) As Single
         If mdrPayroll.Item("Salary") Then Return 0
-        Return Math.Round(Value(strHours) * Value("PayRate_HR"), 2)
+        Return Cents(Value(strHours) * Value("PayRate_HR"))
     End Function
 
     Private Function PeriodsPerYear() As Integer

@@ -39,6 +39,15 @@ Public Class PayrollCalcsTests
         Assert.Equal(New Single() {0, 800, 150, 160, 80}, {pr.CalcPaySalary, pr.CalcPayRegular, pr.CalcPayOT, pr.CalcPaySick, pr.CalcPayVacation})
     End Sub
 
+    ' A half cent goes up, whether the product is exact in binary (0.5 h at 20.25) or not (1.45%
+    ' of 950).
+    <Fact>
+    Public Sub HalfCentRoundsUp()
+        Dim pr As PayrollCalcs = Calcs(Pending("PayRate_HR, HrsRegular, CollectMedicareTax", "20.25, 0.5, 1"))
+        Assert.Equal(10.13F, pr.CalcPayRegular)
+        Assert.Equal(13.78F, pr.CalcMedicareTax(950, dtEnd))
+    End Sub
+
     <Fact>
     Public Sub SalaryPerPeriodForEachPayPeriod()
         Dim row As DataRow = Pending("Salary, SalaryAnnual, PayRate_HR, OTMultiplier, HrsRegular, HrsOT, HrsSick", "1, 52000, 25, 1.5, 40, 2, 8")
