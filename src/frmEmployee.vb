@@ -470,7 +470,6 @@ Partial Public Class frmEmployee
     Private Sub frmEmployee_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
 
         If mblnSaveData Then
-            e.Cancel = True
             btnHome_Click(sender, e)
             e.Cancel = mblnSaveData
         End If

@@ -207,7 +207,6 @@ Partial Public Class frmManualData
     Private Sub frmManualData_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
 
         If mblnSaveData = True Then
-            e.Cancel = True
             BtnEmployee_Click(sender, e)
             e.Cancel = mblnSaveData
         End If

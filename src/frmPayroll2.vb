@@ -400,7 +400,6 @@ Partial Public Class frmPayroll
     ''' </summary>
     Private Sub frmPayroll_Closing(ByVal sender As Object, ByVal e As CancelEventArgs) Handles Me.Closing
         If mblnSaveData Then
-            e.Cancel = True
             btnHome_Click(sender, e)
             e.Cancel = mblnSaveData
         End If
