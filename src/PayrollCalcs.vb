@@ -76,8 +76,7 @@ Friend Class PayrollCalcs
 
     ' The FICA taxable pay, as far as it stays under the Social Security wage base this year.
     Protected Friend Function CalcGrossSSTaxable(ByVal sngGross As Single, ByVal sngDeduct1 As Single, ByVal sngDeduct2 As Single, ByVal sngDeduct3 As Single, ByVal sngDeduct4 As Single, ByVal sngDeduct5 As Single, ByVal dtPayroll As Date) As Single
-        Dim sngFICATaxable As Single = CalcGrossFICATaxable(sngGross, sngDeduct1, sngDeduct2, sngDeduct3, sngDeduct4, sngDeduct5, dtPayroll)
-        Return WithinLimit(sngFICATaxable, SSIncomeLimit(dtPayroll.Year), ArchiveYTD("GrossSSTaxableIncome", dtPayroll.Year, True))
+        Return UnderSSWageBase(CalcGrossFICATaxable(sngGross, sngDeduct1, sngDeduct2, sngDeduct3, sngDeduct4, sngDeduct5, dtPayroll), dtPayroll.Year)
     End Function
 
     ' The archived SS taxable pay of the year, this row's own archived record included (edit mode
@@ -93,8 +92,7 @@ Friend Class PayrollCalcs
     ' The caller passes the FICA taxable pay: only the part under the wage base is taxed.
     Protected Friend Function CalcSSTax(ByVal sngFICATaxable As Single, ByVal dtPayroll As Date) As Single
         If Not mdrPayroll.Item("CollectSocialSecurityTax") Then Return 0
-        Dim sngWage As Single = WithinLimit(sngFICATaxable, SSIncomeLimit(dtPayroll.Year), ArchiveYTD("GrossSSTaxableIncome", dtPayroll.Year, True))
-        Return Cents(sngWage * FederalRate("SSRate", dtPayroll.Year) / 100)
+        Return Cents(UnderSSWageBase(sngFICATaxable, dtPayroll.Year) * FederalRate("SSRate", dtPayroll.Year) / 100)
     End Function
 
     Protected Friend Function CalcMedicareTax(ByVal sngFICATaxable As Single, ByVal dtPayroll As Date) As Single
@@ -210,6 +208,12 @@ Friend Class PayrollCalcs
     ' The part of an amount that still fits under a yearly limit of which sngYTD is used.
     Private Function WithinLimit(ByVal sngAmount As Single, ByVal sngLimit As Single, ByVal sngYTD As Single) As Single
         Return Math.Max(0, Math.Min(sngAmount, sngLimit - sngYTD))
+    End Function
+
+    ' The part of the FICA taxable pay that the archived SS taxable pay of the year leaves under
+    ' the Social Security wage base.
+    Private Function UnderSSWageBase(ByVal sngFICATaxable As Single, ByVal intYear As Integer) As Single
+        Return WithinLimit(sngFICATaxable, SSIncomeLimit(intYear), ArchiveYTD("GrossSSTaxableIncome", intYear, True))
     End Function
 
     ' This employee's total of a PayrollArchive column over the calendar year, Manual records
