@@ -367,10 +367,10 @@ Partial Public Class frmPayroll
                                 dtStart = Month(CType(dtMMDDYY, Date)).ToString & "/1/" & Year(CType(dtMMDDYY, Date)).ToString
                             End If
                         Case "Monthly"
-                            ' This goes back one month and forward one day, so a period ending
-                            ' 5/31 starts on 4/30 plus one day, which is 5/1.
-                            dtStart = DateAdd("M", -1, CType(dtMMDDYY, Date))
-                            dtStart = DateAdd("d", 1, CType(dtStart, Date))
+                            ' This goes forward one day and back one month, so a period ending
+                            ' 11/30 starts on 12/1 less one month, which is 11/1.
+                            dtStart = DateAdd("d", 1, CType(dtMMDDYY, Date))
+                            dtStart = DateAdd("M", -1, CType(dtStart, Date))
                     End Select
                 Next i
             End If

@@ -176,4 +176,23 @@ Public Class PayrollTests
         Assert.Equal(New Decimal() {600, 30, 570}, {adams("PayRegular"), adams("UD1Val"), adams("GrossTaxableIncome")})
         Assert.Equal(30.0F, adams("HrsRegular"))
     End Sub
+
+    ' A monthly period starts on the 1st of the month it ends, whatever the month before holds;
+    ' a typed end that is no month end still gets the month that ends on it.
+    <Fact>
+    Public Sub MonthlyPeriodStartsOnTheFirst()
+        Exec("UPDATE Company SET PayPeriodDesc = 'Monthly', PayPeriodInfo = NULL")
+        Dim frm As frmPayroll = OpenPayroll()
+        Enter(frm.cboDateSelected, "02/28/2027", frm.cboEmployees)
+        frm.cboEmployees.SelectedIndex = 0
+        frm.btnLoadEmployee.PerformClick()
+        Assert.Equal("02/01/2027", frm.txtDateStartPeriod.Text)
+        Enter(frm.cboDateSelected, "11/15/2026", frm.cboEmployees)
+        Assert.Equal("10/16/2026", frm.txtDateStartPeriod.Text)
+        Enter(frm.cboDateSelected, "11/30/2026", frm.cboEmployees)
+        Assert.Equal("11/01/2026", frm.txtDateStartPeriod.Text)
+        Answers.Enqueue(DialogResult.No)
+        frm.btnSubmitPayroll.PerformClick()
+        Assert.Equal(#11/1/2026#, Archived("222-22-2222")("DateStartPeriod"))
+    End Sub
 End Class
