@@ -28,10 +28,11 @@ Public Class PayrollTests
         Return frm
     End Function
 
-    ' The payroll for Friday 3/6/2026 with all employees loaded, Adams (hourly) showing.
-    Private Shared Function LoadedPayroll() As frmPayroll
+    ' The payroll for Friday 3/6/2026, or the end date given, with all employees loaded, Adams
+    ' (hourly) showing.
+    Private Shared Function LoadedPayroll(Optional ByVal strDateEnd As String = "03/06/2026") As frmPayroll
         Dim frm As frmPayroll = OpenPayroll()
-        Enter(frm.cboDateSelected, "03/06/2026", frm.cboEmployees)
+        Enter(frm.cboDateSelected, strDateEnd, frm.cboEmployees)
         frm.cboEmployees.SelectedIndex = 0
         frm.btnLoadEmployee.PerformClick()
         Return frm
@@ -182,10 +183,7 @@ Public Class PayrollTests
     <Fact>
     Public Sub MonthlyPeriodStartsOnTheFirst()
         Exec("UPDATE Company SET PayPeriodDesc = 'Monthly', PayPeriodInfo = NULL")
-        Dim frm As frmPayroll = OpenPayroll()
-        Enter(frm.cboDateSelected, "02/28/2027", frm.cboEmployees)
-        frm.cboEmployees.SelectedIndex = 0
-        frm.btnLoadEmployee.PerformClick()
+        Dim frm As frmPayroll = LoadedPayroll("02/28/2027")
         Assert.Equal("02/01/2027", frm.txtDateStartPeriod.Text)
         Enter(frm.cboDateSelected, "11/15/2026", frm.cboEmployees)
         Assert.Equal("10/16/2026", frm.txtDateStartPeriod.Text)
