@@ -36,8 +36,8 @@ Partial Public Class frmHistory
     Protected Sub InitilizeBinding()
         Try
             Dim dt As New DataTable
-            ' A non-date mstrDate, such as the blank text of an empty list, skips the reload. The
-            ' previous rows and button states stay on screen.
+            ' A non-date mstrDate, such as the blank text of an empty list, skips the query. The
+            ' previous rows are cleared, and the buttons turned off, in the Else below.
             If IsDate(mstrDate) Then
 
                 ' This Manual / non-Manual split must match the date list queries in
@@ -86,6 +86,13 @@ Partial Public Class frmHistory
                     btnFirst.Enabled = True
                     btnLast.Enabled = True
                 End If
+            Else
+                mdtReadDB.Clear()
+                btnEdit.Enabled = False
+                btnPrevious.Enabled = False
+                btnNext.Enabled = False
+                btnFirst.Enabled = False
+                btnLast.Enabled = False
             End If
         Catch
             ' Any failure while loading closes the whole form without a message.
@@ -231,113 +238,111 @@ Partial Public Class frmHistory
         End If
 
         If CType(sender, Binding).Control Is txtSSN Then
-            ' Each # drops leading zeros. For example, 123456789 shows as 123-45-6789, but
-            ' 12345678 shows as 12-34-5678.
-            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("###-##-####")
+            ' Each 0 keeps its digit, so 012345678 shows as 012-34-5678.
+            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("000-00-0000")
         End If
 
         If CType(sender, Binding).Control Is txtSalaryAnnual Then
-            ' Only the dates, the SSN and annual salary are checked before converting. The
-            ' branches below convert the value directly.
+            ' Each amount is checked before converting, so an empty one (DBNull) shows blank.
             If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
         End If
 
         If CType(sender, Binding).Control Is txtPayHourly Then
-            e.Value = CType(e.Value, Double).ToString("C")
+            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
         End If
 
         If CType(sender, Binding).Control Is txtGrossIncome Then
-            e.Value = CType(e.Value, Double).ToString("C")
+            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
         End If
 
         If CType(sender, Binding).Control Is txtGrossTaxableIncome Then
-            e.Value = CType(e.Value, Double).ToString("C")
+            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
         End If
 
         'New
         If CType(sender, Binding).Control Is txtGrossFICATaxableIncome Then
-            e.Value = CType(e.Value, Double).ToString("C")
+            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
         End If
 
         If CType(sender, Binding).Control Is txtGrossSSTaxableIncome Then
-            e.Value = CType(e.Value, Double).ToString("C")
+            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
         End If
         '/New
 
         If CType(sender, Binding).Control Is txtNetIncome Then
-            e.Value = CType(e.Value, Double).ToString("C")
+            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
         End If
 
         If CType(sender, Binding).Control Is txtPaySalary Then
-            e.Value = CType(e.Value, Double).ToString("C")
+            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
         End If
 
         If CType(sender, Binding).Control Is txtPayRegular Then
-            e.Value = CType(e.Value, Double).ToString("C")
+            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
         End If
 
         If CType(sender, Binding).Control Is txtPayOT Then
-            e.Value = CType(e.Value, Double).ToString("C")
+            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
         End If
 
         If CType(sender, Binding).Control Is txtPayVacation Then
-            e.Value = CType(e.Value, Double).ToString("C")
+            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
         End If
 
         If CType(sender, Binding).Control Is txtPaySick Then
-            e.Value = CType(e.Value, Double).ToString("C")
+            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
         End If
 
         If CType(sender, Binding).Control Is txtIncomeTax Then
-            e.Value = CType(e.Value, Double).ToString("C")
+            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
         End If
         If CType(sender, Binding).Control Is txtSStax Then
-            e.Value = CType(e.Value, Double).ToString("C")
+            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
         End If
         If CType(sender, Binding).Control Is txtMedicareTax Then
-            e.Value = CType(e.Value, Double).ToString("C")
+            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
         End If
         If CType(sender, Binding).Control Is txtStateIncomeTax Then
-            e.Value = CType(e.Value, Double).ToString("C")
+            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
         End If
         If CType(sender, Binding).Control Is txtFedUnEmpTax Then
-            e.Value = CType(e.Value, Double).ToString("C")
+            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
         End If
         If CType(sender, Binding).Control Is txtStateUnEmpTax Then
-            e.Value = CType(e.Value, Double).ToString("C")
+            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
         End If
 
 
         If CType(sender, Binding).Control Is txtUD1Val Then
-            e.Value = CType(e.Value, Double).ToString("C")
+            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
         End If
         If CType(sender, Binding).Control Is txtUD2Val Then
-            e.Value = CType(e.Value, Double).ToString("C")
+            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
         End If
         If CType(sender, Binding).Control Is txtUD3Val Then
-            e.Value = CType(e.Value, Double).ToString("C")
+            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
         End If
         If CType(sender, Binding).Control Is txtUD4Val Then
-            e.Value = CType(e.Value, Double).ToString("C")
+            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
         End If
         If CType(sender, Binding).Control Is txtUD5Val Then
-            e.Value = CType(e.Value, Double).ToString("C")
+            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
         End If
 
         If CType(sender, Binding).Control Is txtUDPay1Val Then
-            e.Value = CType(e.Value, Double).ToString("C")
+            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
         End If
         If CType(sender, Binding).Control Is txtUDPay2Val Then
-            e.Value = CType(e.Value, Double).ToString("C")
+            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
         End If
         If CType(sender, Binding).Control Is txtUDPay3Val Then
-            e.Value = CType(e.Value, Double).ToString("C")
+            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
         End If
         If CType(sender, Binding).Control Is txtUDPay4Val Then
-            e.Value = CType(e.Value, Double).ToString("C")
+            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
         End If
         If CType(sender, Binding).Control Is txtUDPay5Val Then
-            e.Value = CType(e.Value, Double).ToString("C")
+            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
         End If
 
     End Sub
@@ -506,6 +511,7 @@ Partial Public Class frmHistory
             Dim f As New frmManualData()
             f.strDate = mstrDate
             f.ShowDialog()
+            f.Dispose()
 
         End If
 
@@ -514,6 +520,7 @@ Partial Public Class frmHistory
             f.strDate = mstrDate
             f.blnEdit = True
             f.ShowDialog()
+            f.Dispose()
         End If
         Call InitilizeBinding()
 

@@ -321,8 +321,9 @@ Partial Public Class frmManualData
     End Sub
     ''' <summary>
     ''' Validates the box only when the user changed it. Non-numeric text keeps focus here and sets
-    ''' mblnInputError. Numeric text is normalised, written to the current row, and gross pay is
-    ''' recalculated. The other pay and user-defined wage handlers below follow the same steps.
+    ''' mblnInputError. Numeric text is normalised, written to the current row, and gross and net
+    ''' pay are recalculated. The other pay and user-defined wage handlers below follow the same
+    ''' steps.
     ''' </summary>
     Private Sub txtPayRegular_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPayRegular.Leave
         ' The flag is reset on every Leave, so it reflects only the field most recently left.
@@ -338,9 +339,9 @@ Partial Public Class frmManualData
                 ' again.
                 Exit Sub
             Else
-                ' CSng keeps about seven significant digits, so the text is normalised and can
-                ' lose cents. For example, 1234567.89 becomes 1234568.
-                Me.txtPayRegular.Text = CSng(Me.txtPayRegular.Text)
+                ' CDbl normalises the text and keeps its cents. For example, 123456.780 becomes
+                ' 123456.78.
+                Me.txtPayRegular.Text = CDbl(Me.txtPayRegular.Text)
                 ' bmb.Position is used as the row index into mdtReadDB, so both must list the
                 ' records in the same order.
                 mdtReadDB.Rows(bmb.Position).Item("PayRegular") = Me.txtPayRegular.Text
@@ -359,7 +360,7 @@ Partial Public Class frmManualData
                 mblnInputError = True
                 Exit Sub
             Else
-                Me.txtPaySalary.Text = CSng(Me.txtPaySalary.Text)
+                Me.txtPaySalary.Text = CDbl(Me.txtPaySalary.Text)
                 mdtReadDB.Rows(bmb.Position).Item("PaySalary") = Me.txtPaySalary.Text
                 CalcGrossIncome()
             End If
@@ -376,7 +377,7 @@ Partial Public Class frmManualData
                 mblnInputError = True
                 Exit Sub
             Else
-                Me.txtPayOT.Text = CSng(Me.txtPayOT.Text)
+                Me.txtPayOT.Text = CDbl(Me.txtPayOT.Text)
                 mdtReadDB.Rows(bmb.Position).Item("PayOT") = Me.txtPayOT.Text
                 CalcGrossIncome()
             End If
@@ -393,7 +394,7 @@ Partial Public Class frmManualData
                 mblnInputError = True
                 Exit Sub
             Else
-                Me.txtPaySick.Text = CSng(Me.txtPaySick.Text)
+                Me.txtPaySick.Text = CDbl(Me.txtPaySick.Text)
                 mdtReadDB.Rows(bmb.Position).Item("PaySick") = Me.txtPaySick.Text
                 CalcGrossIncome()
             End If
@@ -410,7 +411,7 @@ Partial Public Class frmManualData
                 mblnInputError = True
                 Exit Sub
             Else
-                Me.txtPayVacation.Text = CSng(Me.txtPayVacation.Text)
+                Me.txtPayVacation.Text = CDbl(Me.txtPayVacation.Text)
                 mdtReadDB.Rows(bmb.Position).Item("PayVacation") = Me.txtPayVacation.Text
                 CalcGrossIncome()
             End If
@@ -427,7 +428,7 @@ Partial Public Class frmManualData
                 mblnInputError = True
                 Exit Sub
             Else
-                Me.txtUDPay1Val.Text = CSng(Me.txtUDPay1Val.Text)
+                Me.txtUDPay1Val.Text = CDbl(Me.txtUDPay1Val.Text)
                 mdtReadDB.Rows(bmb.Position).Item("UDPay1Val") = Me.txtUDPay1Val.Text
                 CalcGrossIncome()
             End If
@@ -444,7 +445,7 @@ Partial Public Class frmManualData
                 mblnInputError = True
                 Exit Sub
             Else
-                Me.txtUDPay2Val.Text = CSng(Me.txtUDPay2Val.Text)
+                Me.txtUDPay2Val.Text = CDbl(Me.txtUDPay2Val.Text)
                 mdtReadDB.Rows(bmb.Position).Item("UDPay2Val") = Me.txtUDPay2Val.Text
                 CalcGrossIncome()
             End If
@@ -461,7 +462,7 @@ Partial Public Class frmManualData
                 mblnInputError = True
                 Exit Sub
             Else
-                Me.txtUDPay3Val.Text = CSng(Me.txtUDPay3Val.Text)
+                Me.txtUDPay3Val.Text = CDbl(Me.txtUDPay3Val.Text)
                 mdtReadDB.Rows(bmb.Position).Item("UDPay3Val") = Me.txtUDPay3Val.Text
                 CalcGrossIncome()
             End If
@@ -478,7 +479,7 @@ Partial Public Class frmManualData
                 mblnInputError = True
                 Exit Sub
             Else
-                Me.txtUDPay4Val.Text = CSng(Me.txtUDPay4Val.Text)
+                Me.txtUDPay4Val.Text = CDbl(Me.txtUDPay4Val.Text)
                 mdtReadDB.Rows(bmb.Position).Item("UDPay4Val") = Me.txtUDPay4Val.Text
                 CalcGrossIncome()
             End If
@@ -495,7 +496,7 @@ Partial Public Class frmManualData
                 mblnInputError = True
                 Exit Sub
             Else
-                Me.txtUDPay5Val.Text = CSng(Me.txtUDPay5Val.Text)
+                Me.txtUDPay5Val.Text = CDbl(Me.txtUDPay5Val.Text)
                 mdtReadDB.Rows(bmb.Position).Item("UDPay5Val") = Me.txtUDPay5Val.Text
                 CalcGrossIncome()
             End If
@@ -512,10 +513,10 @@ Partial Public Class frmManualData
                 mblnInputError = True
                 Exit Sub
             Else
-                Me.txtIncomeTax.Text = CSng(Me.txtIncomeTax.Text)
+                Me.txtIncomeTax.Text = CDbl(Me.txtIncomeTax.Text)
                 mdtReadDB.Rows(bmb.Position).Item("IncomeTax") = Me.txtIncomeTax.Text
                 ' Tax fields recalculate net income only, while the pay fields above recalculate
-                ' gross income.
+                ' gross income, and net income from it.
                 CalcNetIncome()
             End If
         End If
@@ -532,7 +533,7 @@ Partial Public Class frmManualData
             mblnInputError = True
             Exit Sub
         Else
-            Me.txtSStax.Text = CSng(Me.txtSStax.Text)
+            Me.txtSStax.Text = CDbl(Me.txtSStax.Text)
         End If
         ' Only a changed value is written to the row and triggers a net income recalculation.
         If Me.txtSStax.Modified = True Then

@@ -8,9 +8,10 @@ Partial Public Class frmManualData
 
 	''' <summary>
 	''' Acts only when the user changed the text. On bad input, focus goes back and Exit Sub skips
-	''' the Modified reset, so the next Leave checks the value again. On good input, the CSng round
-	''' trip normalizes the text (for example "12.50" becomes "12.5"). The value is then written to
-	''' the current row, and net pay is recalculated.
+	''' the Modified reset, so the next Leave checks the value again. On good input, the CDbl round
+	''' trip normalizes the text (for example "12.50" becomes "12.5"; the user-defined deductions,
+	''' which the row holds as Single, go through CSng). The value is then written to the current
+	''' row, and net pay is recalculated.
 	''' </summary>
 	Private Sub txtMedicareTax_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMedicareTax.Leave
 		mblnInputError = False
@@ -22,7 +23,7 @@ Partial Public Class frmManualData
 				mblnInputError = True
                 Exit Sub
             Else
-                txtMedicareTax.Text = CStr(CSng(txtMedicareTax.Text))
+                txtMedicareTax.Text = CStr(CDbl(txtMedicareTax.Text))
                 Me.mdtReadDB.Rows(Me.bmb.Position).Item("MedicareTax") = txtMedicareTax.Text
                 CalcNetIncome()
             End If
@@ -42,7 +43,7 @@ Partial Public Class frmManualData
                 mblnInputError = True
                 Exit Sub
             Else
-                txtStateIncomeTax.Text = CStr(CSng(txtStateIncomeTax.Text))
+                txtStateIncomeTax.Text = CStr(CDbl(txtStateIncomeTax.Text))
                 Me.mdtReadDB.Rows(Me.bmb.Position).Item("StateIncomeTax") = txtStateIncomeTax.Text
                 CalcNetIncome()
             End If
@@ -162,7 +163,7 @@ Partial Public Class frmManualData
             mblnInputError = True
             Exit Sub
         Else
-            txtSalaryAnnual.Text = CStr(CSng(txtSalaryAnnual.Text))
+            txtSalaryAnnual.Text = CStr(CDbl(txtSalaryAnnual.Text))
         End If
     End Sub
 
@@ -175,7 +176,7 @@ Partial Public Class frmManualData
             mblnInputError = True
             Exit Sub
         Else
-            txtPayHourly.Text = CStr(CSng(txtPayHourly.Text))
+            txtPayHourly.Text = CStr(CDbl(txtPayHourly.Text))
         End If
     End Sub
 
@@ -203,7 +204,7 @@ Partial Public Class frmManualData
             mblnInputError = True
             Exit Sub
         Else
-            txtFedUnEmpTax.Text = CStr(CSng(txtFedUnEmpTax.Text))
+            txtFedUnEmpTax.Text = CStr(CDbl(txtFedUnEmpTax.Text))
         End If
 
     End Sub
@@ -217,7 +218,7 @@ Partial Public Class frmManualData
             mblnInputError = True
             Exit Sub
         Else
-            txtStateUnEmpTax.Text = CStr(CSng(txtStateUnEmpTax.Text))
+            txtStateUnEmpTax.Text = CStr(CDbl(txtStateUnEmpTax.Text))
         End If
 
     End Sub
@@ -231,7 +232,7 @@ Partial Public Class frmManualData
             mblnInputError = True
             Exit Sub
         Else
-            txtGrossTaxableIncome.Text = CStr(CSng(txtGrossTaxableIncome.Text))
+            txtGrossTaxableIncome.Text = CStr(CDbl(txtGrossTaxableIncome.Text))
         End If
 
     End Sub
@@ -245,7 +246,7 @@ Partial Public Class frmManualData
             mblnInputError = True
             Exit Sub
         Else
-            txtGrossFICATaxableIncome.Text = CStr(CSng(txtGrossFICATaxableIncome.Text))
+            txtGrossFICATaxableIncome.Text = CStr(CDbl(txtGrossFICATaxableIncome.Text))
         End If
 
     End Sub
@@ -259,7 +260,7 @@ Partial Public Class frmManualData
             mblnInputError = True
             Exit Sub
         Else
-            txtGrossSSTaxableIncome.Text = CStr(CSng(txtGrossSSTaxableIncome.Text))
+            txtGrossSSTaxableIncome.Text = CStr(CDbl(txtGrossSSTaxableIncome.Text))
         End If
 
     End Sub
@@ -285,6 +286,7 @@ Partial Public Class frmManualData
         frmEmployeeDataAdd.blnAdd = True
         frmEmployeeDataAdd.strSSN = Me.txtSSN.Text
         frmEmployeeDataAdd.ShowDialog()
+        frmEmployeeDataAdd.Dispose()
     End Sub
     ''' <summary>
     ''' Does nothing when the binding has no rows. No and Cancel both leave the record alone.
@@ -328,29 +330,29 @@ Partial Public Class frmManualData
         LoadUDDescIntoTempArchiveEditAddTbl()
     End Sub
     ''' <summary>
-    ''' Gross pay is the sum of the ten earnings fields. Any non-numeric field makes CSng throw. The
+    ''' Gross pay is the sum of the ten earnings fields. Any non-numeric field makes CDbl throw. The
     ''' "F" format keeps two decimals, so 1234.5 shows as "1234.50". The edit time is stamped on the
-    ''' row.
+    ''' row, and net pay is recalculated from the new gross.
     ''' </summary>
     Private Sub CalcGrossIncome()
-        Dim GrossIncome As Single
-        GrossIncome = CSng(txtPaySalary.Text) + CSng(txtPayRegular.Text) + CSng(txtPayOT.Text) + CSng(txtPayVacation.Text) + CSng(txtPaySick.Text) + CSng(txtUDPay1Val.Text) + CSng(txtUDPay2Val.Text) + CSng(txtUDPay3Val.Text) + CSng(txtUDPay4Val.Text) + CSng(txtUDPay5Val.Text)
+        Dim GrossIncome As Double
+        GrossIncome = CDbl(txtPaySalary.Text) + CDbl(txtPayRegular.Text) + CDbl(txtPayOT.Text) + CDbl(txtPayVacation.Text) + CDbl(txtPaySick.Text) + CDbl(txtUDPay1Val.Text) + CDbl(txtUDPay2Val.Text) + CDbl(txtUDPay3Val.Text) + CDbl(txtUDPay4Val.Text) + CDbl(txtUDPay5Val.Text)
         txtGrossIncome.Text = CStr(GrossIncome.ToString("F"))
         Me.mdtReadDB.Rows(bmb.Position).Item("GrossIncome") = GrossIncome.ToString("F")
         Me.mdtReadDB.Rows(bmb.Position).Item("DateLastEdit") = Now
-
+        CalcNetIncome()
     End Sub
     ''' <summary>
     ''' Net pay is gross minus nine deductions, read from txtGrossIncome rather than recomputed, so
     ''' the gross text must already be current. Every field must hold numeric text, hidden UD fields
-    ''' included, or CSng throws InvalidCastException. The row stores the Single parsed back from
+    ''' included, or CDbl throws InvalidCastException. The row stores the Double parsed back from
     ''' the two-decimal text, so 812.347 is stored as 812.35.
     ''' </summary>
     Private Sub CalcNetIncome()
-        Dim NetIncome As Single
-        NetIncome = CSng(txtGrossIncome.Text) - CSng(txtIncomeTax.Text) - CSng(txtStateIncomeTax.Text) - CSng(txtSStax.Text) - CSng(txtMedicareTax.Text) - CSng(txtUD1Val.Text) - CSng(txtUD2Val.Text) - CSng(txtUD3Val.Text) - CSng(txtUD4Val.Text) - CSng(txtUD5Val.Text)
+        Dim NetIncome As Double
+        NetIncome = CDbl(txtGrossIncome.Text) - CDbl(txtIncomeTax.Text) - CDbl(txtStateIncomeTax.Text) - CDbl(txtSStax.Text) - CDbl(txtMedicareTax.Text) - CDbl(txtUD1Val.Text) - CDbl(txtUD2Val.Text) - CDbl(txtUD3Val.Text) - CDbl(txtUD4Val.Text) - CDbl(txtUD5Val.Text)
         txtNetIncome.Text = CStr(NetIncome.ToString("F"))
-        Me.mdtReadDB.Rows(bmb.Position).Item("NetIncome") = CSng(txtNetIncome.Text)
+        Me.mdtReadDB.Rows(bmb.Position).Item("NetIncome") = CDbl(txtNetIncome.Text)
         Me.mdtReadDB.Rows(bmb.Position).Item("DateLastEdit") = Now
     End Sub
     ''' <summary>
@@ -388,13 +390,12 @@ Partial Public Class frmManualData
         strSQL = "SELECT * FROM UDPayrollDeductions Order by  ID"
         mdteUDPayrollDeductions = New DataTable
         DBH.GetTable(mdteUDPayrollDeductions, strSQL, mstrCnnPayroll)
-        ' The array has slots 0 to 5, so a table with more than six rows raises
-        ' IndexOutOfRangeException. Only slots 0 to 4 go into the UPDATE. Unfilled slots stay
-        ' Nothing and concatenate as an empty string.
+        ' Only the first five rows are read, into slots 0 to 4, which go into the UPDATE.
+        ' Unfilled slots stay Nothing and concatenate as an empty string.
         Dim strUD(5) As String
         x = 0
         If mdteUDPayrollDeductions.Rows.Count > 0 Then
-            For x = 0 To mdteUDPayrollDeductions.Rows.Count - 1
+            For x = 0 To Math.Min(mdteUDPayrollDeductions.Rows.Count, 5) - 1
                 ' Quotes are doubled here because the description is pasted into a quoted SQL
                 ' literal below.
                 strUD(x) = Replace(mdteUDPayrollDeductions.Rows(x).Item("Description").ToString, "'", "''")
@@ -414,7 +415,7 @@ Partial Public Class frmManualData
         Dim strUDPay(5) As String
         x = 0
         If mdteUDPayrollWages.Rows.Count > 0 Then
-            For x = 0 To mdteUDPayrollWages.Rows.Count - 1
+            For x = 0 To Math.Min(mdteUDPayrollWages.Rows.Count, 5) - 1
                 strUDPay(x) = Replace(mdteUDPayrollWages.Rows(x).Item("Description").ToString, "'", "''")
             Next
         End If

@@ -477,10 +477,16 @@ Partial Public Class frmManualData
         End If
 
         If CType(sender, Binding).Control Is Me.txtPaySalary Then
+            If IsNumeric(e.Value) = False Then
+                e.Value = 0
+            End If
             e.Value = CDbl(e.Value).ToString("F")
         End If
 
         If CType(sender, Binding).Control Is Me.txtPayRegular Then
+            If IsNumeric(e.Value) = False Then
+                e.Value = 0
+            End If
             e.Value = CDbl(e.Value).ToString("F")
         End If
 

@@ -363,7 +363,7 @@ Partial Public Class frmPayroll
         ' The upper bound must equal the highest filled slot, which is 37.
         For iLoop = 0 To 37
             AddHandler objBindingCollection(iLoop).Format, AddressOf DataFormat
-            AddHandler objBindingCollection(iLoop).Format, AddressOf DataParse
+            AddHandler objBindingCollection(iLoop).Parse, AddressOf DataParse
 
         Next
     End Sub

@@ -31,10 +31,10 @@ Partial Public Class frmPayroll
             End If
         End If
         ' Only a value that is already numeric is masked; text that already has dashes fails
-        ' IsNumeric and is shown unchanged. For example, 123456789 becomes "123-45-6789".
+        ' IsNumeric and is shown unchanged. For example, 012345678 becomes "012-34-5678".
         If CType(sender, System.Windows.Forms.Binding).Control Is txtSSN Then
             If IsNumeric(e.Value) Then
-                e.Value = CDbl(e.Value).ToString("###-##-####")
+                e.Value = CDbl(e.Value).ToString("000-00-0000")
             End If
         End If
         If CType(sender, System.Windows.Forms.Binding).Control Is txtSalaryAnnual Then

@@ -15,11 +15,9 @@ Partial Public Class frmPayroll
         If txtHrsOT.Modified Then
             ErrorProvider1.SetError(txtHrsOT, "")
             If Not IsNumeric(txtHrsOT.Text) Then
-                ' A blank entry is shown as 0 and the handler returns at once, before the row is
-                ' written or pay is recalculated.
+                ' A blank entry is shown as 0, and 0 is written to the row below.
                 If Trim(txtHrsOT.Text) = "" Then
                     txtHrsOT.Text = 0
-                    Exit Sub
                 Else
                     ' Non-numeric text leaves the row untouched and puts focus back in the box,
                     ' and mblnInputError stays True until the next Leave.
@@ -51,7 +49,6 @@ Partial Public Class frmPayroll
             If Not IsNumeric(txtHrsSick.Text) Then
                 If Trim(txtHrsSick.Text) = "" Then
                     txtHrsSick.Text = 0
-                    Exit Sub
                 Else
                     ErrorProvider1.SetError(txtHrsSick, "Must be greater than or equal to zero")
                     txtHrsSick.Focus()
@@ -78,7 +75,6 @@ Partial Public Class frmPayroll
             If Not IsNumeric(txtHrsVacation.Text) Then
                 If Trim(txtHrsVacation.Text) = "" Then
                     txtHrsVacation.Text = 0
-                    Exit Sub
                 Else
                     ErrorProvider1.SetError(txtHrsVacation, "Must be greater than or equal to zero")
                     txtHrsVacation.Focus()
@@ -106,7 +102,6 @@ Partial Public Class frmPayroll
             If Not IsNumeric(txtUDPay1Val.Text) Then
                 If Trim(txtUDPay1Val.Text) = "" Then
                     txtUDPay1Val.Text = 0
-                    Exit Sub
                 Else
                     ErrorProvider1.SetError(txtUDPay1Val, "Must be greater than or equal to zero")
                     txtUDPay1Val.Focus()
@@ -133,7 +128,6 @@ Partial Public Class frmPayroll
             If Not IsNumeric(txtUDPay2Val.Text) Then
                 If Trim(txtUDPay2Val.Text) = "" Then
                     txtUDPay2Val.Text = 0
-                    Exit Sub
                 Else
                     ErrorProvider1.SetError(txtUDPay2Val, "Must be greater than or equal to zero")
                     txtUDPay2Val.Focus()
@@ -161,7 +155,6 @@ Partial Public Class frmPayroll
             If Not IsNumeric(txtUDPay3Val.Text) Then
                 If Trim(txtUDPay3Val.Text) = "" Then
                     txtUDPay3Val.Text = 0
-                    Exit Sub
                 Else
                     ErrorProvider1.SetError(txtUDPay3Val, "Must be greater than or equal to zero")
                     txtUDPay3Val.Focus()
@@ -188,7 +181,6 @@ Partial Public Class frmPayroll
             If Not IsNumeric(txtUDPay4Val.Text) Then
                 If Trim(txtUDPay4Val.Text) = "" Then
                     txtUDPay4Val.Text = 0
-                    Exit Sub
                 Else
                     ErrorProvider1.SetError(txtUDPay4Val, "Must be greater than or equal to zero")
                     txtUDPay4Val.Focus()
@@ -216,7 +208,6 @@ Partial Public Class frmPayroll
             If Not IsNumeric(txtUDPay5Val.Text) Then
                 If Trim(txtUDPay5Val.Text) = "" Then
                     txtUDPay5Val.Text = 0
-                    Exit Sub
                 Else
                     ErrorProvider1.SetError(txtUDPay5Val, "Must be greater than or equal to zero")
                     txtUDPay5Val.Focus()
@@ -245,7 +236,6 @@ Partial Public Class frmPayroll
             If Not IsNumeric(txtUD1Input.Text) Then
                 If Trim(txtUD1Input.Text) = "" Then
                     txtUD1Input.Text = 0
-                    Exit Sub
                 Else
                     ErrorProvider1.SetError(txtUD1Input, "Must be greater than or equal to zero")
                     txtUD1Input.Focus()
@@ -274,7 +264,6 @@ Partial Public Class frmPayroll
             If Not IsNumeric(txtUD2Input.Text) Then
                 If Trim(txtUD2Input.Text) = "" Then
                     txtUD2Input.Text = 0
-                    Exit Sub
                 Else
                     ErrorProvider1.SetError(txtUD2Input, "Must be greater than or equal to zero")
                     txtUD2Input.Focus()
@@ -302,7 +291,6 @@ Partial Public Class frmPayroll
             If Not IsNumeric(txtUD3Input.Text) Then
                 If Trim(txtUD3Input.Text) = "" Then
                     txtUD3Input.Text = 0
-                    Exit Sub
                 Else
                     ErrorProvider1.SetError(txtUD3Input, "Must be greater than or equal to zero")
                     txtUD3Input.Focus()
@@ -331,7 +319,6 @@ Partial Public Class frmPayroll
             If Not IsNumeric(txtUD4Input.Text) Then
                 If Trim(txtUD4Input.Text) = "" Then
                     txtUD4Input.Text = 0
-                    Exit Sub
                 Else
                     ErrorProvider1.SetError(txtUD4Input, "Must be greater than or equal to zero")
                     txtUD4Input.Focus()
@@ -359,7 +346,6 @@ Partial Public Class frmPayroll
             If Not IsNumeric(txtUD5Input.Text) Then
                 If Trim(txtUD5Input.Text) = "" Then
                     txtUD5Input.Text = 0
-                    Exit Sub
                 Else
                     ErrorProvider1.SetError(txtUD5Input, "Must be greater than or equal to zero")
                     txtUD5Input.Focus()

@@ -39,9 +39,10 @@ Partial Public Class frmPayroll
         Dim intIndex As Integer = 0
         Dim strMark As String
 
-        ' Only slots 0 to 4 reach the query, so only the first five deductions by ID get a label.
+        ' Only slots 0 to 4 reach the query, so only the first five deductions by ID are read and
+        ' get a label.
         If dtUDPayrollDeductions.Rows.Count > 0 Then
-            For intIndex = 0 To dtUDPayrollDeductions.Rows.Count - 1
+            For intIndex = 0 To Math.Min(dtUDPayrollDeductions.Rows.Count, 5) - 1
                 strUD(intIndex) = dtUDPayrollDeductions.Rows(intIndex)("Description").ToString
                 ' Taxable and FICATaxable must hold text that VB can convert to Boolean, such as
                 ' "True", "False" or a number.
@@ -78,8 +79,8 @@ Partial Public Class frmPayroll
         intIndex = 0
         If dtUDPayrollWages.Rows.Count > 0 Then
             ' Earnings labels get no tax marks. As with deductions, only the first five by ID are
-            ' written.
-            For intIndex = 0 To dtUDPayrollWages.Rows.Count - 1
+            ' read and written.
+            For intIndex = 0 To Math.Min(dtUDPayrollWages.Rows.Count, 5) - 1
                 strPay(intIndex) = dtUDPayrollWages.Rows(intIndex)("Description").ToString
             Next
         End If

@@ -606,23 +606,21 @@ Partial Public Class frmPayroll
         If txtHrsRegular.Modified Then
             ErrorProvider1.SetError(txtHrsRegular, "")
             If Not IsNumeric(txtHrsRegular.Text) Then
-                ' A blank entry becomes 0 instead of an error.
+                ' A blank entry becomes 0 instead of an error, and 0 is written to the row.
                 If Trim(txtHrsRegular.Text) = "" Then
                     txtHrsRegular.Text = 0
-                    Exit Sub
                 Else
                     ErrorProvider1.SetError(txtHrsRegular, "Must be greater than or equal to zero")
                     txtHrsRegular.Focus()
                     mblnInputError = True
                     Exit Sub
                 End If
-            Else
-                ' The value is stored as Single, so "40" becomes 40.0. CalcPayrollAll then runs
-                ' for that row, and the fields reload to show the result.
-                mdtReadDB.Rows(bmb.Position).Item("HrsRegular") = CSng(txtHrsRegular.Text)
-                CalcPayrollAll(bmb.Position)
-                LoadText()
             End If
+            ' The value is stored as Single, so "40" becomes 40.0. CalcPayrollAll then runs for
+            ' that row, and the fields reload to show the result.
+            mdtReadDB.Rows(bmb.Position).Item("HrsRegular") = CSng(txtHrsRegular.Text)
+            CalcPayrollAll(bmb.Position)
+            LoadText()
         End If
         ' Cleared so a later Leave without edits does not recalculate.
         txtHrsRegular.Modified = False

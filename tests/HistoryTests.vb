@@ -24,7 +24,8 @@ Public Class HistoryTests
 
     <Fact>
     Public Sub ManualRecordIsAddedToTheArchive()
-        For i As Integer = 1 To 5
+        ' Items past the fifth are left out.
+        For i As Integer = 1 To 7
             Exec("INSERT INTO UDPayrollDeductions (ID, Description, Taxable) VALUES (" & i & ", '" & If(i = 1, "Union", "") & "', 0)")
             Exec("INSERT INTO UDPayrollWages (ID, Description) VALUES (" & i & ", '" & If(i = 1, "Bonus", "") & "')")
         Next
@@ -65,6 +66,9 @@ Public Class HistoryTests
         Assert.Equal("1 of 1", frm.lblRecord.Text)
         Enter(frm.txtIncomeTax, "150", frm.BtnEmployee)
         Assert.Equal("850.00", frm.txtNetIncome.Text)
+        ' An amount of eight digits keeps its cents.
+        Enter(frm.txtPayRegular, "123456.78", frm.BtnEmployee)
+        Assert.Equal({"123456.78", "123306.78"}, {frm.txtPayRegular.Text, frm.txtNetIncome.Text})
         frm.BtnEmployee.PerformClick()
         Application.DoEvents()
 
@@ -72,7 +76,7 @@ Public Class HistoryTests
         Assert.True(frm.IsDisposed)
         Dim row As DataRow = Table("SELECT * FROM PayrollArchive").Rows(0)
         Assert.Equal(150D, row("IncomeTax"))
-        Assert.Equal(850D, row("NetIncome"))
+        Assert.Equal(New Decimal() {123456.78D, 123456.78D, 123306.78D}, {row("PayRegular"), row("GrossIncome"), row("NetIncome")})
     End Sub
 
     ' The close box with a changed amount saves it as the Employee button does, and the employee
@@ -192,5 +196,19 @@ Public Class HistoryTests
         frm.btnEdit.PerformClick()
         Check()
         Assert.Empty(Messages)
+    End Sub
+
+    ' Amounts left empty in the archive show blank in history and as 0.00 in the manual entries,
+    ' and an SSN stored without dashes keeps its leading zero.
+    <Fact>
+    Public Sub EmptyAmountsAndBareSSNsShow()
+        Archive("Manual", "2026-03-31", "Adams", 1000, 100)
+        Exec("UPDATE PayrollArchive SET SSN = '012345678', PaySalary = NULL, PayRate_HR = NULL, UD1Val = NULL")
+        Dim frm As New frmHistory
+        frm.Show()
+        frm.optManual.Checked = True
+        Assert.Equal({"1 of 1", "012-34-5678", "", 1000D.ToString("C")}, {frm.lblRecord.Text, frm.txtSSN.Text, frm.txtPayHourly.Text, frm.txtGrossIncome.Text})
+        Dim manualForm As frmManualData = Manual("012345678")
+        Assert.Equal({"1 of 1", "0.00", "1000.00"}, {manualForm.lblRecord.Text, manualForm.txtPaySalary.Text, manualForm.txtGrossIncome.Text})
     End Sub
 End Class

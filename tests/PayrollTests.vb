@@ -138,7 +138,13 @@ Public Class PayrollTests
         Assert.Contains("input errors", Messages.Single())
         Assert.Equal("1 of 2", frm.lblRecord.Text)
         Enter(frm.txtHrsRegular, "", frm.txtHrsOT)
-        Assert.Equal("0", frm.txtHrsRegular.Text)
+        Assert.Equal("0.00", frm.txtHrsRegular.Text)
+        ' Hours cleared after they were entered count as none.
+        Enter(frm.txtHrsRegular, "40", frm.txtHrsOT)
+        Enter(frm.txtHrsOT, "2", frm.txtHrsVacation)
+        Enter(frm.txtHrsRegular, "", frm.txtHrsOT)
+        Enter(frm.txtHrsOT, "", frm.txtHrsVacation)
+        Assert.Equal(Money(0), frm.txtGrossIncome.Text)
     End Sub
 
     <Fact>
@@ -192,5 +198,23 @@ Public Class PayrollTests
         Answers.Enqueue(DialogResult.No)
         frm.btnSubmitPayroll.PerformClick()
         Assert.Equal(#11/1/2026#, Archived("222-22-2222")("DateStartPeriod"))
+    End Sub
+
+    ' Items set up past the fifth are left out, as the five slots of the payroll have no room.
+    <Fact>
+    Public Sub ItemsPastTheFifthAreLeftOut()
+        For i As Integer = 6 To 7
+            Exec("INSERT INTO UDPayrollDeductions (ID, Description) VALUES (" & i & ", 'Extra')")
+            Exec("INSERT INTO UDPayrollWages (ID, Description) VALUES (" & i & ", 'Extra')")
+        Next
+        LoadedPayroll()
+        Dim adams As DataRow = Table("SELECT * FROM TempWageData WHERE SSN = '111-11-1111'").Rows(0)
+        Assert.Equal({"* 401(k)", "Bonus"}, {adams("UD1Desc"), adams("UDPay1Desc")})
+    End Sub
+
+    <Fact>
+    Public Sub SSNKeepsItsLeadingZero()
+        Exec("UPDATE Employee SET SSN = '012345678' WHERE LName = 'Adams'")
+        Assert.Equal("012-34-5678", LoadedPayroll().txtSSN.Text)
     End Sub
 End Class
