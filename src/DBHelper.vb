@@ -138,6 +138,7 @@ Friend Class DBHelper
 
             cmd.Connection.Open()
             cmd.ExecuteNonQuery()
+            DBExecuteNonQuery = True
 
             cnn.Close()
         Catch
@@ -445,7 +446,8 @@ Friend Class DBHelper
 
     ''' <summary>
     ''' Returns True when the caller should not submit: the user answered No or Cancel, or an error
-    ''' occurred. Returns False when no archived check matches or the user answers Yes.
+    ''' occurred, which is shown. Returns False when no archived check matches or the user answers
+    ''' Yes.
     ''' </summary>
     Protected Friend Function CheckFoundInArchive(ByVal strTableName As String, ByVal strDate As String) As Boolean
 
@@ -481,10 +483,12 @@ Friend Class DBHelper
 
                         'check to see if the check already exists in the payroll history
                         strQuery = "SELECT * FROM PayrollArchive where SSN = '" & Replace(strSSN, "'", "''") & "' And DateEndPeriod =#" & strDate & "#"
-                        ' GetTable appends rows, so this Clear is what stops an earlier employee's
-                        ' archive match from flagging every later employee.
+                        ' Fill appends rows, so this Clear is what stops an earlier employee's
+                        ' archive match from flagging every later employee. Fill is called here, not
+                        ' through GetTable, so a failed lookup reaches the Catch and blocks the
+                        ' submit.
                         tblTempTable2.Clear()
-                        GetTable(tblTempTable2, strQuery, strcnn)
+                        Call New OleDb.OleDbDataAdapter(strQuery, New OleDb.OleDbConnection(strcnn)).Fill(tblTempTable2)
 
                         If tblTempTable2.Rows.Count > 0 Then
                             strSSNs = strSSNs & vbCrLf & vbCrLf & Space(5) & strLName & ", " & strFName _
@@ -519,6 +523,7 @@ Friend Class DBHelper
             End If
 
         Catch
+            MsgBox("Unable to access data. " & vbCrLf & Err.Description)
             CheckFoundInArchive = True
         End Try
 

@@ -243,6 +243,7 @@ Public Class FileHelper
         ' Create a copy of the current Payroll database
         Try
             FileCopy(strPayrollPath, strFileToOpen)
+            CreateBackupPayrollFile = True
         Catch
             MsgBox("Backup Failed." & vbNewLine & Err.Description)
         End Try

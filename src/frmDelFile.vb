@@ -18,7 +18,7 @@ Public Class frmDelFile
     Private Sub frmDelFile_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Set drivelist to current app directory.
-        Me.drvList.ValueMember = VB.Mid(dbh.AppPath, 1, 3)
+        Me.drvList.Drive = VB.Mid(dbh.AppPath, 1, 3)
         ' Set the directory list to db sub-directory.
         Me.dirList.Path = dbh.AppPath() & "\UserDataBase"
 
@@ -73,7 +73,8 @@ Public Class frmDelFile
     End Sub
 
     Private Sub filList_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles filList.SelectedValueChanged
-        If mblnRename = True Then
+        ' A selection cleared by a folder change leaves the name empty in both modes.
+        If mblnRename = True And Me.filList.FileName <> "" Then
             ' Strips the dot and extension so only the base name shows; for example, "payroll.mde"
             ' with extension "mde" gives 11 - 3 - 1 = 7 characters, "payroll". The rename click
             ' adds the extension back.
@@ -102,16 +103,16 @@ Public Class frmDelFile
                     Exit Sub
                 End If
             End If
-            ' Dir returns an empty string when the file does not exist, so a missing file does
-            ' nothing.
-            If VB.FileSystem.Dir(strFN) <> "" Then
+            ' A missing file does nothing. File.Exists and File.Delete take the name as it is, so a
+            ' typed pattern such as *.mde names no file (Dir and Kill would match every file).
+            If File.Exists(strFN) Then
                 Dim intmsg As Integer
                 intmsg = MsgBox("Are you sure you want to delete this file? If deleted it cannot be recovered! ", _
                     MsgBoxStyle.YesNoCancel)
                 ' Only Yes deletes; No and Cancel both leave the file in place.
                 If intmsg = vbYes Then
                     ' Delete the file.
-                    VB.FileSystem.Kill(strFN)
+                    File.Delete(strFN)
                     MsgBox("File " & Me.txtfile.Text & " was deleted.")
                     Me.Close()
                 End If
@@ -132,8 +133,8 @@ Public Class frmDelFile
             If VB.FileSystem.Dir(strFN) <> "" Then
                 VB.FileSystem.Rename(strFN, strRename)
                 MsgBox("File rename was successful.")
-                ' The renamed file becomes the current file.
-                strPath = strRename
+                ' When the current file is renamed, the current file follows it.
+                If strFN = strPath Then strPath = strRename
                 Close()
             End If
         Catch

@@ -33,7 +33,8 @@ Public Class frmLogin
             Exit Sub
         End If
 
-        If Not Me.txtPassword.Text = strDBPassword Then
+        ' String.Equals compares case as well, which Option Compare Text would not.
+        If Not String.Equals(Me.txtPassword.Text, strDBPassword) Then
             Me.ErrorProvider1.SetError(Me.txtPassword, "Password Invalid")
             Exit Sub
         End If

@@ -76,16 +76,16 @@ Public Class frmLoginSetup
         End If
 
         If txtPassword.Visible = True Then
-            ' Under Option Compare Text this comparison ignores case, as does the match check
-            ' below.
-            If strDBPassword <> txtPassword.Text Then
+            ' String.Equals compares case as well, which Option Compare Text would not, as does
+            ' the match check below.
+            If Not String.Equals(strDBPassword, txtPassword.Text) Then
                 MsgBox("The value entered for the Current Password field is incorrect")
                 ErrorProvider1.SetError(txtPassword, "Password Incorrect")
                 dlgResult = System.Windows.Forms.DialogResult.None
             End If
         End If
 
-        If txtPassword1.Visible = True And Not (txtPassword1.Text = txtPassword2.Text) Then
+        If txtPassword1.Visible = True And Not String.Equals(txtPassword1.Text, txtPassword2.Text) Then
             ErrorProvider1.SetError(txtPassword1, "Password don't match")
             ErrorProvider1.SetError(txtPassword2, "Password don't match")
             MsgBox("Your New / Verify Passwords do not match")

@@ -64,7 +64,17 @@ Public Class frmPrintCheck
 
         mstrDate = Format(cboPayrollDates.Text, "Short Date")
 
-
+        ' Once Load has filled the employee list, it is filled again, after All Employees, for the
+        ' period chosen.
+        Dim dt1 As DataTable = TryCast(cboEmployees.DataSource, DataTable)
+        If dt1 IsNot Nothing Then
+            Do While dt1.Rows.Count > 1
+                dt1.Rows.RemoveAt(1)
+            Loop
+            Dim da As New OleDb.OleDbDataAdapter("SELECT [SSN], [LName] , [FName],[LName] & ', ' & [FName] as FullName, [DateSubmitted] FROM PayrollArchive Where DateEndPeriod = ? Order By LName, FName, DateSubmitted", New OleDb.OleDbConnection(mstrCnn))
+            da.SelectCommand.Parameters.AddWithValue("@P0", CDate(cboPayrollDates.Text))
+            da.Fill(dt1)
+        End If
     End Sub
 
     Private Sub cboEmployees_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboEmployees.SelectedIndexChanged
@@ -93,7 +103,7 @@ Public Class frmPrintCheck
             Exit Sub
         End If
         Dim dt1 As New DataTable
-        ' Built once, for the period selected at load.
+        ' Built for the period selected at load; a later choice of period fills it again.
         strQuery = "SELECT [SSN], [LName] , [FName],[LName] & ', ' & [FName] as FullName, [DateSubmitted] FROM PayrollArchive Where DateEndPeriod =#" & _
         Me.cboPayrollDates.Text & "# Order By LName, FName, DateSubmitted"
 

@@ -104,11 +104,13 @@ Imports System.IO
         Dim frm As New frmDelFile
         frm.blnRename = True
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Private Sub mnuDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDelete.Click
         Dim frm As New frmDelFile
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Private Sub mnuImportTaxTables_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuImportTaxTables.Click
@@ -132,6 +134,7 @@ Imports System.IO
             If Not strDBPassword = "" Then
                 Dim frm As New frmLogin
                 frm.ShowDialog()
+                frm.Dispose()
 
             Else
                 Dim frm As New frmMain

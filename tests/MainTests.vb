@@ -89,8 +89,9 @@ Public Class MainTests
         Assert.Equal("Your password has been changed.", Messages.Single())
         Assert.Equal("Secret", dbh.ReadDBPW())
 
+        ' The password differs from the one stored in letter case only.
         OnDialog(Of frmLogin)(Sub(dlg)
-                                  dlg.txtPassword.Text = "Wrong"
+                                  dlg.txtPassword.Text = "secret"
                                   dlg.btnOK.PerformClick()
                                   Assert.Equal("Password Invalid", dlg.ErrorProvider1.GetError(dlg.txtPassword))
                                   dlg.txtPassword.Text = "Secret"
@@ -100,18 +101,19 @@ Public Class MainTests
         frm.mnuOpen.PerformClick()
         Check()
 
-        ' A wrong current password, then a new one that does not verify, are marked and refused,
-        ' and the dialog stays open (it is not closed) until a right entry changes the password.
+        ' A wrong current password, then a new one that does not verify, each wrong by case alone,
+        ' are marked and refused, and the dialog stays open (it is not closed) until a right entry
+        ' changes the password.
         OnDialog(Of frmLoginSetup)(Sub(dlg)
                                        Dim blnClosed As Boolean
                                        AddHandler dlg.FormClosed, Sub() blnClosed = True
-                                       dlg.txtPassword.Text = "Wrong"
+                                       dlg.txtPassword.Text = "secret"
                                        dlg.txtPassword1.Text = "New"
                                        dlg.txtPassword2.Text = "New"
                                        dlg.btnOK.PerformClick()
                                        Assert.Equal("Password Incorrect", dlg.ErrorProvider1.GetError(dlg.txtPassword))
                                        dlg.txtPassword.Text = "Secret"
-                                       dlg.txtPassword2.Text = "Old"
+                                       dlg.txtPassword2.Text = "new"
                                        dlg.btnOK.PerformClick()
                                        Assert.Equal("Password don't match", dlg.ErrorProvider1.GetError(dlg.txtPassword2))
                                        Assert.False(blnClosed)
@@ -149,6 +151,11 @@ Public Class MainTests
                                     dlg.filList.SelectedItem = "Test.mde"
                                     dlg.btnDelFile.PerformClick()
                                     Assert.Equal("This file is currently in use. It cannot be deleted.", Messages.Last)
+                                    ' A name typed as a pattern names no file.
+                                    dlg.txtfile.Text = "Acme*.mde"
+                                    Answers.Enqueue(DialogResult.Yes)
+                                    dlg.btnDelFile.PerformClick()
+                                    Assert.Equal("Acme.mde", Dir(Folder & "Acme.mde"))
                                     dlg.filList.SelectedItem = "Acme_Backup.mde"
                                     Answers.Enqueue(DialogResult.Yes)
                                     dlg.btnDelFile.PerformClick()
@@ -170,7 +177,7 @@ Public Class MainTests
         Check()
         Assert.Equal("File rename was successful.", Messages.Last)
         Assert.Equal("", Dir(Folder & "Acme.mde"))
-        Assert.Equal(Folder & "Payroll.mde", strPath)
+        Assert.Equal(Folder & "Test.mde", strPath)
         Assert.Equal("Adams", Employees(Folder & "Payroll.mde").Rows(0)("LName"))
     End Sub
 

@@ -90,8 +90,10 @@ Public Class ReportTests
         Assert.IsType(Of crptChecks)(rpt.CrystalReportViewer1.ReportSource)
         Assert.Equal({"987-65-4321 03/13"}, Rows(Bound(rpt)))
 
-        ' All Employees of the older date: its archived checks, not the manual entries.
+        ' All Employees of the older date: its archived checks, not the manual entries. The list
+        ' of employees follows the date.
         frm.cboPayrollDates.SelectedIndex = 1
+        Assert.Equal({"All Employees", "Adams, Ann", "Carter, Cy"}, frm.cboEmployees.Items.Cast(Of DataRowView).Select(Function(r) r("FullName").ToString))
         frm.cboEmployees.SelectedIndex = 0
         Assert.Equal({"123-45-6789 03/06"}, Rows(Bound(ChecksReport(frm))))
     End Sub
