@@ -147,9 +147,11 @@ Public Class frmCompany
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub frmCompany_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        ' Closing with pending changes runs the same save prompt as the Home button.
+        ' Closing with pending changes runs the same save prompt as the Home button, and goes on
+        ' once the changes are saved or dropped there.
         If btnSave.Enabled Then
             btnHome_Click(sender, e)
+            e.Cancel = btnSave.Enabled
         End If
     End Sub
 
@@ -189,8 +191,7 @@ Public Class frmCompany
             CancelRowUpdate()
             Me.Close()
         Else
-            ' Cancel also rejects the row's pending changes, then leaves the form open.
-            CancelRowUpdate()                                         'return to current row
+            ' Cancel leaves the form open with the edits intact.
             Exit Sub
         End If
     End Sub
@@ -380,6 +381,8 @@ Public Class frmCompany
         ' RejectChanges restores the bound columns of the current row, which is row 0 since
         ' Company holds one row.
         mdtReadDB.Rows(bmb.Position).RejectChanges()
+        ' The period options are not bound, so they are set again from the stored period.
+        LoadPayrollPeriod()
         btnSave.Enabled = False
         btnCancel.Enabled = False
     End Sub
@@ -503,27 +506,33 @@ Public Class frmCompany
 
             ' These strings must match exactly the ones SavePayrollSettingsToDataTable writes. An
             ' empty or unknown value leaves no option checked, and ValidData then reports a
-            ' missing period.
+            ' missing period. Checked is set before Select, which checks an option on Windows but,
+            ' under Mono, only while no other option is checked (as after a Cancel).
             Select Case strPayPeriodDesc
 
                 Case "Daily"
+                    optDaily.Checked = True
                     optDaily.Select()
 
                 Case "Weekly"
+                    optWeekly.Checked = True
                     optWeekly.Select()
                     ' Selects the stored weekday only if it equals one of the combo items.
                     ' Otherwise cboWeekDay.Text is empty and validation flags it.
                     cboWeekDay.SelectedItem = dtblPayrollPeriod.Rows(0)("PayPeriodInfo")
 
                 Case "Biweekly"
+                    optBiWeekly.Checked = True
                     optBiWeekly.Select()
                     ' Assigning the text raises TextChanged, which enables Save.
                     txtLastBiweekly.Text = dtblPayrollPeriod.Rows(0)("PayPeriodInfo")
 
                 Case "Semimonthly"
+                    optSemimonthly.Checked = True
                     optSemimonthly.Select()
 
                 Case "Monthly"
+                    optMonthly.Checked = True
                     optMonthly.Select()
 
             End Select

@@ -99,7 +99,7 @@ Public Class frmSSNReplace
         Dim SSNregex As New System.Text.RegularExpressions.Regex("^\s*\d{3}(-)\d{2}\1(\d{4})\s*$")
 
         If IsNumeric(txtSSNRename.Text) Then
-            mstrSSNReplace = CDbl(txtSSNRename.Text).ToString("###-##-####")
+            mstrSSNReplace = CDbl(txtSSNRename.Text).ToString("000-00-0000")
             txtSSNRename.Text = mstrSSNReplace
         End If
         If Not SSNregex.IsMatch(txtSSNRename.Text) Then

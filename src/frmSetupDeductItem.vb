@@ -137,9 +137,10 @@ Public Class frmSetupDeductItem
 
     Private Sub frmSetupWageItem_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         ' An enabled Save button marks unsaved edits. They go through the same validate-and-save
-        ' path as BntCompany before the form closes.
+        ' path as BntCompany, and an invalid limit, which leaves Save on, keeps the form open.
         If btnSave.Enabled = True Then
             BntCompany_Click(sender, e)
+            e.Cancel = btnSave.Enabled
         End If
     End Sub
 

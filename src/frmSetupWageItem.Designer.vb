@@ -143,7 +143,7 @@ Partial Class frmSetupWageItem
         '
         Me.Label6.BackColor = System.Drawing.SystemColors.Control
         Me.Label6.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.Label6.Location = New System.Drawing.Point(136, 274)
+        Me.Label6.Location = New System.Drawing.Point(136, 216)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(96, 32)
         Me.Label6.TabIndex = 95
@@ -308,7 +308,7 @@ Partial Class frmSetupWageItem
         '
         Me.btnDesc5.BackColor = System.Drawing.SystemColors.Control
         Me.btnDesc5.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.btnDesc5.Location = New System.Drawing.Point(128, 400)
+        Me.btnDesc5.Location = New System.Drawing.Point(552, 392)
         Me.btnDesc5.Name = "btnDesc5"
         Me.btnDesc5.Size = New System.Drawing.Size(93, 40)
         Me.btnDesc5.TabIndex = 448
@@ -318,7 +318,7 @@ Partial Class frmSetupWageItem
         '
         Me.btnDesc4.BackColor = System.Drawing.SystemColors.Control
         Me.btnDesc4.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.btnDesc4.Location = New System.Drawing.Point(128, 368)
+        Me.btnDesc4.Location = New System.Drawing.Point(552, 360)
         Me.btnDesc4.Name = "btnDesc4"
         Me.btnDesc4.Size = New System.Drawing.Size(93, 29)
         Me.btnDesc4.TabIndex = 447
@@ -338,7 +338,7 @@ Partial Class frmSetupWageItem
         '
         Me.btnDesc3.BackColor = System.Drawing.SystemColors.Control
         Me.btnDesc3.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.btnDesc3.Location = New System.Drawing.Point(128, 336)
+        Me.btnDesc3.Location = New System.Drawing.Point(552, 328)
         Me.btnDesc3.Name = "btnDesc3"
         Me.btnDesc3.Size = New System.Drawing.Size(93, 29)
         Me.btnDesc3.TabIndex = 445
@@ -348,7 +348,7 @@ Partial Class frmSetupWageItem
         '
         Me.btnDesc2.BackColor = System.Drawing.SystemColors.Control
         Me.btnDesc2.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.btnDesc2.Location = New System.Drawing.Point(128, 304)
+        Me.btnDesc2.Location = New System.Drawing.Point(552, 296)
         Me.btnDesc2.Name = "btnDesc2"
         Me.btnDesc2.Size = New System.Drawing.Size(93, 29)
         Me.btnDesc2.TabIndex = 444
@@ -358,7 +358,7 @@ Partial Class frmSetupWageItem
         '
         Me.btnDesc1.BackColor = System.Drawing.SystemColors.Control
         Me.btnDesc1.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.btnDesc1.Location = New System.Drawing.Point(128, 272)
+        Me.btnDesc1.Location = New System.Drawing.Point(552, 264)
         Me.btnDesc1.Name = "btnDesc1"
         Me.btnDesc1.Size = New System.Drawing.Size(93, 29)
         Me.btnDesc1.TabIndex = 443

@@ -69,10 +69,28 @@ Public Class CompanyTests
         Assert.True(frm.btnCancel.Enabled)
         frm.btnCancel.PerformClick()
         Assert.Equal("Acme Tools", frm.txtCompany.Text)
+        Assert.True(frm.optMonthly.Checked)
         Assert.False(frm.btnSave.Enabled)
         frm.btnHome.PerformClick()
         Assert.Empty(Messages)
         Assert.Equal({"Acme Tools", "Monthly"}, {Company()("EmployerName"), Company()("PayPeriodDesc")})
+    End Sub
+
+    ' The close box asks as Home does: Cancel keeps the form open with the edit, Yes saves it.
+    <Fact>
+    Public Sub CloseBoxKeepsTheEditOnCancel()
+        Exec("INSERT INTO Company (ID, EmployerName, PayPeriodDesc, StateUnempTaxRate, StateUnempWageLimit) VALUES (1, 'Acme Tools', 'Monthly', 2.7, 8500)")
+        Dim frm As New frmCompany
+        frm.Show()
+        Enter(frm.txtCompany, "Zenith", frm.txtTradeName)
+        Answers.Enqueue(DialogResult.Cancel)
+        frm.Close()
+        Assert.True(frm.Visible)
+        Assert.Equal("Zenith", frm.txtCompany.Text)
+        Answers.Enqueue(DialogResult.Yes)
+        frm.Close()
+        Assert.False(frm.Visible)
+        Assert.Equal("Zenith", Company()("EmployerName"))
     End Sub
 
     <Fact>
@@ -116,6 +134,16 @@ Public Class CompanyTests
         Assert.Equal({"Tips", "Mileage"}, {dt.Rows(0)("Description"), dt.Rows(1)("Description")})
     End Sub
 
+    ' Each custom wage description box takes the click made on it.
+    <Fact>
+    Public Sub WageDescriptionBoxesAreUncovered()
+        Dim frm As New frmSetupWageItem
+        frm.Show()
+        For Each box As TextBox In {frm.txtDesc1, frm.txtDesc2, frm.txtDesc3, frm.txtDesc4, frm.txtDesc5}
+            Assert.Same(box, frm.GetChildAtPoint(New Drawing.Point(box.Left + box.Width \ 2, box.Top + box.Height \ 2)))
+        Next
+    End Sub
+
     <Fact>
     Public Sub DeductionItemIsSavedWithItsLimitAndFlags()
         Dim frm As New frmSetupDeductItem
@@ -140,6 +168,8 @@ Public Class CompanyTests
         Enter(frm.txtLimit2, "ten", frm.txtDesc3)
         Assert.Equal("You must enter a number", frm.ErrorProvider1.GetError(frm.txtLimit2))
         frm.BntCompany.PerformClick()
+        Assert.True(frm.Visible)
+        frm.Close()
         Assert.True(frm.Visible)
         Assert.Equal("You must enter a number", frm.ErrorProvider1.GetError(frm.txtLimit2))
         Assert.IsType(Of DBNull)(Table("SELECT * FROM UDPayrollDeductions WHERE ID = 2").Rows(0)("Description"))

@@ -127,23 +127,23 @@ Public Class EmployeeTests
         Assert.Equal({"Tampa", 16.0F}, {Employees().Rows(0)("City"), Employees().Rows(0)("PayRate_Hr")})
     End Sub
 
-    ' Next and the list move through the employees; Delete asks, removes the one shown, and the
-    ' form moves to the one left.
+    ' Next and the list move through the employees (an SSN stored without dashes shows with its
+    ' leading zero); Delete asks, removes the one shown, and the form moves to the one left.
     <Fact>
     Public Sub EmployeesAreBrowsedAndDeleted()
         Employee("Adams", "111-11-1111", "FL")
-        Employee("Baker", "222-22-2222", "FL")
+        Employee("Baker", "022222222", "FL")
         Dim frm As New frmEmployee
         frm.Show()
         frm.btnNext.PerformClick()
-        Assert.Equal({"2 of 2", "Baker", "222-22-2222"}, {frm.lblRecord.Text, frm.txtLname.Text, frm.txtSSN.Text})
+        Assert.Equal({"2 of 2", "Baker", "022-22-2222"}, {frm.lblRecord.Text, frm.txtLname.Text, frm.txtSSN.Text})
         frm.cboEmployeeSelect.SelectedIndex = 0
         Assert.Equal({"1 of 2", "Adams"}, {frm.lblRecord.Text, frm.txtLname.Text})
         Answers.Enqueue(DialogResult.Yes)
         frm.btnDelete.PerformClick()
         Assert.Contains("delete this record", Messages.Single)
         Dim row As DataRow = Employees().Rows.Cast(Of DataRow).Single
-        Assert.Equal({"Baker", "222-22-2222"}, {row("LName"), row("SSN")})
+        Assert.Equal({"Baker", "022-22-2222"}, {row("LName"), row("SSN")})
         Assert.Equal({"1 of 1", "Baker"}, {frm.lblRecord.Text, frm.txtLname.Text})
     End Sub
 
@@ -233,7 +233,7 @@ Public Class EmployeeTests
                                        Enter(dlg.txtSSNRename, "555555555", dlg.btnReplace)
                                        Assert.Equal("555-55-5555", dlg.txtSSNRename.Text)
                                        dlg.btnReplace.PerformClick()
-                                       Enter(dlg.txtSSNRename, "987654321", dlg.btnReplace)
+                                       Enter(dlg.txtSSNRename, "087654321", dlg.btnReplace)
                                        dlg.btnReplace.PerformClick()
                                    End Sub)
         Raise(frm.lblSSN, "OnClick")
@@ -241,10 +241,10 @@ Public Class EmployeeTests
         Assert.Contains("used in payroll processing", Messages(0))
         Assert.Equal({"SSN was updated successfully"}, Messages.Skip(1))
         For Each tbl As String In {"Employee", "PayrollArchive", "TempWageData"}
-            Assert.Equal(1, Table("SELECT SSN FROM " & tbl & " WHERE SSN = '987-65-4321'").Rows.Count)
+            Assert.Equal(1, Table("SELECT SSN FROM " & tbl & " WHERE SSN = '087-65-4321'").Rows.Count)
             Assert.Equal(0, Table("SELECT SSN FROM " & tbl & " WHERE SSN = '123-45-6789'").Rows.Count)
         Next
         Raise(frm, "OnActivated")
-        Assert.Equal("987-65-4321", frm.txtSSN.Text)
+        Assert.Equal("087-65-4321", frm.txtSSN.Text)
     End Sub
 End Class
