@@ -33,7 +33,7 @@ Public Class frmLogin
             Exit Sub
         End If
 
-        ' String.Equals compares case as well, which Option Compare Text would not.
+        ' String.Equals compares letter case too, which Option Compare Text would ignore.
         If Not String.Equals(Me.txtPassword.Text, strDBPassword) Then
             Me.ErrorProvider1.SetError(Me.txtPassword, "Password Invalid")
             Exit Sub

@@ -76,8 +76,8 @@ Public Class frmLoginSetup
         End If
 
         If txtPassword.Visible = True Then
-            ' String.Equals compares case as well, which Option Compare Text would not, as does
-            ' the match check below.
+            ' String.Equals compares letter case too, which Option Compare Text would ignore; so
+            ' does the match check below.
             If Not String.Equals(strDBPassword, txtPassword.Text) Then
                 MsgBox("The value entered for the Current Password field is incorrect")
                 ErrorProvider1.SetError(txtPassword, "Password Incorrect")
