@@ -229,6 +229,8 @@ Partial Public Class frmHistory
     ''' currency format. For example, 1234.5 shows as $1,234.50 under US settings.
     ''' </summary>
     Private Sub DataFormat(ByVal sender As Object, ByVal e As System.Windows.Forms.ConvertEventArgs)
+        ' An empty column (DBNull), such as the hourly rate of a salaried employee, shows blank.
+        If IsDBNull(e.Value) Then Exit Sub
         If CType(sender, Binding).Control Is txtDateEndPeriod Then
             If IsDate(e.Value) Then e.Value = Format(CDate(e.Value), "MM/dd/yyyy")
         End If
@@ -243,106 +245,107 @@ Partial Public Class frmHistory
         End If
 
         If CType(sender, Binding).Control Is txtSalaryAnnual Then
-            ' Each amount is checked before converting, so an empty one (DBNull) shows blank.
+            ' Only the dates, the SSN and annual salary are checked before converting. The
+            ' branches below convert the value directly.
             If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
         End If
 
         If CType(sender, Binding).Control Is txtPayHourly Then
-            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
+            e.Value = CType(e.Value, Double).ToString("C")
         End If
 
         If CType(sender, Binding).Control Is txtGrossIncome Then
-            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
+            e.Value = CType(e.Value, Double).ToString("C")
         End If
 
         If CType(sender, Binding).Control Is txtGrossTaxableIncome Then
-            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
+            e.Value = CType(e.Value, Double).ToString("C")
         End If
 
         'New
         If CType(sender, Binding).Control Is txtGrossFICATaxableIncome Then
-            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
+            e.Value = CType(e.Value, Double).ToString("C")
         End If
 
         If CType(sender, Binding).Control Is txtGrossSSTaxableIncome Then
-            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
+            e.Value = CType(e.Value, Double).ToString("C")
         End If
         '/New
 
         If CType(sender, Binding).Control Is txtNetIncome Then
-            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
+            e.Value = CType(e.Value, Double).ToString("C")
         End If
 
         If CType(sender, Binding).Control Is txtPaySalary Then
-            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
+            e.Value = CType(e.Value, Double).ToString("C")
         End If
 
         If CType(sender, Binding).Control Is txtPayRegular Then
-            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
+            e.Value = CType(e.Value, Double).ToString("C")
         End If
 
         If CType(sender, Binding).Control Is txtPayOT Then
-            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
+            e.Value = CType(e.Value, Double).ToString("C")
         End If
 
         If CType(sender, Binding).Control Is txtPayVacation Then
-            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
+            e.Value = CType(e.Value, Double).ToString("C")
         End If
 
         If CType(sender, Binding).Control Is txtPaySick Then
-            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
+            e.Value = CType(e.Value, Double).ToString("C")
         End If
 
         If CType(sender, Binding).Control Is txtIncomeTax Then
-            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
+            e.Value = CType(e.Value, Double).ToString("C")
         End If
         If CType(sender, Binding).Control Is txtSStax Then
-            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
+            e.Value = CType(e.Value, Double).ToString("C")
         End If
         If CType(sender, Binding).Control Is txtMedicareTax Then
-            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
+            e.Value = CType(e.Value, Double).ToString("C")
         End If
         If CType(sender, Binding).Control Is txtStateIncomeTax Then
-            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
+            e.Value = CType(e.Value, Double).ToString("C")
         End If
         If CType(sender, Binding).Control Is txtFedUnEmpTax Then
-            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
+            e.Value = CType(e.Value, Double).ToString("C")
         End If
         If CType(sender, Binding).Control Is txtStateUnEmpTax Then
-            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
+            e.Value = CType(e.Value, Double).ToString("C")
         End If
 
 
         If CType(sender, Binding).Control Is txtUD1Val Then
-            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
+            e.Value = CType(e.Value, Double).ToString("C")
         End If
         If CType(sender, Binding).Control Is txtUD2Val Then
-            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
+            e.Value = CType(e.Value, Double).ToString("C")
         End If
         If CType(sender, Binding).Control Is txtUD3Val Then
-            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
+            e.Value = CType(e.Value, Double).ToString("C")
         End If
         If CType(sender, Binding).Control Is txtUD4Val Then
-            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
+            e.Value = CType(e.Value, Double).ToString("C")
         End If
         If CType(sender, Binding).Control Is txtUD5Val Then
-            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
+            e.Value = CType(e.Value, Double).ToString("C")
         End If
 
         If CType(sender, Binding).Control Is txtUDPay1Val Then
-            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
+            e.Value = CType(e.Value, Double).ToString("C")
         End If
         If CType(sender, Binding).Control Is txtUDPay2Val Then
-            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
+            e.Value = CType(e.Value, Double).ToString("C")
         End If
         If CType(sender, Binding).Control Is txtUDPay3Val Then
-            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
+            e.Value = CType(e.Value, Double).ToString("C")
         End If
         If CType(sender, Binding).Control Is txtUDPay4Val Then
-            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
+            e.Value = CType(e.Value, Double).ToString("C")
         End If
         If CType(sender, Binding).Control Is txtUDPay5Val Then
-            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("C")
+            e.Value = CType(e.Value, Double).ToString("C")
         End If
 
     End Sub

@@ -314,8 +314,8 @@ Partial Public Class frmManualData
         If IsDate(mdtReadDB.Rows(bmb.Position).Item("DateEndPeriod")) Then
             dtpEndPeriod.Value = CDate(mdtReadDB.Rows(bmb.Position).Item("DateEndPeriod"))
         End If
+        ' This also recalculates net pay.
         CalcGrossIncome()
-        CalcNetIncome()
         ' A freshly shown record has no pending edit to cancel.
         btnCancel.Enabled = False
     End Sub

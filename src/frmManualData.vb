@@ -224,8 +224,8 @@ Partial Public Class frmManualData
                     Me.dtpEndPeriod.Value = Now()
                 End If
 
+                ' This also recalculates net pay.
                 Call CalcGrossIncome()
-                Call CalcNetIncome()
 
                 mblnSaveData = False
 
