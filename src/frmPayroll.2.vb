@@ -2,20 +2,7 @@
 
 Imports System
 Imports System.Data.OleDb  ' Namespace for native OleDb .NET data provider.
-Imports ADODB
 Imports JRO
-Imports VBIDE
-Imports DorneVia.StringExtension
-Imports DorneVia.CGlobals
-Imports DorneVia.VCDataAccess
-Imports DorneVia.Database
-Imports DorneVia.PayrollSecurity
-Imports DorneVia.Utilities
-Imports DorneVia.Enumerations
-Imports DorneVia.Log
-Imports DorneVia.LogTypes
-Imports DorneVia.frmPayPeriodForm
-Imports DorneVia.frmTaxForm
 
 #End Region
 
