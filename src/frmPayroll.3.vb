@@ -156,7 +156,7 @@ Partial Public Class frmPayroll
 
             ' All bound controls follow this manager's Position, so moving it changes the employee
             ' shown on every tab.
-            bmb = CType(Me.BindingContext.Item(mdtReadDB), BindingManagerBase)
+            bmb = Me.BindingContext.Item(mdtReadDB)
             ' Old bindings must be removed first, because Windows Forms throws if a control
             ' property is bound twice, which would happen on a reload.
             Me.ClearBinding()

@@ -442,11 +442,11 @@ Partial Public Class frmPayroll
 
         ' Going through the short date text drops the time of day, so each entry is a whole date.
         dt = Format(Now(), "Short Date")
-        cboDateSelected.Items.Add(Format(dt, "Short Date").ToString)
+        cboDateSelected.Items.Add(Format(dt, "Short Date"))
         ' This gives today plus the 20 days before it, 21 entries with the newest first.
         For cnt = 1 To 20
             dt = DateAdd("d", -1, dt)
-            cboDateSelected.Items.Add(Format(dt, "Short Date").ToString)
+            cboDateSelected.Items.Add(Format(dt, "Short Date"))
         Next
         cboDateSelected.Text = ReadTempPayrollDate()
     End Sub
@@ -471,12 +471,12 @@ Partial Public Class frmPayroll
             dt = DateAdd("d", 1, dt)
         Next
 
-        cboDateSelected.Items.Add(Format(dt, "Short Date").ToString)
+        cboDateSelected.Items.Add(Format(dt, "Short Date"))
         ' This adds 20 earlier weeks on the same weekday, 21 entries in all.
         For cnt = 1 To 20
             'Subtract mondays
             dt = DateAdd("d", -7, dt)      'subtract mondays
-            cboDateSelected.Items.Add(Format(dt, "Short Date").ToString)
+            cboDateSelected.Items.Add(Format(dt, "Short Date"))
         Next
         cboDateSelected.Text = ReadTempPayrollDate()
     End Sub
@@ -495,10 +495,10 @@ Partial Public Class frmPayroll
         Loop
 
         dt = dtInitial
-        cboDateSelected.Items.Add(Format(dt, "Short Date").ToString)
+        cboDateSelected.Items.Add(Format(dt, "Short Date"))
         For cnt = 1 To 20
             dt = DateAdd("d", -14, dt)
-            cboDateSelected.Items.Add(Format(dt, "Short Date").ToString)
+            cboDateSelected.Items.Add(Format(dt, "Short Date"))
         Next
         cboDateSelected.Text = ReadTempPayrollDate()
     End Sub
@@ -525,8 +525,8 @@ Partial Public Class frmPayroll
         ' The second list entry is the 15th of the current month, which ends the first half-month.
         dt1 = DateSerial(intYear, intMonth, intDate)
 
-        cboDateSelected.Items.Add(Format(dt, "Short Date").ToString)
-        cboDateSelected.Items.Add(Format(dt1, "Short Date").ToString)
+        cboDateSelected.Items.Add(Format(dt, "Short Date"))
+        cboDateSelected.Items.Add(Format(dt1, "Short Date"))
 
         For cnt = 1 To 20
             intDate = 1
@@ -539,8 +539,8 @@ Partial Public Class frmPayroll
 
             dt1 = DateAdd("m", -1, dt1)
 
-            cboDateSelected.Items.Add(Format(dt, "Short Date").ToString)
-            cboDateSelected.Items.Add(Format(dt1, "Short Date").ToString)
+            cboDateSelected.Items.Add(Format(dt, "Short Date"))
+            cboDateSelected.Items.Add(Format(dt1, "Short Date"))
         Next
         cboDateSelected.Text = ReadTempPayrollDate()
     End Sub
@@ -560,7 +560,7 @@ Partial Public Class frmPayroll
         dt = DateSerial(intYear, intMonth, intDate)
         dt = DateAdd("d", -1, dt)
 
-        cboDateSelected.Items.Add(Format(dt, "Short Date").ToString)
+        cboDateSelected.Items.Add(Format(dt, "Short Date"))
         For cnt = 1 To 20
             intDate = 1
             intMonth = dt.Month
@@ -568,7 +568,7 @@ Partial Public Class frmPayroll
             dt = DateSerial(intYear, intMonth, intDate)
             dt = DateAdd("d", -1, dt)
 
-            cboDateSelected.Items.Add(Format(dt, "Short Date").ToString)
+            cboDateSelected.Items.Add(Format(dt, "Short Date"))
         Next
         cboDateSelected.Text = ReadTempPayrollDate()
     End Sub
