@@ -568,7 +568,6 @@ Partial Public Class frmPayroll
     Private Function GetDeductByPctBlnByteString() As String
         Dim bytes(5) As Byte
         Dim i As Integer
-        Dim strBytes As String
 
         If dtDeductions.Rows.Count > 0 Then
             For i = 0 To 4
@@ -580,9 +579,7 @@ Partial Public Class frmPayroll
             Next i
         End If
 
-        strBytes = bytes(4).ToString & bytes(3).ToString & bytes(2).ToString & bytes(1).ToString & bytes(0).ToString
-
-        Return strBytes
+        Return bytes(4).ToString & bytes(3).ToString & bytes(2).ToString & bytes(1).ToString & bytes(0).ToString
     End Function
 
     ''' <summary>
@@ -591,7 +588,6 @@ Partial Public Class frmPayroll
     Private Function GetTaxableBlnByteString() As String
         Dim bytes(5) As Byte
         Dim i As Integer
-        Dim strBytes As String
 
         If dtDeductions.Rows.Count > 0 Then
             For i = 0 To 4
@@ -603,9 +599,7 @@ Partial Public Class frmPayroll
             Next i
         End If
 
-        strBytes = bytes(4).ToString & bytes(3).ToString & bytes(2).ToString & bytes(1).ToString & bytes(0).ToString
-
-        Return strBytes
+        Return bytes(4).ToString & bytes(3).ToString & bytes(2).ToString & bytes(1).ToString & bytes(0).ToString
     End Function
 
     ''' <summary>
@@ -614,7 +608,6 @@ Partial Public Class frmPayroll
     Private Function GetFICATaxableBlnByteString() As String
         Dim bytes(5) As Byte
         Dim i As Integer
-        Dim strBytes As String
 
         If dtDeductions.Rows.Count > 0 Then
             For i = 0 To 4
@@ -626,9 +619,7 @@ Partial Public Class frmPayroll
             Next i
         End If
 
-        strBytes = bytes(4).ToString & bytes(3).ToString & bytes(2).ToString & bytes(1).ToString & bytes(0).ToString
-
-        Return strBytes
+        Return bytes(4).ToString & bytes(3).ToString & bytes(2).ToString & bytes(1).ToString & bytes(0).ToString
     End Function
 
     ''' <summary>
