@@ -424,7 +424,7 @@ Partial Public Class frmPayroll
         Dim n As Integer
         n = Asc(e.KeyChar)
         'n = ASCII code of keys being pressed
-        If n = 13 Then
+        If n = Keys.Enter Then
             ProcessTabKey(True)
             e.Handled = True
         End If
@@ -434,7 +434,7 @@ Partial Public Class frmPayroll
         Dim n As Integer
         n = Asc(e.KeyChar)
         'n = ASCII code of keys being pressed
-        If n = 13 Then
+        If n = Keys.Enter Then
             ProcessTabKey(True)
             e.Handled = True
         End If
@@ -447,7 +447,7 @@ Partial Public Class frmPayroll
         Dim n As Integer
         n = Asc(e.KeyChar)
         'n = ASCII code of keys being pressed
-        If n = 13 Then
+        If n = Keys.Enter Then
             ProcessTabKey(True)
             e.Handled = True
         End If
@@ -457,7 +457,7 @@ Partial Public Class frmPayroll
         Dim n As Integer
         n = Asc(e.KeyChar)
         'n = ASCII code of keys being pressed
-        If n = 13 Then
+        If n = Keys.Enter Then
             ProcessTabKey(True)
             e.Handled = True
         End If
@@ -466,7 +466,7 @@ Partial Public Class frmPayroll
         Dim n As Integer
         n = Asc(e.KeyChar)
         'n = ASCII code of keys being pressed
-        If n = 13 Then
+        If n = Keys.Enter Then
             ProcessTabKey(True)
             e.Handled = True
         End If
@@ -475,7 +475,7 @@ Partial Public Class frmPayroll
         Dim n As Integer
         n = Asc(e.KeyChar)
         'n = ASCII code of keys being pressed
-        If n = 13 Then
+        If n = Keys.Enter Then
             ProcessTabKey(True)
             e.Handled = True
         End If
@@ -484,7 +484,7 @@ Partial Public Class frmPayroll
         Dim n As Integer
         n = Asc(e.KeyChar)
         'n = ASCII code of keys being pressed
-        If n = 13 Then
+        If n = Keys.Enter Then
             ProcessTabKey(True)
             e.Handled = True
         End If
@@ -493,7 +493,7 @@ Partial Public Class frmPayroll
         Dim n As Integer
         n = Asc(e.KeyChar)
         'n = ASCII code of keys being pressed
-        If n = 13 Then
+        If n = Keys.Enter Then
             ProcessTabKey(True)
             e.Handled = True
         End If
@@ -502,7 +502,7 @@ Partial Public Class frmPayroll
         Dim n As Integer
         n = Asc(e.KeyChar)
         'n = ASCII code of keys being pressed
-        If n = 13 Then
+        If n = Keys.Enter Then
             ProcessTabKey(True)
             e.Handled = True
         End If
@@ -511,7 +511,7 @@ Partial Public Class frmPayroll
         Dim n As Integer
         n = Asc(e.KeyChar)
         'n = ASCII code of keys being pressed
-        If n = 13 Then
+        If n = Keys.Enter Then
             ProcessTabKey(True)
             e.Handled = True
         End If
@@ -520,7 +520,7 @@ Partial Public Class frmPayroll
         Dim n As Integer
         n = Asc(e.KeyChar)
         'n = ASCII code of keys being pressed
-        If n = 13 Then
+        If n = Keys.Enter Then
             ProcessTabKey(True)
             e.Handled = True
         End If
@@ -529,7 +529,7 @@ Partial Public Class frmPayroll
         Dim n As Integer
         n = Asc(e.KeyChar)
         'n = ASCII code of keys being pressed
-        If n = 13 Then
+        If n = Keys.Enter Then
             ProcessTabKey(True)
             e.Handled = True
         End If
@@ -538,7 +538,7 @@ Partial Public Class frmPayroll
         Dim n As Integer
         n = Asc(e.KeyChar)
         'n = ASCII code of keys being pressed
-        If n = 13 Then
+        If n = Keys.Enter Then
             ProcessTabKey(True)
             e.Handled = True
         End If
@@ -547,7 +547,7 @@ Partial Public Class frmPayroll
         Dim n As Integer
         n = Asc(e.KeyChar)
         'n = ASCII code of keys being pressed
-        If n = 13 Then
+        If n = Keys.Enter Then
             ProcessTabKey(True)
             e.Handled = True
         End If
@@ -556,7 +556,7 @@ Partial Public Class frmPayroll
         Dim n As Integer
         n = Asc(e.KeyChar)
         'n = ASCII code of keys being pressed
-        If n = 13 Then
+        If n = Keys.Enter Then
             ProcessTabKey(True)
             e.Handled = True
         End If
@@ -565,7 +565,7 @@ Partial Public Class frmPayroll
         Dim n As Integer
         n = Asc(e.KeyChar)
         'n = ASCII code of keys being pressed
-        If n = 13 Then
+        If n = Keys.Enter Then
             ProcessTabKey(True)
             e.Handled = True
         End If
