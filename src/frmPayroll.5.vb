@@ -366,7 +366,7 @@ Partial Public Class frmPayroll
     ''' <summary>
     ''' This handles TextChanged, so typing in the box sets the flag as well as picking an item.
     ''' </summary>
-    Private Sub cboDateSelected_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboDateSelected.TextChanged
+    Private Sub cboDateSelected_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboDateSelected.TextChanged
         mblnDateTextChanged = True
     End Sub
     ''' <summary>

@@ -17,11 +17,11 @@ Partial Public Class frmPayroll
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' This recalculates one row of mdtReadDB, at index intCount, and writes every pay, deduction
+    ''' This recalculates one row of mdtReadDB, at index intRow, and writes every pay, deduction
     ''' and tax amount back into it. An index outside the table leaves the row untouched, but both
     ''' connections are still opened and closed.
     ''' </summary>
-    Private Sub CalcPayrollAll(ByVal intCount As Integer)
+    Private Sub CalcPayrollAll(ByVal intRow As Integer)
         'Recalculate and/or save payroll calculations
         If bmb.Count <= 0 Then Exit Sub
 
@@ -50,9 +50,9 @@ Partial Public Class frmPayroll
 
         'temp payroll table
         With mdtReadDB
-            If .Rows.Count > 0 AndAlso intCount <= .Rows.Count - 1 Then
+            If .Rows.Count > 0 AndAlso intRow <= .Rows.Count - 1 Then
 
-                With .Rows(intCount)
+                With .Rows(intRow)
                     '------------------------------------------------------
                     'Get State UE Tax Rate and Wage Limit from company
                     '------------------------------------------------------
@@ -63,7 +63,7 @@ Partial Public Class frmPayroll
                     'Create class object
                     '------------------------------------------------------
                     Dim pr As PayrollCalcs
-                    pr = New PayrollCalcs(mcnPayroll, mcnTaxTable, mdtReadDB.Rows(intCount))
+                    pr = New PayrollCalcs(mcnPayroll, mcnTaxTable, mdtReadDB.Rows(intRow))
                     Dim dtPayrollDate As DateTime
                     ' If the period end text is not a date, today is used, so the tax lookups
                     ' still get a date.
@@ -251,7 +251,7 @@ Partial Public Class frmPayroll
                         dblGrossSSTaxableIncome = dblGrossFICATaxableIncome
                         Dim dblGrsSSIncome As Single
                         Dim dblPrevSSTaxableIncome As Single
-                        dblPrevSSTaxableIncome = CType(mdtReadDB.Rows(intCount).Item("GrossSSTaxableIncome"), Single)
+                        dblPrevSSTaxableIncome = CType(mdtReadDB.Rows(intRow).Item("GrossSSTaxableIncome"), Single)
                         ' This removes the row's earlier SS taxable amount from the year-to-date
                         ' figure, so the current period is measured against income from other pay
                         ' records.
