@@ -456,10 +456,6 @@ Partial Public Class frmPayroll
         Dim cnt As Integer
 
         'weekday=2  monday
-        '
-        'otherwise assume 6 (saturday)
-        'if empty then use saturday
-        'if not 2 or 6 then force to 6
         dt = Format(Now(), "short date")
         For cnt = 1 To 7
             ' Weekday numbering starts at Sunday = 1. This finds the next day from today,
@@ -474,8 +470,8 @@ Partial Public Class frmPayroll
         cboDateSelected.Items.Add(Format(dt, "Short Date"))
         ' This adds 20 earlier weeks on the same weekday, 21 entries in all.
         For cnt = 1 To 20
-            'Subtract mondays
-            dt = DateAdd("d", -7, dt)      'subtract mondays
+            'Subtract a week
+            dt = DateAdd("d", -7, dt)      'subtract a week
             cboDateSelected.Items.Add(Format(dt, "Short Date"))
         Next
         cboDateSelected.Text = ReadTempPayrollDate()
