@@ -236,12 +236,12 @@ Partial Public Class frmManualData
             If mblnSaveData = False Then  'user clicks on the x these are their options
                 Me.Close()
             Else  'if the form has been modified and there is data that needs to be saved then display messagebox
-                ' Only add mode prompts. Edit mode with changes sets 6, which is MsgBoxResult.Yes,
-                ' so it saves without asking.
+                ' Only add mode prompts. Edit mode with changes sets MsgBoxResult.Yes, so it saves
+                ' without asking.
                 If mblnSaveData = True And mblnAdd Then
                     stryn = MsgBox("Would you like to save your changes?", MsgBoxStyle.YesNoCancel)
                 Else
-                    stryn = 6
+                    stryn = MsgBoxResult.Yes
                 End If
                 Select Case stryn
                     Case MsgBoxResult.Yes
