@@ -56,7 +56,7 @@ Partial Public Class frmManualData
 	''' </summary>
 	Private Sub dtpStartPeriod_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles dtpStartPeriod.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			ProcessTabKey(True)
 			e.Handled = True
 		End If
@@ -64,7 +64,7 @@ Partial Public Class frmManualData
 
 	Private Sub dtpEndPeriod_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles dtpEndPeriod.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			ProcessTabKey(True)
 			e.Handled = True
 		End If
@@ -72,7 +72,7 @@ Partial Public Class frmManualData
 
 	Private Sub txtHrsOT_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtHrsOT.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			ProcessTabKey(True)
 			e.Handled = True
 		End If
@@ -80,7 +80,7 @@ Partial Public Class frmManualData
 
 	Private Sub txtHrsRegular_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtHrsRegular.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			ProcessTabKey(True)
 			e.Handled = True
 		End If
@@ -88,7 +88,7 @@ Partial Public Class frmManualData
 
 	Private Sub txtHrsVacation_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtHrsVacation.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			ProcessTabKey(True)
 			e.Handled = True
 		End If
@@ -96,7 +96,7 @@ Partial Public Class frmManualData
 
 	Private Sub txtHrsSick_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtHrsSick.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			ProcessTabKey(True)
 			e.Handled = True
 		End If
@@ -104,7 +104,7 @@ Partial Public Class frmManualData
 
 	Private Sub txtSalaryAnnual_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSalaryAnnual.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			ProcessTabKey(True)
 			e.Handled = True
 		End If
@@ -112,7 +112,7 @@ Partial Public Class frmManualData
 
 	Private Sub txtOTMultiplier_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtOTMultiplier.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			ProcessTabKey(True)
 			e.Handled = True
 		End If
@@ -120,7 +120,7 @@ Partial Public Class frmManualData
 
 	Private Sub txtPayHourly_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPayHourly.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			ProcessTabKey(True)
 			e.Handled = True
 		End If
@@ -128,7 +128,7 @@ Partial Public Class frmManualData
 
 	Private Sub txtPaySalary_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPaySalary.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			ProcessTabKey(True)
 			e.Handled = True
 		End If
@@ -136,7 +136,7 @@ Partial Public Class frmManualData
 
 	Private Sub txtPayRegular_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPayRegular.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			ProcessTabKey(True)
 			e.Handled = True
 		End If
@@ -144,7 +144,7 @@ Partial Public Class frmManualData
 
 	Private Sub txtPayOT_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPayOT.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			ProcessTabKey(True)
 			e.Handled = True
 		End If
@@ -152,7 +152,7 @@ Partial Public Class frmManualData
 
 	Private Sub txtPaySick_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPaySick.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			ProcessTabKey(True)
 			e.Handled = True
 		End If
@@ -160,7 +160,7 @@ Partial Public Class frmManualData
 
 	Private Sub txtPayVacation_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPayVacation.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			ProcessTabKey(True)
 			e.Handled = True
 		End If
@@ -168,7 +168,7 @@ Partial Public Class frmManualData
 
 	Private Sub txtUDPay1Val_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtUDPay1Val.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			ProcessTabKey(True)
 			e.Handled = True
 		End If
@@ -176,7 +176,7 @@ Partial Public Class frmManualData
 
 	Private Sub txtUDPay2Val_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtUDPay2Val.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			ProcessTabKey(True)
 			e.Handled = True
 		End If
@@ -184,7 +184,7 @@ Partial Public Class frmManualData
 
 	Private Sub txtUDPay3Val_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtUDPay3Val.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			ProcessTabKey(True)
 			e.Handled = True
 		End If
@@ -192,7 +192,7 @@ Partial Public Class frmManualData
 
 	Private Sub txtUDPay4Val_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtUDPay4Val.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			ProcessTabKey(True)
 			e.Handled = True
 		End If
@@ -200,7 +200,7 @@ Partial Public Class frmManualData
 
 	Private Sub txtUDPay5Val_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtUDPay5Val.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			ProcessTabKey(True)
 			e.Handled = True
 		End If
@@ -208,7 +208,7 @@ Partial Public Class frmManualData
 
 	Private Sub txtGrossTaxableIncome_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtGrossTaxableIncome.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			ProcessTabKey(True)
 			e.Handled = True
 		End If
@@ -216,7 +216,7 @@ Partial Public Class frmManualData
 
 	Private Sub txtGrossFICATaxableIncome_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtGrossFICATaxableIncome.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			ProcessTabKey(True)
 			e.Handled = True
 		End If
@@ -224,7 +224,7 @@ Partial Public Class frmManualData
 
 	Private Sub txtGrossSSTaxableIncome_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtGrossSSTaxableIncome.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			ProcessTabKey(True)
 			e.Handled = True
 		End If
@@ -232,7 +232,7 @@ Partial Public Class frmManualData
 
 	Private Sub txtIncomeTax_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtIncomeTax.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			ProcessTabKey(True)
 			e.Handled = True
 		End If
@@ -240,7 +240,7 @@ Partial Public Class frmManualData
 
 	Private Sub txtSStax_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSStax.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			ProcessTabKey(True)
 			e.Handled = True
 		End If
@@ -248,7 +248,7 @@ Partial Public Class frmManualData
 
 	Private Sub txtMedicareTax_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtMedicareTax.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			ProcessTabKey(True)
 			e.Handled = True
 		End If
@@ -256,7 +256,7 @@ Partial Public Class frmManualData
 
 	Private Sub txtStateIncomeTax_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtStateIncomeTax.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			ProcessTabKey(True)
 			e.Handled = True
 		End If
@@ -264,7 +264,7 @@ Partial Public Class frmManualData
 
 	Private Sub txtUD1Val_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtUD1Val.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			ProcessTabKey(True)
 			e.Handled = True
 		End If
@@ -272,7 +272,7 @@ Partial Public Class frmManualData
 
 	Private Sub txtUD2Val_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtUD2Val.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			ProcessTabKey(True)
 			e.Handled = True
 		End If
@@ -280,7 +280,7 @@ Partial Public Class frmManualData
 
 	Private Sub txtUD3Val_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtUD3Val.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			ProcessTabKey(True)
 			e.Handled = True
 		End If
@@ -288,7 +288,7 @@ Partial Public Class frmManualData
 
 	Private Sub txtUD4Val_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtUD4Val.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			ProcessTabKey(True)
 			e.Handled = True
 		End If
@@ -296,7 +296,7 @@ Partial Public Class frmManualData
 
 	Private Sub txtUD5Val_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtUD5Val.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			ProcessTabKey(True)
 			e.Handled = True
 		End If
@@ -304,7 +304,7 @@ Partial Public Class frmManualData
 
 	Private Sub txtFedUnEmpTax_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtFedUnEmpTax.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			ProcessTabKey(True)
 			e.Handled = True
 		End If
@@ -312,7 +312,7 @@ Partial Public Class frmManualData
 
 	Private Sub txtStateUnEmpTax_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtStateUnEmpTax.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			ProcessTabKey(True)
 			e.Handled = True
 		End If
