@@ -337,7 +337,7 @@ Partial Public Class frmManualData
     Private Sub CalcGrossIncome()
         Dim GrossIncome As Double
         GrossIncome = CDbl(txtPaySalary.Text) + CDbl(txtPayRegular.Text) + CDbl(txtPayOT.Text) + CDbl(txtPayVacation.Text) + CDbl(txtPaySick.Text) + CDbl(txtUDPay1Val.Text) + CDbl(txtUDPay2Val.Text) + CDbl(txtUDPay3Val.Text) + CDbl(txtUDPay4Val.Text) + CDbl(txtUDPay5Val.Text)
-        txtGrossIncome.Text = CStr(GrossIncome.ToString("F"))
+        txtGrossIncome.Text = GrossIncome.ToString("F")
         Me.mdtReadDB.Rows(bmb.Position).Item("GrossIncome") = GrossIncome.ToString("F")
         Me.mdtReadDB.Rows(bmb.Position).Item("DateLastEdit") = Now
         CalcNetIncome()
@@ -351,7 +351,7 @@ Partial Public Class frmManualData
     Private Sub CalcNetIncome()
         Dim NetIncome As Double
         NetIncome = CDbl(txtGrossIncome.Text) - CDbl(txtIncomeTax.Text) - CDbl(txtStateIncomeTax.Text) - CDbl(txtSStax.Text) - CDbl(txtMedicareTax.Text) - CDbl(txtUD1Val.Text) - CDbl(txtUD2Val.Text) - CDbl(txtUD3Val.Text) - CDbl(txtUD4Val.Text) - CDbl(txtUD5Val.Text)
-        txtNetIncome.Text = CStr(NetIncome.ToString("F"))
+        txtNetIncome.Text = NetIncome.ToString("F")
         Me.mdtReadDB.Rows(bmb.Position).Item("NetIncome") = CDbl(txtNetIncome.Text)
         Me.mdtReadDB.Rows(bmb.Position).Item("DateLastEdit") = Now
     End Sub
