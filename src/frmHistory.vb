@@ -35,7 +35,6 @@ Partial Public Class frmHistory
 
     Protected Sub InitilizeBinding()
         Try
-            Dim dt As New DataTable
             ' A non-date mstrDate, such as the blank text of an empty list, skips the query. The
             ' previous rows are cleared, and the buttons turned off, in the Else below.
             If IsDate(mstrDate) Then
