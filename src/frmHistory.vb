@@ -156,13 +156,13 @@ Partial Public Class frmHistory
         ' Slots 0 to 30 receive the Format handler in the loop below. A new formatted binding
         ' needs a slot in that range, or the loop bound must grow. Bindings not stored here, such
         ' as names, hours and the check box, show raw values.
-        Dim oB(31) As Binding
+        Dim bndFormat(31) As Binding
 
         '********Bind to Payroll txtBoxes with Records*****
-        oB(0) = txtDateStartPeriod.DataBindings.Add("text", mdtReadDB, "DateStartPeriod")
+        bndFormat(0) = txtDateStartPeriod.DataBindings.Add("text", mdtReadDB, "DateStartPeriod")
         ' Only the two period dates get the date format in DataFormat. Last edit and submitted
-        ' dates are not stored in oB, so they show as the raw value text.
-        oB(1) = txtDateEndPeriod.DataBindings.Add("text", mdtReadDB, "DateEndPeriod")
+        ' dates are not stored in bndFormat, so they show as the raw value text.
+        bndFormat(1) = txtDateEndPeriod.DataBindings.Add("text", mdtReadDB, "DateEndPeriod")
         txtDateLastEdit.DataBindings.Add("text", mdtReadDB, "DateLastEdit")
         txtDateSubmitted.DataBindings.Add("text", mdtReadDB, "DateSubmitted")
 
@@ -171,47 +171,47 @@ Partial Public Class frmHistory
         txtLname.DataBindings.Add("text", mdtReadDB, "Lname")
         txtFName.DataBindings.Add("text", mdtReadDB, "Fname")
         txtMInit.DataBindings.Add("text", mdtReadDB, "Minit")
-        oB(2) = txtSSN.DataBindings.Add("text", mdtReadDB, "SSN")
-        oB(3) = txtSalaryAnnual.DataBindings.Add("text", mdtReadDB, "SalaryAnnual")
-        oB(4) = txtPayHourly.DataBindings.Add("text", mdtReadDB, "Payrate_Hr")
+        bndFormat(2) = txtSSN.DataBindings.Add("text", mdtReadDB, "SSN")
+        bndFormat(3) = txtSalaryAnnual.DataBindings.Add("text", mdtReadDB, "SalaryAnnual")
+        bndFormat(4) = txtPayHourly.DataBindings.Add("text", mdtReadDB, "Payrate_Hr")
         txtOTMultiplier.DataBindings.Add("text", mdtReadDB, "OTMultiplier")
         txtHrsRegular.DataBindings.Add("text", mdtReadDB, "HrsRegular")
         txtHrsOT.DataBindings.Add("text", mdtReadDB, "HrsOT")
         txtHrsVacation.DataBindings.Add("text", mdtReadDB, "Hrsvacation")
         txtHrsSick.DataBindings.Add("text", mdtReadDB, "HrsSick")
-        oB(5) = txtGrossIncome.DataBindings.Add("text", mdtReadDB, "GrossIncome")
-        oB(6) = txtGrossTaxableIncome.DataBindings.Add("text", mdtReadDB, "GrossTaxableIncome")
+        bndFormat(5) = txtGrossIncome.DataBindings.Add("text", mdtReadDB, "GrossIncome")
+        bndFormat(6) = txtGrossTaxableIncome.DataBindings.Add("text", mdtReadDB, "GrossTaxableIncome")
 
         'New
-        oB(29) = txtGrossFICATaxableIncome.DataBindings.Add("text", mdtReadDB, "GrossFICATaxableIncome")
-        oB(30) = txtGrossSSTaxableIncome.DataBindings.Add("text", mdtReadDB, "GrossSSTaxableIncome")
+        bndFormat(29) = txtGrossFICATaxableIncome.DataBindings.Add("text", mdtReadDB, "GrossFICATaxableIncome")
+        bndFormat(30) = txtGrossSSTaxableIncome.DataBindings.Add("text", mdtReadDB, "GrossSSTaxableIncome")
         '/New
 
-        oB(7) = txtNetIncome.DataBindings.Add("text", mdtReadDB, "NetIncome")
+        bndFormat(7) = txtNetIncome.DataBindings.Add("text", mdtReadDB, "NetIncome")
 
-        oB(8) = txtPaySalary.DataBindings.Add("text", mdtReadDB, "PaySalary")
-        oB(9) = txtPayRegular.DataBindings.Add("text", mdtReadDB, "PayRegular")
-        oB(10) = txtPayOT.DataBindings.Add("text", mdtReadDB, "PayOT")
-        oB(11) = txtPayVacation.DataBindings.Add("text", mdtReadDB, "Payvacation")
-        oB(12) = txtPaySick.DataBindings.Add("text", mdtReadDB, "PaySick")
-        oB(13) = txtIncomeTax.DataBindings.Add("text", mdtReadDB, "IncomeTax")
-        oB(14) = txtSStax.DataBindings.Add("text", mdtReadDB, "SSTax")
-        oB(15) = txtMedicareTax.DataBindings.Add("text", mdtReadDB, "MedicareTax")
-        oB(16) = txtStateIncomeTax.DataBindings.Add("text", mdtReadDB, "StateIncomeTax")
-        oB(17) = txtFedUnEmpTax.DataBindings.Add("text", mdtReadDB, "FederalUnEmpTax")
-        oB(18) = txtStateUnEmpTax.DataBindings.Add("text", mdtReadDB, "StateUnEmpTax")
+        bndFormat(8) = txtPaySalary.DataBindings.Add("text", mdtReadDB, "PaySalary")
+        bndFormat(9) = txtPayRegular.DataBindings.Add("text", mdtReadDB, "PayRegular")
+        bndFormat(10) = txtPayOT.DataBindings.Add("text", mdtReadDB, "PayOT")
+        bndFormat(11) = txtPayVacation.DataBindings.Add("text", mdtReadDB, "Payvacation")
+        bndFormat(12) = txtPaySick.DataBindings.Add("text", mdtReadDB, "PaySick")
+        bndFormat(13) = txtIncomeTax.DataBindings.Add("text", mdtReadDB, "IncomeTax")
+        bndFormat(14) = txtSStax.DataBindings.Add("text", mdtReadDB, "SSTax")
+        bndFormat(15) = txtMedicareTax.DataBindings.Add("text", mdtReadDB, "MedicareTax")
+        bndFormat(16) = txtStateIncomeTax.DataBindings.Add("text", mdtReadDB, "StateIncomeTax")
+        bndFormat(17) = txtFedUnEmpTax.DataBindings.Add("text", mdtReadDB, "FederalUnEmpTax")
+        bndFormat(18) = txtStateUnEmpTax.DataBindings.Add("text", mdtReadDB, "StateUnEmpTax")
 
-        oB(19) = txtUD1Val.DataBindings.Add("text", mdtReadDB, "UD1Val")
-        oB(20) = txtUD2Val.DataBindings.Add("text", mdtReadDB, "UD2Val")
-        oB(21) = txtUD3Val.DataBindings.Add("text", mdtReadDB, "UD3Val")
-        oB(22) = txtUD4Val.DataBindings.Add("text", mdtReadDB, "UD4Val")
-        oB(23) = txtUD5Val.DataBindings.Add("text", mdtReadDB, "UD5Val")
+        bndFormat(19) = txtUD1Val.DataBindings.Add("text", mdtReadDB, "UD1Val")
+        bndFormat(20) = txtUD2Val.DataBindings.Add("text", mdtReadDB, "UD2Val")
+        bndFormat(21) = txtUD3Val.DataBindings.Add("text", mdtReadDB, "UD3Val")
+        bndFormat(22) = txtUD4Val.DataBindings.Add("text", mdtReadDB, "UD4Val")
+        bndFormat(23) = txtUD5Val.DataBindings.Add("text", mdtReadDB, "UD5Val")
 
-        oB(24) = txtUDPay1Val.DataBindings.Add("text", mdtReadDB, "UDPay1Val")
-        oB(25) = txtUDPay2Val.DataBindings.Add("text", mdtReadDB, "UDPay2Val")
-        oB(26) = txtUDPay3Val.DataBindings.Add("text", mdtReadDB, "UDPay3Val")
-        oB(27) = txtUDPay4Val.DataBindings.Add("text", mdtReadDB, "UDPay4Val")
-        oB(28) = txtUDPay5Val.DataBindings.Add("text", mdtReadDB, "UDPay5Val")
+        bndFormat(24) = txtUDPay1Val.DataBindings.Add("text", mdtReadDB, "UDPay1Val")
+        bndFormat(25) = txtUDPay2Val.DataBindings.Add("text", mdtReadDB, "UDPay2Val")
+        bndFormat(26) = txtUDPay3Val.DataBindings.Add("text", mdtReadDB, "UDPay3Val")
+        bndFormat(27) = txtUDPay4Val.DataBindings.Add("text", mdtReadDB, "UDPay4Val")
+        bndFormat(28) = txtUDPay5Val.DataBindings.Add("text", mdtReadDB, "UDPay5Val")
 
         chkSalary.DataBindings.Add("checked", mdtReadDB, "Salary")
 
@@ -219,7 +219,7 @@ Partial Public Class frmHistory
         For i As Integer = 0 To 30
             ' Each binding shares DataFormat, which chooses the format by comparing the bound
             ' control. A control added here also needs a matching branch there.
-            AddHandler oB(i).Format, AddressOf DataFormat
+            AddHandler bndFormat(i).Format, AddressOf DataFormat
         Next
     End Sub
 
