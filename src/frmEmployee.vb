@@ -478,10 +478,10 @@ Partial Public Class frmEmployee
     ''' In add mode the scratch row in TempEmployee is always discarded on close. By then, a kept
     ''' employee has already been copied to Employee by btnHome_Click.
     ''' </summary>
-    Private Sub frmEmployee__Close(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
+    Private Sub frmEmployee_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
         If mblnAdd Then
-            Dim strQuery1 As String = "Delete * from TempEmployee"
-            DBHelper.DBExecuteNonQuery(strQuery1, mstrCnnPayroll)
+            Dim strQuery As String = "Delete * from TempEmployee"
+            DBHelper.DBExecuteNonQuery(strQuery, mstrCnnPayroll)
         End If
     End Sub
 #End Region
@@ -906,10 +906,10 @@ Partial Public Class frmEmployee
         ' Makes this form rebind when the add dialog closes and it is activated again, so the new
         ' employee appears in the list.
         mblnActivated = True
-        Dim frmDemo As New frmEmployee
-        frmDemo.blnAdd = True
-        frmDemo.ShowDialog()
-        frmDemo.Dispose()
+        Dim frmNewEmployee As New frmEmployee
+        frmNewEmployee.blnAdd = True
+        frmNewEmployee.ShowDialog()
+        frmNewEmployee.Dispose()
     End Sub
     ''' <summary>
     ''' RejectChanges restores the current row to its last accepted values. Only edits since the
