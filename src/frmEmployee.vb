@@ -1120,11 +1120,11 @@ Partial Public Class frmEmployee
     End Sub
     ''' <summary>
     ''' Returns True only when nothing is missing or malformed. Old error marks are cleared first so
-    ''' fixed fields lose their icons. blnAnnualSalary collects errors on the first tab and
+    ''' fixed fields lose their icons. blnPayAndDeductions collects errors on the first tab and
     ''' blnTaxSettings those on the tax tab; first-tab errors decide which tab is shown.
     ''' </summary>
     Protected Function ValidData() As Boolean
-        Dim blnAnnualSalary As Boolean = False
+        Dim blnPayAndDeductions As Boolean = False
         Dim blnTaxSettings As Boolean = False
         ErrorProvider1.SetError(Me.txtSSN, "")
         ErrorProvider1.SetError(Me.txtLname, "")
@@ -1147,7 +1147,7 @@ Partial Public Class frmEmployee
         Dim rx As Regex = New Regex("^\s*\d{3}(-)\d{2}\1(\d{4})\s*$")
         If Not rx.IsMatch(txtSSN.Text) Then
             ErrorProvider1.SetError(Me.txtSSN, "Must enter a 9 digit Social Security Number")
-            blnAnnualSalary = True
+            blnPayAndDeductions = True
         Else
             ' update dataable here
             mdtReadDB.Rows(bmb.Position)("SSN") = txtSSN.Text
@@ -1155,17 +1155,17 @@ Partial Public Class frmEmployee
 
         If txtLname.Text = "" Then
             ErrorProvider1.SetError(Me.txtLname, "Must enter a last name")
-            blnAnnualSalary = True
+            blnPayAndDeductions = True
         End If
         If txtFName.Text = "" Then
             ErrorProvider1.SetError(Me.txtFName, "Must enter a first name")
-            blnAnnualSalary = True
+            blnPayAndDeductions = True
         End If
 
         If chkSalary.Checked = False Then
             If txtPayHourly.Text = "" Or Not IsNumeric(Me.txtPayHourly.Text) Then
                 ErrorProvider1.SetError(Me.txtPayHourly, "Must enter hourly pay rate")
-                blnAnnualSalary = True
+                blnPayAndDeductions = True
             ElseIf CType(Me.txtPayHourly.Text, Double) <= 0 Then
                 Dim intResponse As Integer
                 intResponse = MsgBox("Hourly pay rate typically has a value greater than zero. Would you like to edit this value?", MsgBoxStyle.YesNo)
@@ -1179,7 +1179,7 @@ Partial Public Class frmEmployee
 
             If txtOTMultiplier.Text = "" Or Not IsNumeric(Me.txtOTMultiplier.Text) Then
                 ErrorProvider1.SetError(Me.txtOTMultiplier, "Must enter overtime multiplier")
-                blnAnnualSalary = True
+                blnPayAndDeductions = True
             ElseIf CType(Me.txtOTMultiplier.Text, Double) <= 0 Then
                 Dim intResponse As Integer
                 intResponse = MsgBox("Overtime Multiplier is currently set to zero. This value is typically 1.5. Would you like to edit this value?", MsgBoxStyle.YesNo)
@@ -1193,7 +1193,7 @@ Partial Public Class frmEmployee
         Else 'Salaried employee Validate annual salary value
             If Me.txtSalaryAnnual.Text = "" Or Not IsNumeric(Me.txtSalaryAnnual.Text) Then
                 ErrorProvider1.SetError(Me.txtSalaryAnnual, "Must enter annual salary")
-                blnAnnualSalary = True
+                blnPayAndDeductions = True
             ElseIf CType(Me.txtSalaryAnnual.Text, Double) <= 0 Then
                 Dim intResponse As Integer
                 intResponse = MsgBox("Annual Salary is typically greater than zero. Would you like to edit this value?", MsgBoxStyle.YesNo)
@@ -1257,7 +1257,7 @@ Partial Public Class frmEmployee
             blnTaxSettings = True
         End If
 
-        If blnAnnualSalary = True Then
+        If blnPayAndDeductions = True Then
             Me.TabControl1.SelectedTab = Me.TabControl1.TabPages.Item(0)
             MsgBox("There are input errors on this form. Please correct all marked items.")
         ElseIf blnTaxSettings Then
