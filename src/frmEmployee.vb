@@ -497,13 +497,13 @@ Partial Public Class frmEmployee
         Else
             Dim intResponse As Integer
             If mblnSaveData And mblnAdd Then
-                ' 6 is the Yes result of MsgBox. In edit mode the save happens without a prompt;
-                ' only a new employee asks Yes, No or Cancel.
+                ' In edit mode the save happens without a prompt; only a new employee asks Yes, No
+                ' or Cancel.
                 intResponse = MsgBox("Would you like to save your changes?", MsgBoxStyle.YesNoCancel)
             Else
-                intResponse = 6 'save without prompting
+                intResponse = MsgBoxResult.Yes 'save without prompting
             End If
-            If intResponse = 6 Then    'Me.close if yes or if blnSave is false
+            If intResponse = MsgBoxResult.Yes Then    'Me.close if yes or if blnSave is false
                 If mblnSaveData Or mblnAdd Then
                     If ValidateAndSaveData() Then
                         If mblnAdd Then
@@ -549,7 +549,7 @@ Partial Public Class frmEmployee
                 Dim strMessage As String = "Y-T-D payroll data does not currently exist for this employee."
                 strMessage &= ControlChars.CrLf & "Would you like to add this data now?"
                 intResponse = MsgBox(strMessage, MsgBoxStyle.YesNoCancel)
-                If intResponse = 6 Then 'Display Manualpayroll data form
+                If intResponse = MsgBoxResult.Yes Then 'Display Manualpayroll data form
                     Dim frmManual As New frmManualData
                     frmManual.blnAdd = True
                     frmManual.strSSN = Me.txtSSN.Text
@@ -645,7 +645,7 @@ Partial Public Class frmEmployee
 
             intResponse = MsgBox("Are you sure you want to delete this record?", MsgBoxStyle.YesNoCancel)
 
-            If intResponse = 6 Then
+            If intResponse = MsgBoxResult.Yes Then
                 mdtReadDB.Rows(bmb.Position).Delete()
                 dbh.SaveDataTableToDB(mdtReadDB, mstrQuery, mstrCnnPayroll)
                 Me.InitilizeBinding()
@@ -1169,7 +1169,7 @@ Partial Public Class frmEmployee
             ElseIf CType(Me.txtPayHourly.Text, Double) <= 0 Then
                 Dim intResponse As Integer
                 intResponse = MsgBox("Hourly pay rate typically has a value greater than zero. Would you like to edit this value?", MsgBoxStyle.YesNo)
-                If intResponse = 6 Then
+                If intResponse = MsgBoxResult.Yes Then
                     Me.TabControl1.SelectedTab = Me.TabControl1.TabPages.Item(0)
                     txtPayHourly.Focus()
                     ValidData = False
@@ -1183,7 +1183,7 @@ Partial Public Class frmEmployee
             ElseIf CType(Me.txtOTMultiplier.Text, Double) <= 0 Then
                 Dim intResponse As Integer
                 intResponse = MsgBox("Overtime Multiplier is currently set to zero. This value is typically 1.5. Would you like to edit this value?", MsgBoxStyle.YesNo)
-                If intResponse = 6 Then
+                If intResponse = MsgBoxResult.Yes Then
                     Me.TabControl1.SelectedTab = Me.TabControl1.TabPages.Item(0)
                     txtOTMultiplier.Focus()
                     ValidData = False
@@ -1197,7 +1197,7 @@ Partial Public Class frmEmployee
             ElseIf CType(Me.txtSalaryAnnual.Text, Double) <= 0 Then
                 Dim intResponse As Integer
                 intResponse = MsgBox("Annual Salary is typically greater than zero. Would you like to edit this value?", MsgBoxStyle.YesNo)
-                If intResponse = 6 Then
+                If intResponse = MsgBoxResult.Yes Then
                     Me.TabControl1.SelectedTab = Me.TabControl1.TabPages.Item(0)
                     txtSalaryAnnual.Focus()
                     ValidData = False
