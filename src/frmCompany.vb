@@ -718,9 +718,9 @@ Public Class frmCompany
         Dim intKeyAscii As Integer
         intKeyAscii = Asc(e.KeyChar)
 
-        ' 13 is the carriage return that Enter produces. Handled stops it from reaching the
-        ' control, and ProcessTabKey(True) moves forward in tab order.
-        If intKeyAscii = 13 Then
+        ' Keys.Enter is 13, the carriage return that Enter produces. Handled stops it from
+        ' reaching the control, and ProcessTabKey(True) moves forward in tab order.
+        If intKeyAscii = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
@@ -732,7 +732,7 @@ Public Class frmCompany
     Private Sub txtTradeName_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtTradeName.KeyPress
         Dim intKeyAscii As Integer
         intKeyAscii = Asc(e.KeyChar)
-        If intKeyAscii = 13 Then
+        If intKeyAscii = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
@@ -741,7 +741,7 @@ Public Class frmCompany
     Private Sub txtStateID_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtStateID.KeyPress
         Dim intKeyAscii As Integer
         intKeyAscii = Asc(e.KeyChar)
-        If intKeyAscii = 13 Then
+        If intKeyAscii = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
@@ -749,7 +749,7 @@ Public Class frmCompany
     Private Sub txtEmployerID_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtEmployerID.KeyPress
         Dim intKeyAscii As Integer
         intKeyAscii = Asc(e.KeyChar)
-        If intKeyAscii = 13 Then
+        If intKeyAscii = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
@@ -757,7 +757,7 @@ Public Class frmCompany
     Private Sub txtLocalID_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtLocalID.KeyPress
         Dim intKeyAscii As Integer
         intKeyAscii = Asc(e.KeyChar)
-        If intKeyAscii = 13 Then
+        If intKeyAscii = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
@@ -765,7 +765,7 @@ Public Class frmCompany
     Private Sub txtAddress_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtAddress.KeyPress
         Dim intKeyAscii As Integer
         intKeyAscii = Asc(e.KeyChar)
-        If intKeyAscii = 13 Then
+        If intKeyAscii = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
@@ -773,7 +773,7 @@ Public Class frmCompany
     Private Sub txtCity_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCity.KeyPress
         Dim intKeyAscii As Integer
         intKeyAscii = Asc(e.KeyChar)
-        If intKeyAscii = 13 Then
+        If intKeyAscii = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
@@ -781,7 +781,7 @@ Public Class frmCompany
     Private Sub txtZipCode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtZipCode.KeyPress
         Dim intKeyAscii As Integer
         intKeyAscii = Asc(e.KeyChar)
-        If intKeyAscii = 13 Then
+        If intKeyAscii = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
@@ -789,7 +789,7 @@ Public Class frmCompany
     Private Sub txtPhone_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPhone.KeyPress
         Dim intKeyAscii As Integer
         intKeyAscii = Asc(e.KeyChar)
-        If intKeyAscii = 13 Then
+        If intKeyAscii = Keys.Enter Then
             ' Enter on Phone goes to whichever pay-period field is visible, and to the tax rate
             ' when neither is.
             If txtLastBiweekly.Visible Then
@@ -805,7 +805,7 @@ Public Class frmCompany
     Private Sub txtLastBiweekly_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtLastBiweekly.KeyPress
         Dim intKeyAscii As Integer
         intKeyAscii = Asc(e.KeyChar)
-        If intKeyAscii = 13 Then
+        If intKeyAscii = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
@@ -813,7 +813,7 @@ Public Class frmCompany
     Private Sub txtStateUnempTaxRate_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtStateUnempTaxRate.KeyPress
         Dim intKeyAscii As Integer
         intKeyAscii = Asc(e.KeyChar)
-        If intKeyAscii = 13 Then
+        If intKeyAscii = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
@@ -821,7 +821,7 @@ Public Class frmCompany
     Private Sub txtStateUnempWageLimit_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtStateUnempWageLimit.KeyPress
         Dim intKeyAscii As Integer
         intKeyAscii = Asc(e.KeyChar)
-        If intKeyAscii = 13 Then
+        If intKeyAscii = Keys.Enter Then
             ' Enter on the wage limit goes to Save when changes are pending, otherwise to Home.
             If btnSave.Enabled Then
                 btnSave.Focus()
@@ -834,7 +834,7 @@ Public Class frmCompany
     Private Sub cboState_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cboState.KeyPress
         Dim intKeyAscii As Integer
         intKeyAscii = Asc(e.KeyChar)
-        If intKeyAscii = 13 Then
+        If intKeyAscii = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If

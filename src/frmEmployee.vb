@@ -1322,84 +1322,84 @@ Partial Public Class frmEmployee
     ''' </summary>
     Private Sub txtLname_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtLname.KeyPress
         Dim retKeyVal As Integer = Asc(e.KeyChar)
-        If retKeyVal = 13 Then ' enter key
+        If retKeyVal = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
     End Sub
     Private Sub txtFname_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtFName.KeyPress
         Dim retKeyVal As Integer = Asc(e.KeyChar)
-        If retKeyVal = 13 Then ' enter key
+        If retKeyVal = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
     End Sub
     Private Sub txtMInit_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtMInit.KeyPress
         Dim retKeyVal As Integer = Asc(e.KeyChar)
-        If retKeyVal = 13 Then ' enter key
+        If retKeyVal = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
     End Sub
     Private Sub txtSSN_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSSN.KeyPress
         Dim retKeyVal As Integer = Asc(e.KeyChar)
-        If retKeyVal = 13 Then ' enter key
+        If retKeyVal = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
     End Sub
     Private Sub txtAddress_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtAddress.KeyPress
         Dim retKeyVal As Integer = Asc(e.KeyChar)
-        If retKeyVal = 13 Then ' enter key
+        If retKeyVal = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
     End Sub
     Private Sub txtCity_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCity.KeyPress
         Dim retKeyVal As Integer = Asc(e.KeyChar)
-        If retKeyVal = 13 Then ' enter key
+        If retKeyVal = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
     End Sub
     Private Sub txtState_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtState.KeyPress
         Dim retKeyVal As Integer = Asc(e.KeyChar)
-        If retKeyVal = 13 Then ' enter key
+        If retKeyVal = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
     End Sub
     Private Sub txtZipcode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtZipCode.KeyPress
         Dim retKeyVal As Integer = Asc(e.KeyChar)
-        If retKeyVal = 13 Then ' enter key
+        If retKeyVal = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
     End Sub
     Private Sub txtPhone_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPhone.KeyPress
         Dim retKeyVal As Integer = Asc(e.KeyChar)
-        If retKeyVal = 13 Then ' enter key
+        If retKeyVal = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
     End Sub
     Private Sub txtDOB_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtDOB.KeyPress
         Dim retKeyVal As Integer = Asc(e.KeyChar)
-        If retKeyVal = 13 Then ' enter key
+        If retKeyVal = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
     End Sub
     Private Sub txtHire_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtHire.KeyPress
         Dim retKeyVal As Integer = Asc(e.KeyChar)
-        If retKeyVal = 13 Then ' enter key
+        If retKeyVal = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
     End Sub
     Private Sub chkEmpTerminated_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles chkEmpTerminated.KeyPress
         Dim retKeyVal As Integer = Asc(e.KeyChar)
-        If retKeyVal = 13 Then ' enter key
+        If retKeyVal = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
@@ -1410,7 +1410,7 @@ Partial Public Class frmEmployee
     ''' </summary>
     Private Sub txtTermination_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtTermination.KeyPress
         Dim retKeyVal As Integer = Asc(e.KeyChar)
-        If retKeyVal = 13 Then ' enter key
+        If retKeyVal = Keys.Enter Then
             If txtSalaryAnnual.Enabled = True Then
                 txtSalaryAnnual.Focus()
             Else
@@ -1421,14 +1421,14 @@ Partial Public Class frmEmployee
     End Sub
     Private Sub txtSalaryAnnual_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSalaryAnnual.KeyPress
         Dim retKeyVal As Integer = Asc(e.KeyChar)
-        If retKeyVal = 13 Then ' enter key
+        If retKeyVal = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
     End Sub
     Private Sub txtPayHourly_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPayHourly.KeyPress
         Dim retKeyVal As Integer = Asc(e.KeyChar)
-        If retKeyVal = 13 Then ' enter key
+        If retKeyVal = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
@@ -1439,7 +1439,7 @@ Partial Public Class frmEmployee
     ''' </summary>
     Private Sub txtOTMultiplier_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtOTMultiplier.KeyPress
         Dim retKeyVal As Integer = Asc(e.KeyChar)
-        If retKeyVal = 13 Then ' enter key
+        If retKeyVal = Keys.Enter Then
             If txtUD1Input.Visible Then
                 Me.ProcessTabKey(True)
             Else
@@ -1450,7 +1450,7 @@ Partial Public Class frmEmployee
     End Sub
     Private Sub txtUD1Input_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtUD1Input.KeyPress
         Dim retKeyVal As Integer = Asc(e.KeyChar)
-        If retKeyVal = 13 Then ' enter key
+        If retKeyVal = Keys.Enter Then
             If txtUD2Input.Visible Then
                 Me.ProcessTabKey(True)
             Else
@@ -1461,7 +1461,7 @@ Partial Public Class frmEmployee
     End Sub
     Private Sub txtUD2Input_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtUD2Input.KeyPress
         Dim retKeyVal As Integer = Asc(e.KeyChar)
-        If retKeyVal = 13 Then ' enter key
+        If retKeyVal = Keys.Enter Then
             If txtUD3Input.Visible Then
                 Me.ProcessTabKey(True)
             Else
@@ -1472,7 +1472,7 @@ Partial Public Class frmEmployee
     End Sub
     Private Sub txtUD3Input_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtUD3Input.KeyPress
         Dim retKeyVal As Integer = Asc(e.KeyChar)
-        If retKeyVal = 13 Then ' enter key
+        If retKeyVal = Keys.Enter Then
             If txtUD4Input.Visible Then
                 Me.ProcessTabKey(True)
             Else
@@ -1483,7 +1483,7 @@ Partial Public Class frmEmployee
     End Sub
     Private Sub txtUD4Input_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtUD4Input.KeyPress
         Dim retKeyVal As Integer = Asc(e.KeyChar)
-        If retKeyVal = 13 Then ' enter key
+        If retKeyVal = Keys.Enter Then
             If txtUD5Input.Visible Then
                 Me.ProcessTabKey(True)
             Else
@@ -1494,84 +1494,84 @@ Partial Public Class frmEmployee
     End Sub
     Private Sub txtUD5Input_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtUD5Input.KeyPress
         Dim retKeyVal As Integer = Asc(e.KeyChar)
-        If retKeyVal = 13 Then ' enter key
+        If retKeyVal = Keys.Enter Then
             Me.TabControl1.SelectedTab = Me.TabControl1.TabPages.Item(1)
             e.Handled = True
         End If
     End Sub
     Private Sub cboMaritalStatus_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cboMaritalStatus.KeyPress
         Dim retKeyVal As Integer = Asc(e.KeyChar)
-        If retKeyVal = 13 Then ' enter key
+        If retKeyVal = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
     End Sub
     Private Sub txtNumOfAllowances_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtNumOfAllowances.KeyPress
         Dim retKeyVal As Integer = Asc(e.KeyChar)
-        If retKeyVal = 13 Then ' enter key
+        If retKeyVal = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
     End Sub
     Private Sub txtFedIncomeTaxAdditional_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtFedIncomeTaxAdditional.KeyPress
         Dim retKeyVal As Integer = Asc(e.KeyChar)
-        If retKeyVal = 13 Then ' enter key
+        If retKeyVal = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
     End Sub
     Private Sub cboEmploymentState_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cboEmploymentState.KeyPress
         Dim retKeyVal As Integer = Asc(e.KeyChar)
-        If retKeyVal = 13 Then ' enter key
+        If retKeyVal = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
     End Sub
     Private Sub cboEmploymentCounty_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cboEmploymentCounty.KeyPress
         Dim retKeyVal As Integer = Asc(e.KeyChar)
-        If retKeyVal = 13 Then ' enter key
+        If retKeyVal = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
     End Sub
     Private Sub cboResidentStatusState_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cboResidentStatusState.KeyPress
         Dim retKeyVal As Integer = Asc(e.KeyChar)
-        If retKeyVal = 13 Then ' enter key
+        If retKeyVal = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
     End Sub
     Private Sub cboMaritalStatusState_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cboMaritalStatusState.KeyPress
         Dim retKeyVal As Integer = Asc(e.KeyChar)
-        If retKeyVal = 13 Then ' enter key
+        If retKeyVal = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
     End Sub
     Private Sub txtNumofAllowancesState_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtNumofAllowancesState.KeyPress
         Dim retKeyVal As Integer = Asc(e.KeyChar)
-        If retKeyVal = 13 Then ' enter key
+        If retKeyVal = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
     End Sub
     Private Sub txtNumofAllowancesState1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtNumofAllowancesState1.KeyPress
         Dim retKeyVal As Integer = Asc(e.KeyChar)
-        If retKeyVal = 13 Then ' enter key
+        If retKeyVal = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
     End Sub
     Private Sub txtStateTaxPctFedTax_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtStateTaxPctFedTax.KeyPress
         Dim retKeyVal As Integer = Asc(e.KeyChar)
-        If retKeyVal = 13 Then ' enter key
+        If retKeyVal = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
     End Sub
     Private Sub txtStateIncomeTaxAdditional_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtStateIncomeTaxAdditional.KeyPress
         Dim retKeyVal As Integer = Asc(e.KeyChar)
-        If retKeyVal = 13 Then ' enter key
+        If retKeyVal = Keys.Enter Then
             Me.ProcessTabKey(True)
             e.Handled = True
         End If
