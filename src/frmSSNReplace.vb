@@ -95,7 +95,6 @@ Public Class frmSSNReplace
     End Sub
 
     Private Sub txtSSNRename_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSSNRename.Leave
-        Dim strSSN As String = txtSSNRename.Text
         Dim SSNregex As New System.Text.RegularExpressions.Regex("^\s*\d{3}(-)\d{2}\1(\d{4})\s*$")
 
         If IsNumeric(txtSSNRename.Text) Then
