@@ -4,7 +4,6 @@ Option Explicit On
 Imports System.Data.OleDb
 Imports System.Drawing.Printing
 Imports System.Drawing.Drawing2D
-Imports CrystalDecisions.Shared
 
 
 Public Class formreport
