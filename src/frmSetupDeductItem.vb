@@ -135,7 +135,7 @@ Public Class frmSetupDeductItem
         End Try
     End Sub
 
-    Private Sub frmSetupWageItem_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub frmSetupDeductItem_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         ' An enabled Save button marks unsaved edits. They go through the same validate-and-save
         ' path as BntCompany, and an invalid limit, which leaves Save on, keeps the form open.
         If btnSave.Enabled = True Then
