@@ -321,7 +321,7 @@ Public Class frmSetupDeductItem
             mdtReadDB.Rows(0).Item("AnnualLimit") = CSng(txtLimit1.Text)
         Else
             txtLimit1.Text = 0  ' set limit to zero if description is empty
-            mdtReadDB.Rows(0).Item("AnnualLimit") = CInt(0)
+            mdtReadDB.Rows(0).Item("AnnualLimit") = 0
         End If
         btnSave.Enabled = True
         btnCancel.Enabled = True
@@ -345,7 +345,7 @@ Public Class frmSetupDeductItem
             mdtReadDB.Rows(1).Item("AnnualLimit") = CSng(txtLimit2.Text)
         Else
             txtLimit2.Text = 0  ' set limit to zero if description is empty
-            mdtReadDB.Rows(1).Item("AnnualLimit") = CInt(0)
+            mdtReadDB.Rows(1).Item("AnnualLimit") = 0
         End If
         btnSave.Enabled = True
         btnCancel.Enabled = True
@@ -369,7 +369,7 @@ Public Class frmSetupDeductItem
             mdtReadDB.Rows(2).Item("AnnualLimit") = CSng(txtLimit3.Text)
         Else
             txtLimit3.Text = 0  ' set limit to zero if description is empty
-            mdtReadDB.Rows(2).Item("AnnualLimit") = CInt(0)
+            mdtReadDB.Rows(2).Item("AnnualLimit") = 0
         End If
         btnSave.Enabled = True
         btnCancel.Enabled = True
@@ -393,7 +393,7 @@ Public Class frmSetupDeductItem
             mdtReadDB.Rows(3).Item("AnnualLimit") = CSng(txtLimit4.Text)
         Else
             txtLimit4.Text = 0  ' set limit to zero if description is empty
-            mdtReadDB.Rows(3).Item("AnnualLimit") = CInt(0)
+            mdtReadDB.Rows(3).Item("AnnualLimit") = 0
         End If
         btnSave.Enabled = True
         btnCancel.Enabled = True
@@ -417,7 +417,7 @@ Public Class frmSetupDeductItem
             mdtReadDB.Rows(4).Item("AnnualLimit") = CSng(txtLimit5.Text)
         Else
             txtLimit5.Text = 0  ' set limit to zero if description is empty
-            mdtReadDB.Rows(4).Item("AnnualLimit") = CInt(0)
+            mdtReadDB.Rows(4).Item("AnnualLimit") = 0
         End If
         btnSave.Enabled = True
         btnCancel.Enabled = True
