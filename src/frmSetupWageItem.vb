@@ -199,8 +199,8 @@ Public Class frmSetupWageItem
         strM = strM & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "Are you sure you want to change this description?"
         intYN = MsgBox(strM, MsgBoxStyle.YesNo, "WARNING!")
 
-        ' 6 is the value MsgBox returns for Yes. Any other answer leaves the item locked.
-        If intYN = 6 Then
+        ' Any answer other than Yes leaves the item locked.
+        If intYN = vbYes Then
             bln = True
         End If
 
