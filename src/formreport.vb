@@ -79,9 +79,7 @@ Public Class formreport
     Private Function BindReportDS() As DataSet
 
         ' every archived payroll row, earliest period end first.
-        Dim miplistquery As String = "Select * from PayrollArchive Order by DateendPeriod"
-
-        Return BindReportDS(miplistquery)
+        Return BindReportDS("Select * from PayrollArchive Order by DateendPeriod")
 
 
     End Function
