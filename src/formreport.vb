@@ -12,7 +12,7 @@ Public Class formreport
     Public mstrRptname As String                  'name of active report
     Public mstrPayrollQuery As String             'sql string for checks report
     Private dbh As New DBHelper             'db helper class, object
-    Private mstrCnn As String               'connection string for Oldeb connections
+    Private mstrCnn As String               'connection string for OleDb connections
 
     Public Sub New()
         MyBase.New()
@@ -74,7 +74,7 @@ Public Class formreport
         Me.Close()
     End Sub
 
-    ' This dataset is bound to checks report
+    ' This dataset is bound to every report but the checks report
 
     Private Function BindReportDS() As DataSet
 
