@@ -87,13 +87,13 @@ Public Class frmSetupWageItem
                 txtDesc5.Text = .Rows(4).Item("Description").ToString
             End With
 
-            Dim strC As String = ""
-            strC = strC & "Notes:" & Chr(13) & Chr(10)
-            strC = strC & "Standard Wage Descriptions - Built-in wage descriptions that always appear as payroll inputs."
-            strC = strC & Chr(13) & Chr(10) & "Custom Wage Descriptions - Descriptions entered on this form by the user."
-            strC = strC & " These are wages normally used by the company ( Ex. Commission, Tips , Bonus ....). "
-            strC = strC & " Any description added here will also be included as a payroll input."
-            LblNote.Text = strC
+            Dim strNote As String = ""
+            strNote = strNote & "Notes:" & Chr(13) & Chr(10)
+            strNote = strNote & "Standard Wage Descriptions - Built-in wage descriptions that always appear as payroll inputs."
+            strNote = strNote & Chr(13) & Chr(10) & "Custom Wage Descriptions - Descriptions entered on this form by the user."
+            strNote = strNote & " These are wages normally used by the company ( Ex. Commission, Tips , Bonus ....). "
+            strNote = strNote & " Any description added here will also be included as a payroll input."
+            LblNote.Text = strNote
 
         Catch ex As Exception
             ' Any load failure closes the form. The Closing handler still runs and saves only if
@@ -153,7 +153,7 @@ Public Class frmSetupWageItem
         Dim intCount As Integer
         Dim dr As DataRow
         Dim strSQL As String
-        Dim bln As Boolean = False
+        Dim blnUsage As Boolean = False
 
         dt = New DataTable
         ' With intNumber = 3 this reads UDPay3Desc and Sum(UDPay3Val) from PayrollArchive, so
@@ -179,10 +179,10 @@ Public Class frmSetupWageItem
         Next
 
         If strValue <> "" Then
-            bln = True
+            blnUsage = True
         End If
 
-        Return bln
+        Return blnUsage
 
     End Function
 
@@ -190,7 +190,7 @@ Public Class frmSetupWageItem
     Private Function msgEditRecord() As Boolean
 
         Dim intYN As Integer
-        Dim bln As Boolean = False
+        Dim blnEdit As Boolean = False
         Dim strM As String
         strM = "Warning, this item has already been associated with payroll data." & Chr(13) & Chr(10) & Chr(13) & Chr(10)
         strM = strM & "Changing it may cause errors on summary reports and Year-To-Date calculations where payroll wages are included."
@@ -201,10 +201,10 @@ Public Class frmSetupWageItem
 
         ' Any answer other than Yes leaves the item locked.
         If intYN = vbYes Then
-            bln = True
+            blnEdit = True
         End If
 
-        Return bln
+        Return blnEdit
 
     End Function
 
