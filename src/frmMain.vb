@@ -284,10 +284,10 @@ Public Class frmMain
     ''' everything, and an empty one only repaints the form.
     ''' </summary>
     Private Sub LoginToPayrollDatabase()
-        Dim str As String
+        Dim strPassword As String
         If Not IsNothing(dbh.ReadDBPW()) Then
-            str = dbh.ReadDBPW
-            If str <> "" Then
+            strPassword = dbh.ReadDBPW
+            If strPassword <> "" Then
                 Dim frm As New frmLogin
                 frm.ShowDialog()
             Else
