@@ -279,7 +279,6 @@ Friend Class DBHelper
         'sub stub to populate a table
 
         Dim tblStatus As New DataTable
-        Dim dcMStat As New DataColumn
         Dim drwRow As DataRow
 
         drwRow = tblStatus.NewRow()
@@ -309,7 +308,6 @@ Friend Class DBHelper
         'sub stub to populate a table
 
         Dim tblStatus As New DataTable
-        Dim dcMStat As New DataColumn
         Dim drwRow As DataRow
 
         drwRow = tblStatus.NewRow()
@@ -375,7 +373,6 @@ Friend Class DBHelper
 
     Protected Friend Function GetMaritalStatusStatesTable_Letters(ByVal blnAtoE As Boolean) As DataTable
         Dim tblStatus As New DataTable
-        Dim dcMStat As New DataColumn
         Dim drwRow As DataRow
 
         drwRow = tblStatus.NewRow()
@@ -423,7 +420,6 @@ Friend Class DBHelper
         'sub stub to populate a table
 
         Dim tblStatus As New DataTable
-        Dim dcMStat As New DataColumn
         Dim drwRow As DataRow
 
         drwRow = tblStatus.NewRow()
@@ -508,13 +504,12 @@ Friend Class DBHelper
                 confirmmsg = confirmmsg & vbCrLf & vbCrLf & "Are you sure you want to submit this data?"
 
                 strNames = strNames & strSSNs & vbCrLf & vbCrLf & confirmmsg
-                Dim msgBtn As String = strNames
                 Dim msgIcon As String = "Submit Record"
 
                 'DO NOT DELETE
                 Dim msgresult As Integer
                 ' Yes/No/Cancel prompt; any answer except Yes blocks the submit.
-                msgresult = MsgBox(msgBtn, msgstylebtn, msgIcon)
+                msgresult = MsgBox(strNames, msgstylebtn, msgIcon)
 
                 If (msgresult <> MsgBoxResult.Yes) Then
                     CheckFoundInArchive = True
@@ -535,7 +530,6 @@ Friend Class DBHelper
     ''' </summary>
     Protected Friend Function ReadDBPW()
         'returns password for this database
-        Dim m_path As String
         Dim strpassword As String
 
         Dim tblPW As New DataTable
@@ -702,7 +696,6 @@ Friend Class DBHelper
         Dim dareader As OleDb.OleDbDataReader
 
         Dim strQuery As String
-        Dim cntEmployee As Integer
         Dim intRecCount As Integer
 
         Try
@@ -742,7 +735,6 @@ Friend Class DBHelper
         Dim strSourceName As String
 
         Dim varOrigFile As String
-        Dim varDestinDB As String
         Dim varSourceName As String
 
         Dim oJetEngine As New JRO.JetEngine
