@@ -504,12 +504,12 @@ Friend Class DBHelper
                 confirmmsg = confirmmsg & vbCrLf & vbCrLf & "Are you sure you want to submit this data?"
 
                 strNames = strNames & strSSNs & vbCrLf & vbCrLf & confirmmsg
-                Dim msgIcon As String = "Submit Record"
+                Dim msgTitle As String = "Submit Record"
 
                 'DO NOT DELETE
                 Dim msgresult As Integer
                 ' Yes/No/Cancel prompt; any answer except Yes blocks the submit.
-                msgresult = MsgBox(strNames, msgstylebtn, msgIcon)
+                msgresult = MsgBox(strNames, msgstylebtn, msgTitle)
 
                 If (msgresult <> MsgBoxResult.Yes) Then
                     CheckFoundInArchive = True

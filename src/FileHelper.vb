@@ -24,8 +24,8 @@ Public Class FileHelper
         '
         Dim drs As New DataTable
         Dim cn As String
-        Dim strFileToOpen2 As String
-        Dim strFileToOpen As String
+        Dim strImportFile As String
+        Dim strTaxTableFile As String
         Dim strMsg As String
         Dim strQuery As String
         Dim strError As String
@@ -39,12 +39,12 @@ Public Class FileHelper
         End With
 
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            strFileToOpen2 = ProgramPath(OpenFileDialog1.FileName)
+            strImportFile = ProgramPath(OpenFileDialog1.FileName)
 
             ' Make sure that the version file is at least in the right format to allow
             ' any of the tables to be read. 
             Try
-                cn = dbh(strFileToOpen2)
+                cn = dbh(strImportFile)
                 strQuery = "Select * from Version"
 
                 dbh.GetTable(drs, strQuery, cn)
@@ -67,8 +67,8 @@ Public Class FileHelper
                 ' Rename the current users Taxtable file to Taxtable_Date. this will
                 ' incase the user tries to import the same file again. this file will be overwritten
                 ' if the user imports a file more than once in the same day.
-                strFileToOpen = dbh.AppPath & "\ProgramDataBase\TaxTables." & dbh.DBExtension
-                If strFileToOpen2 = strFileToOpen Then
+                strTaxTableFile = dbh.AppPath & "\ProgramDataBase\TaxTables." & dbh.DBExtension
+                If strImportFile = strTaxTableFile Then
                     MsgBox("The file you selected is the current Taxtable database file.")
                     Exit Function
                 Else
@@ -78,8 +78,8 @@ Public Class FileHelper
                         Kill(strFileToSave)
                     End If
 
-                    If Dir(strFileToOpen) <> "" Then
-                        Rename(strFileToOpen, strFileToSave)
+                    If Dir(strTaxTableFile) <> "" Then
+                        Rename(strTaxTableFile, strFileToSave)
                     End If
 
                 End If
@@ -89,11 +89,11 @@ Public Class FileHelper
             End Try
 
             Try
-                If Dir(strFileToOpen) <> "" Then
-                    Kill(strFileToOpen)
+                If Dir(strTaxTableFile) <> "" Then
+                    Kill(strTaxTableFile)
                 End If
 
-                FileCopy(strFileToOpen2, strFileToOpen)
+                FileCopy(strImportFile, strTaxTableFile)
             Catch
                 MsgBox("Unable to import the new Tax Tables")
                 Return False
@@ -140,10 +140,10 @@ Public Class FileHelper
         End If
 
 
-        Dim strFileToOpen2 As String = dbh.AppPath & "\ProgramDataBase\BlankPayroll"
+        Dim strBlankPayrollFile As String = dbh.AppPath & "\ProgramDataBase\BlankPayroll"
 
         Try
-            FileCopy(strFileToOpen2, strFileToOpen)
+            FileCopy(strBlankPayrollFile, strFileToOpen)
         Catch
             Dim strErr As String = "Unable to create a new payroll file" & vbNewLine & Err.Description
             MsgBox(strErr)
@@ -215,7 +215,7 @@ Public Class FileHelper
         ' it is the complete path and name of the file.
         ' The .mdb is the Access extension for a database file
         '
-        Dim strFileToOpen As String
+        Dim strBackupFile As String
         Dim strPayrollName As String = dbh.PayrollFileName
         Dim strPayrollPath As String = dbh.AppPath & "\UserDataBase\" & strPayrollName & "." & dbh.DBExtension
         Dim strPathToOpen As String = dbh.AppPath & "\UserDataBase"
@@ -231,7 +231,7 @@ Public Class FileHelper
 
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             With SaveFileDialog1
-                strFileToOpen = .FileName
+                strBackupFile = .FileName
             End With
 
         Else
@@ -242,7 +242,7 @@ Public Class FileHelper
 
         ' Create a copy of the current Payroll database
         Try
-            FileCopy(strPayrollPath, strFileToOpen)
+            FileCopy(strPayrollPath, strBackupFile)
             CreateBackupPayrollFile = True
         Catch
             MsgBox("Backup Failed." & vbNewLine & Err.Description)
