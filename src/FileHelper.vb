@@ -219,7 +219,7 @@ Public Class FileHelper
         Dim strPayrollName As String = dbh.PayrollFileName
         Dim strPayrollPath As String = dbh.AppPath & "\UserDataBase\" & strPayrollName & "." & dbh.DBExtension
         Dim strPathToOpen As String = dbh.AppPath & "\UserDataBase"
-        ' Get the file path and name that the user wants to open.
+        ' Get the file path and name that the user wants the backup saved to.
         With SaveFileDialog1
             .Title = "Enter backup file name. (No Extention)"
             .Filter = dbh.DBExtension & " files (*." & dbh.DBExtension & ")|*." & dbh.DBExtension
