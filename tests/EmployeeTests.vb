@@ -80,7 +80,7 @@ Public Class EmployeeTests
         Assert.Empty(Messages)
         Assert.False(frm.Visible)
         For Each row As DataRow In {Employees().Rows(0), Table("SELECT * FROM TempWageData").Rows(0)}
-            Assert.Equal({"Tampa", True, 52000D, 5.0F}, {row("City"), row("Salary"), row("SalaryAnnual"), CSng(row("UD1Input"))})
+            Assert.Equal({"Tampa", True, 52000D, 5.0F}, {row("City"), row("Salary"), row("SalaryAnnual"), row("UD1Input")})
             Assert.IsType(Of DBNull)(row("HireDate"))
         Next
     End Sub
