@@ -3,7 +3,7 @@
 Public Class EmployeeTests
     Inherits PayrollFileTest
 
-    Private Sub Employee(ByVal lname As String, ByVal ssn As String, ByVal state As String)
+    Private Sub AddEmployee(ByVal lname As String, ByVal ssn As String, ByVal state As String)
         Exec("INSERT INTO Employee (LName, FName, SSN, PayRate_Hr, OTMultiplier, MaritalStatus, NumOfAllowances, EmploymentState) VALUES ('" & lname & "', 'Ann', '" & ssn & "', 15, 1.5, 'S', 1, '" & state & "')")
     End Sub
 
@@ -62,7 +62,7 @@ Public Class EmployeeTests
     ' that were not filled in empty.
     <Fact>
     Public Sub EditIsSavedToEmployeeAndPendingPayroll()
-        Employee("Smith", "123-45-6789", "FL")
+        AddEmployee("Smith", "123-45-6789", "FL")
         Exec("INSERT INTO TempWageData (SSN, City) VALUES ('123-45-6789', 'Miami')")
         Exec("INSERT INTO UDPayrollDeductions (ID, Description, PctOfIncome) VALUES (1, '401(k)', 1), (2, NULL, 0), (3, NULL, 0), (4, NULL, 0), (5, NULL, 0)")
         Dim frm As New frmEmployee
@@ -89,7 +89,7 @@ Public Class EmployeeTests
     ' corrected; Cancel undoes an edit.
     <Fact>
     Public Sub NonNumericPayRateIsRefusedAndCancelUndoesEdits()
-        Employee("Smith", "123-45-6789", "FL")
+        AddEmployee("Smith", "123-45-6789", "FL")
         Dim frm As New frmEmployee
         frm.Show()
         Enter(frm.txtPayHourly, "abc", frm.txtOTMultiplier)
@@ -110,7 +110,7 @@ Public Class EmployeeTests
     ' and the main window behind works again.
     <Fact>
     Public Sub CloseBoxSavesTheEditAndFreesTheMainWindow()
-        Employee("Smith", "123-45-6789", "FL")
+        AddEmployee("Smith", "123-45-6789", "FL")
         Dim main As New frmMain
         main.Show()
         OnDialog(Of frmEmployee)(Sub(dlg)
@@ -131,8 +131,8 @@ Public Class EmployeeTests
     ' leading zero); Delete asks, removes the one shown, and the form moves to the one left.
     <Fact>
     Public Sub EmployeesAreBrowsedAndDeleted()
-        Employee("Adams", "111-11-1111", "FL")
-        Employee("Baker", "022222222", "FL")
+        AddEmployee("Adams", "111-11-1111", "FL")
+        AddEmployee("Baker", "022222222", "FL")
         Dim frm As New frmEmployee
         frm.Show()
         frm.btnNext.PerformClick()
@@ -173,7 +173,7 @@ Public Class EmployeeTests
     ' and NJ offer letter statuses (A-F, A-E), and the choice is saved.
     <Fact>
     Public Sub WorkStateOffersItsOptions()
-        Employee("Smith", "123-45-6789", "CA")
+        AddEmployee("Smith", "123-45-6789", "CA")
         Exec("UPDATE Employee SET MaritalStatusState = 'H'")
         Dim frm As New frmEmployee
         frm.Show()
@@ -200,7 +200,7 @@ Public Class EmployeeTests
     ' employee has no manual (year-to-date) records, straight away once there are some.
     <Fact>
     Public Sub ManualPayrollOpensManualEntryForTheEmployee()
-        Employee("Smith", "123-45-6789", "FL")
+        AddEmployee("Smith", "123-45-6789", "FL")
         Dim frm As New frmEmployee
         frm.Show()
         Dim seen As New List(Of String)
@@ -222,7 +222,7 @@ Public Class EmployeeTests
     ' free one replaces the old in Employee, PayrollArchive and TempWageData.
     <Fact>
     Public Sub SSNIsReplacedInEmployeeArchiveAndPendingWages()
-        Employee("Smith", "123-45-6789", "FL")
+        AddEmployee("Smith", "123-45-6789", "FL")
         Exec("INSERT INTO PayrollArchive (SSN, DateEndPeriod, DateSubmitted) VALUES ('123-45-6789', '2026-03-06 00:00:00', '2026-03-06 10:00:00')")
         Exec("INSERT INTO PayrollArchive (SSN, DateEndPeriod, DateSubmitted) VALUES ('555-55-5555', '2026-03-06 00:00:00', '2026-03-06 10:00:00')")
         Exec("INSERT INTO TempWageData (SSN) VALUES ('123-45-6789')")
