@@ -409,10 +409,8 @@ Partial Public Class frmPayroll
     ''' returns False.
     ''' </summary>
     Private Function SubmitPayrollNew() As Boolean
-        Dim i As Integer
         Dim blnSuccess As Boolean = False
         Dim strTable As String = "TempWageData"
-        Dim strError As String
 
         ' A period already found in the archive also returns False, with no message from this
         ' method.
@@ -444,7 +442,6 @@ Partial Public Class frmPayroll
     ''' </summary>
     Private Function NegIncomeFound(ByVal strTable As String) As Boolean
         Dim blnFound As Boolean = True
-        Dim blnError As Boolean
         Dim strError, strError2 As String
         Dim dtTemp As New DataTable
         Dim sql As String
@@ -505,9 +502,7 @@ Partial Public Class frmPayroll
     End Function
 
     Private Sub CopyDataToPayrollArchives(ByVal strTable As String)
-        Dim i As Integer
         Dim sql As String
-        Dim blnError As Boolean
 
         ' SELECT * relies on PayrollArchive having the same columns, in the same order, as
         ' strTable.
@@ -519,7 +514,6 @@ Partial Public Class frmPayroll
 
     Private Sub ClearTables()
         Dim sql As String
-        Dim blnError As Boolean
 
         ' Delete * is Access (Jet/ACE) syntax. Both tables are emptied, including the period date.
         sql = "Delete * From TempWageData "

@@ -37,7 +37,7 @@ Partial Public Class frmPayroll
         ' Single keeps about seven significant digits, so large totals carry cents only
         ' approximately.
         Dim dblNetIncome, dblGrossIncome, _
-            dblFICATax, dblSSTax, dblMedicareTax, _
+            dblSSTax, dblMedicareTax, _
             dblIncomeTax, dblStateIncomeTax, _
             dblGrossTaxableIncome, dblGrossFICATaxableIncome, _
             dblPayVacation, dblPaySick, _
