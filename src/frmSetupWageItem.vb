@@ -88,9 +88,9 @@ Public Class frmSetupWageItem
             End With
 
             Dim strNote As String = ""
-            strNote = strNote & "Notes:" & Chr(13) & Chr(10)
+            strNote = strNote & "Notes:" & vbNewLine
             strNote = strNote & "Standard Wage Descriptions - Built-in wage descriptions that always appear as payroll inputs."
-            strNote = strNote & Chr(13) & Chr(10) & "Custom Wage Descriptions - Descriptions entered on this form by the user."
+            strNote = strNote & vbNewLine & "Custom Wage Descriptions - Descriptions entered on this form by the user."
             strNote = strNote & " These are wages normally used by the company ( Ex. Commission, Tips , Bonus ....). "
             strNote = strNote & " Any description added here will also be included as a payroll input."
             LblNote.Text = strNote
@@ -192,11 +192,11 @@ Public Class frmSetupWageItem
         Dim intYN As Integer
         Dim blnEdit As Boolean = False
         Dim strM As String
-        strM = "Warning, this item has already been associated with payroll data." & Chr(13) & Chr(10) & Chr(13) & Chr(10)
+        strM = "Warning, this item has already been associated with payroll data." & vbNewLine & vbNewLine
         strM = strM & "Changing it may cause errors on summary reports and Year-To-Date calculations where payroll wages are included."
         strM = strM & " It is highly recommended that this description not be changed."
         strM = strM & " If it must be change, the new description must be equivalent in meaning to the old description."
-        strM = strM & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "Are you sure you want to change this description?"
+        strM = strM & vbNewLine & vbNewLine & "Are you sure you want to change this description?"
         intYN = MsgBox(strM, MsgBoxStyle.YesNo, "WARNING!")
 
         ' Any answer other than Yes leaves the item locked.
