@@ -440,13 +440,13 @@ Partial Public Class frmEmployee
         Next
     End Sub
     ''' <summary>
-    ''' Formats values for display only. Non-numeric SSNs and non-date values, including DBNull,
-    ''' pass through unchanged. A stored 012345678 shows as 012-34-5678, and a date shows as
+    ''' Formats values for display only. SSNs other than nine digits and non-date values, including
+    ''' DBNull, pass through unchanged. A stored 012345678 shows as 012-34-5678, and a date shows as
     ''' MM/dd/yyyy, such as 03/07/1985.
     ''' </summary>
     Private Sub DataFormat(ByVal sender As Object, ByVal e As ConvertEventArgs)
         If CType(sender, Binding).Control Is txtSSN Then
-            If IsNumeric(e.Value) Then e.Value = CType(e.Value, Double).ToString("000-00-0000")
+            If e.Value.ToString Like "#########" Then e.Value = CType(e.Value, Double).ToString("000-00-0000")
         End If
         If CType(sender, Binding).Control Is txtDOB Then
             If IsDate(e.Value) Then e.Value = Format(CDate(e.Value), "MM/dd/yyyy")

@@ -97,7 +97,7 @@ Public Class frmSSNReplace
     Private Sub txtSSNRename_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSSNRename.Leave
         Dim SSNregex As New System.Text.RegularExpressions.Regex("^\s*\d{3}(-)\d{2}\1(\d{4})\s*$")
 
-        If IsNumeric(txtSSNRename.Text) Then
+        If txtSSNRename.Text Like "#########" Then
             mstrSSNReplace = CDbl(txtSSNRename.Text).ToString("000-00-0000")
             txtSSNRename.Text = mstrSSNReplace
         End If

@@ -25,13 +25,20 @@ Public Class EmployeeTests
         dlg.btnHome.PerformClick()
     End Sub
 
-    ' With no employees the add dialog opens at once; the new employee goes from the pending row
-    ' into Employee and shows in the list, with no work state (AA) while the company has none. A
-    ' second one with the same SSN is refused and not saved.
+    ' With no employees the add dialog opens at once; an SSN a digit short is marked and keeps the
+    ' dialog open, unsaved. The new employee goes from the pending row into Employee and shows in
+    ' the list, with no work state (AA) while the company has none. A second one with the same SSN
+    ' is refused and not saved.
     <Fact>
     Public Sub AddedEmployeeIsSavedAndDuplicateSSNRefused()
         Dim frm As New frmEmployee
-        OnDialog(Of frmEmployee)(Sub(dlg) FillInAndSave(dlg, "123-45-6789"))
+        OnDialog(Of frmEmployee)(Sub(dlg)
+                                     FillInAndSave(dlg, "11122333")
+                                     Assert.Equal("Must enter a 9 digit Social Security Number", dlg.ErrorProvider1.GetError(dlg.txtSSN))
+                                     Assert.True(dlg.Visible)
+                                     Assert.Equal(0, Employees().Rows.Count)
+                                     FillInAndSave(dlg, "123-45-6789")
+                                 End Sub)
         frm.Show()
         Check()
         Dim row As DataRow = Employees().Rows.Cast(Of DataRow).Single
@@ -51,8 +58,8 @@ Public Class EmployeeTests
                                  End Sub)
         frm.btnAdd.PerformClick()
         Check()
-        Assert.Contains("already exists", Messages(2))
-        Assert.Equal(4, Messages.Count)
+        Assert.Contains("already exists", Messages(4))
+        Assert.Equal(6, Messages.Count)
         Assert.Equal(1, Employees().Rows.Count)
         Assert.Equal(0, Table("SELECT * FROM TempEmployee").Rows.Count)
     End Sub
@@ -218,8 +225,9 @@ Public Class EmployeeTests
         Assert.Contains("Y-T-D payroll data does not currently exist", Messages.Single)
     End Sub
 
-    ' Clicking the SSN label opens the replace dialog: an SSN already used in payroll is refused, a
-    ' free one replaces the old in Employee, PayrollArchive and TempWageData.
+    ' Clicking the SSN label opens the replace dialog: an SSN of fewer than nine digits or one
+    ' already used in payroll is refused, a free one replaces the old in Employee, PayrollArchive
+    ' and TempWageData.
     <Fact>
     Public Sub SSNIsReplacedInEmployeeArchiveAndPendingWages()
         AddEmployee("Smith", "123-45-6789", "FL")
@@ -230,6 +238,9 @@ Public Class EmployeeTests
         frm.Show()
         OnDialog(Of frmSSNReplace)(Sub(dlg)
                                        Assert.Equal("123-45-6789", dlg.txtSSN.Text)
+                                       Enter(dlg.txtSSNRename, "12345", dlg.btnReplace)
+                                       dlg.btnReplace.PerformClick()
+                                       Assert.True(dlg.Visible)
                                        Enter(dlg.txtSSNRename, "555555555", dlg.btnReplace)
                                        Assert.Equal("555-55-5555", dlg.txtSSNRename.Text)
                                        dlg.btnReplace.PerformClick()
@@ -238,8 +249,9 @@ Public Class EmployeeTests
                                    End Sub)
         Raise(frm.lblSSN, "OnClick")
         Check()
-        Assert.Contains("used in payroll processing", Messages(0))
-        Assert.Equal({"SSN was updated successfully"}, Messages.Skip(1))
+        Assert.Equal({"SSN must enter a 9 digit Social Security Number", "SSN must enter a 9 digit Social Security Number"}, Messages.Take(2))
+        Assert.Contains("used in payroll processing", Messages(2))
+        Assert.Equal({"SSN was updated successfully"}, Messages.Skip(3))
         For Each tbl As String In {"Employee", "PayrollArchive", "TempWageData"}
             Assert.Equal(1, Table("SELECT SSN FROM " & tbl & " WHERE SSN = '087-65-4321'").Rows.Count)
             Assert.Equal(0, Table("SELECT SSN FROM " & tbl & " WHERE SSN = '123-45-6789'").Rows.Count)
